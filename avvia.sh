@@ -1,0 +1,12 @@
+#!/usr/bin/env bash
+# Starts the program: MariaDB with the schema (kept between starts), the web-orders stand-in,
+# a display where there is none, then Zalsarex.exe under Mono in its own folder.
+set -e
+cd "$(dirname "$0")"
+bash scripts/installa.sh
+dotnet build src/Zalsarex.vbproj -v q -nologo
+bash stubs/SqlServer/mariadb.sh
+. scripts/display.sh
+export LANG=it_IT.UTF-8 LC_ALL=it_IT.UTF-8 MONO_IOMAP=all
+cd src/bin
+exec mono Zalsarex.exe "$@"

@@ -1,0 +1,19 @@
+#!/usr/bin/env bash
+# Installs what the build, the program and the tests need on this machine, where it is missing:
+# Mono (runs the net48 program), Xvfb and imagemagick (a display and screenshots without a
+# screen), MariaDB (the database behind stubs/SqlServer) and the Italian locale.
+set -e
+mancanti=""
+command -v mono >/dev/null || mancanti="$mancanti mono-complete"
+command -v Xvfb >/dev/null || mancanti="$mancanti xvfb xauth"
+command -v mariadbd >/dev/null || mancanti="$mancanti mariadb-server mariadb-client"
+command -v import >/dev/null || mancanti="$mancanti imagemagick"
+command -v locale-gen >/dev/null || mancanti="$mancanti locales"
+if [ -n "$mancanti" ]; then
+  apt-get update -qq
+  DEBIAN_FRONTEND=noninteractive apt-get install -y -qq $mancanti >/dev/null
+fi
+if ! locale -a 2>/dev/null | grep -qi '^it_IT.utf8$'; then
+  grep -q '^it_IT.UTF-8 UTF-8' /etc/locale.gen 2>/dev/null || echo 'it_IT.UTF-8 UTF-8' >> /etc/locale.gen
+  locale-gen >/dev/null
+fi

@@ -1,0 +1,110 @@
+Imports System.Threading
+Imports Zalsarex
+
+''' <summary>
+''' Runs the program as its start does (frmMain, the My.Forms default instances, the connections
+''' and commands of frmMain's Load) on a UI thread of its own, and lets a test act on it there:
+''' UI runs code on that thread and waits; Avvia starts code that opens a modal dialog and
+''' returns at once; Attendi waits until a form or a message box is open.
+''' </summary>
+Public Module Programma
+    Private uiThread As Thread
+    Private pronto As New ManualResetEvent(False)
+
+    Public ReadOnly Property Main As frmMain
+        Get
+            Return Global.Zalsarex.My.MyProject.Forms.frmMain
+        End Get
+    End Property
+
+    Public ReadOnly Property Forms As Global.Zalsarex.My.MyProject.MyForms
+        Get
+            Return Global.Zalsarex.My.MyProject.Forms
+        End Get
+    End Property
+
+    ''' <summary>Starts the program once, with frmMain shown and loaded.</summary>
+    Public Sub Parti()
+        If uiThread IsNot Nothing Then Return
+        uiThread = New Thread(Sub()
+                                  Dim f As frmMain = Main
+                                  AddHandler f.Shown, Sub() pronto.Set()
+                                  Application.Run(f)
+                              End Sub)
+        uiThread.SetApartmentState(ApartmentState.STA)
+        uiThread.IsBackground = True
+        uiThread.Start()
+        If Not pronto.WaitOne(60000) Then Throw New TimeoutException("frmMain non si è aperto")
+    End Sub
+
+    Public Function UI(Of T)(f As Func(Of T)) As T
+        Parti()
+        Return DirectCast(Main.Invoke(f), T)
+    End Function
+
+    Public Sub UI(a As Action)
+        Parti()
+        Main.Invoke(a)
+    End Sub
+
+    ''' <summary>Starts an action that opens a modal dialog; Finito tells when it has returned.</summary>
+    Public Function Avvia(a As Action) As IAsyncResult
+        Parti()
+        Return Main.BeginInvoke(a)
+    End Function
+
+    Public Sub Finito(r As IAsyncResult)
+        If Not r.AsyncWaitHandle.WaitOne(30000) Then Throw New TimeoutException("l'azione non è terminata")
+        Main.EndInvoke(r)
+    End Sub
+
+    ''' <summary>Waits for an open, visible form that fits, and returns it.</summary>
+    Public Function Attendi(Of T As Form)(Optional cond As Func(Of T, Boolean) = Nothing) As T
+        For i = 1 To 300
+            Dim trovato = UI(Function() Application.OpenForms.OfType(Of T)().FirstOrDefault(
+                Function(x) x.Visible AndAlso (cond Is Nothing OrElse cond(x))))
+            If trovato IsNot Nothing Then Return trovato
+            Thread.Sleep(100)
+        Next
+        Throw New TimeoutException("form non aperto: " & GetType(T).Name)
+    End Function
+
+    ''' <summary>Waits for a message box, closes it and returns its text.</summary>
+    Public Function ChiudiMessaggio() As String
+        For i = 1 To 300
+            Dim testo = UI(Function()
+                               For Each f As Form In Application.OpenForms
+                                   If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible Then
+                                       Dim campo = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                                       Dim s = If(campo IsNot Nothing, CStr(campo.GetValue(f)), f.Text)
+                                       f.DialogResult = DialogResult.OK
+                                       f.Close()
+                                       Return s
+                                   End If
+                               Next
+                               Return Nothing
+                           End Function)
+            If testo IsNot Nothing Then Return testo
+            Thread.Sleep(100)
+        Next
+        Throw New TimeoutException("nessun messaggio")
+    End Function
+
+    ''' <summary>Runs a SQL text on the program's own connection and returns the first value.</summary>
+    Public Function Valore(sql As String, ParamArray parametri() As Object) As Object
+        Return UI(Function()
+                      Using cmd As New SqlClient.SqlCommand(sql, Main.MDBConnection)
+                          For i = 0 To parametri.Length - 1
+                              cmd.Parameters.AddWithValue("@p" & i, parametri(i))
+                          Next
+                          Dim aperta = Main.MDBConnection.State = ConnectionState.Open
+                          If Not aperta Then Main.MDBConnection.Open()
+                          Try
+                              Return cmd.ExecuteScalar()
+                          Finally
+                              If Not aperta Then Main.MDBConnection.Close()
+                          End Try
+                      End Using
+                  End Function)
+    End Function
+End Module
