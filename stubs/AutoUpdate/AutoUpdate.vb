@@ -3,6 +3,8 @@
 ' RemotePath/version.txt, whose first line is a version (e.g. 1.2.0.0), and answers True only when
 ' that version is newer than the program's, so the caller closes. Otherwise (no answer, no file,
 ' not newer) it answers False and the start goes on. It downloads and installs nothing.
+' The program's settings file points the update server at this machine: its appSettings key
+' AutoUpdate.Server (e.g. http://127.0.0.1:8766) takes the place of the host of both addresses.
 
 Namespace AutoUpdate
 
@@ -45,6 +47,8 @@ Namespace AutoUpdate
 
         Private Function Leggi(ByVal indirizzo As String, ByVal utente As String, ByVal password As String,
                                ByVal proxy As System.Net.IWebProxy) As String
+            Dim server As String = System.Configuration.ConfigurationManager.AppSettings("AutoUpdate.Server")
+            If Not String.IsNullOrEmpty(server) Then indirizzo = server.TrimEnd("/"c) & New Uri(indirizzo).PathAndQuery
             Dim richiesta = DirectCast(System.Net.WebRequest.Create(indirizzo), System.Net.HttpWebRequest)
             richiesta.Timeout = Timeout
             richiesta.ReadWriteTimeout = Timeout
