@@ -1,0 +1,177 @@
+-- Zalsarex database: stored procedures (after 02-viste.sql). Loaded with the mariadb client.
+-- Parameters carry the names the callers use. Inside a procedure a parameter hides a column of
+-- the same name, so every column below is written with its table alias.
+
+DELIMITER //
+
+-- elementi(IDUtente, Livello, Direzione)
+-- Caller: frmSituazioneLotto.CaricaDocumentiLotto, "EXECUTE [dbo].[elementi] @IDUtente, 0, @Direzione",
+-- once with Direzione 1 and once with -1, after seeding tmpAlbero with the chosen lot at Livello 0.
+-- Walks Lotto_Lotto from the rows of the user at level Livello, one level at a time, and adds to
+-- tmpAlbero each lot reached: Direzione 1 the lots made from it (Livello 1, 2, ...), -1 the lots it
+-- was made from (Livello -1, -2, ...). QtaUtil is the quantity on the link that reached the lot.
+-- A lot already in the tree on that side (or the seed) is not added again, so a loop ends.
+CREATE PROCEDURE elementi(IN IDUtente INT, IN Livello INT, IN Direzione INT)
+BEGIN
+    DECLARE lv INT DEFAULT Livello;
+    DECLARE dir INT DEFAULT CASE WHEN Direzione < 0 THEN -1 ELSE 1 END;
+    DECLARE aggiunti INT DEFAULT 1;
+
+    WHILE aggiunti > 0 DO
+        INSERT INTO tmpAlbero (IDUtente, IDLotto, Livello, QtaUtil)
+        SELECT IDUtente,
+               CASE WHEN dir = 1 THEN ll.IDLottoOut ELSE ll.IDLottoIN END,
+               lv + dir,
+               ll.Qta
+        FROM tmpAlbero t
+        INNER JOIN Lotto_Lotto ll
+                ON (dir = 1 AND ll.IDLottoIN = t.IDLotto)
+                OR (dir = -1 AND ll.IDLottoOut = t.IDLotto)
+        WHERE t.IDUtente = IDUtente
+          AND t.Livello = lv
+          AND NOT EXISTS (SELECT 1
+                          FROM tmpAlbero x
+                          WHERE x.IDUtente = IDUtente
+                            AND x.IDLotto = CASE WHEN dir = 1 THEN ll.IDLottoOut ELSE ll.IDLottoIN END
+                            AND (x.Livello = 0 OR SIGN(x.Livello) = dir));
+        SET aggiunti = ROW_COUNT();
+        SET lv = lv + dir;
+    END WHILE;
+END //
+
+-- ImpostaStatoLotto(IDLotto)
+-- Caller: frmMain.cmdImpostaStatoLotto, "EXECUTE ImpostaStatoLotto @IDLotto", after a lot is saved
+-- and after each link to an origin lot is added, changed or removed (frmAddLotto, frmModificaLotto).
+-- Sets Lotto.Stato: 1 (StatoLotto.COMPLETATO) when the lot has at least one origin lot and, for
+-- every ingredient of its recipe, the linked lots of that article give at least the quantity the
+-- recipe asks for; otherwise 0 (StatoLotto.INPREPARAZIONE). The recipe asks for the ingredient
+-- quantity of one run times the runs of the lot, i.e. lot ResaAttesa / recipe ResaAttesa
+-- (frmAddLotto: lot ResaAttesa = recipe ResaAttesa x runs), or GiriStandard without a yield.
+CREATE PROCEDURE ImpostaStatoLotto(IN IDLotto INT)
+BEGIN
+    DECLARE legami INT DEFAULT 0;
+    DECLARE mancanti INT DEFAULT 0;
+
+    SELECT COUNT(*) INTO legami
+    FROM Lotto_Lotto ll
+    WHERE ll.IDLottoOut = IDLotto;
+
+    SELECT COUNT(*) INTO mancanti
+    FROM Lotto l
+    INNER JOIN Ricetta r ON r.ID = l.IDRicetta
+    INNER JOIN (SELECT d.IDRicetta, d.IDArticolo, SUM(d.Quantita) AS Quantita
+                FROM RicettaDettaglio d
+                GROUP BY d.IDRicetta, d.IDArticolo) rd ON rd.IDRicetta = r.ID
+    WHERE l.ID = IDLotto
+      AND (SELECT COALESCE(SUM(ll.Qta), 0)
+           FROM Lotto_Lotto ll
+           INNER JOIN Lotto li ON li.ID = ll.IDLottoIN
+           WHERE ll.IDLottoOut = l.ID
+             AND li.CodArt = rd.IDArticolo)
+          < rd.Quantita * COALESCE(l.ResaAttesa / NULLIF(r.ResaAttesa, 0), r.GiriStandard, 1) - 0.001;
+
+    UPDATE Lotto l
+    SET l.Stato = CASE WHEN legami > 0 AND mancanti = 0 THEN 1 ELSE 0 END
+    WHERE l.ID = IDLotto;
+END //
+
+-- ImpostaNuoveQtaLottiCaricoProdottoFinito(IdLottoPadre, Quantita)
+-- Caller: frmMain.cmdAggiornaLottiSuccessivi,
+-- "EXEC [ImpostaNuoveQtaLottiCaricoProdottoFinito] @IdLottoPadre = @IdPadre, @Quantita = @Qta",
+-- after the quantity of lot @IdPadre was changed (frmAddLotto/frmModificaLotto ModificaLotto).
+-- A finished-product load lot (TipoLavorazione 5) made from a lot takes the whole quantity of it:
+-- frmAddLotto.InserisciLottoDiPF -> frmAddLottoPF.CreaTrasformazioneEMovimento create it with
+-- Qta = ResaAttesa = parent quantity, a Lotto_Lotto link from the parent with that quantity and a
+-- load movement (Stato C, NoteLotto CPF, IDLotto = IDTrasformazione = the new lot). This carries
+-- the parent's new quantity to each such lot, its link and its load movement.
+CREATE PROCEDURE ImpostaNuoveQtaLottiCaricoProdottoFinito(IN IdLottoPadre INT, IN Quantita DECIMAL(18,4))
+BEGIN
+    UPDATE Movimenti m
+    INNER JOIN Lotto_Lotto ll ON ll.IDLottoOut = m.IDTrasformazione
+    INNER JOIN Lotto f ON f.ID = ll.IDLottoOut
+    SET m.Quantita = Quantita
+    WHERE ll.IDLottoIN = IdLottoPadre
+      AND f.TipoLavorazione = '5'
+      AND m.IDLotto = f.ID;
+
+    UPDATE Lotto f
+    INNER JOIN Lotto_Lotto ll ON ll.IDLottoOut = f.ID
+    SET f.Qta = Quantita,
+        f.ResaAttesa = Quantita
+    WHERE ll.IDLottoIN = IdLottoPadre
+      AND f.TipoLavorazione = '5';
+
+    UPDATE Lotto_Lotto ll
+    INNER JOIN Lotto f ON f.ID = ll.IDLottoOut
+    SET ll.Qta = Quantita
+    WHERE ll.IDLottoIN = IdLottoPadre
+      AND f.TipoLavorazione = '5';
+END //
+
+-- GetTotaliLottiConRicetta(IDLotto)
+-- Behind GetTotaliLottiConRicettaTableAdapter.GetData(IDLotto) (frmAddLotto/frmModificaLotto
+-- CaricaGriglia): the ingredients of the lot's recipe against the origin lots linked to the lot.
+-- One row per ingredient and linked lot of that article; an ingredient with no linked lot has one
+-- row with idLottoIn 0 and Qta 0; a linked lot whose article is not in the recipe (or a lot
+-- without recipe) has QtaRichiesta 0. QtaRichiesta is the whole need of the ingredient (as in
+-- ImpostaStatoLotto), repeated on each of its rows; Qta the quantity on that link; Fornitore the
+-- supplier (Cliente.Codice) of the linked lot.
+CREATE PROCEDURE GetTotaliLottiConRicetta(IN IDLotto INT)
+BEGIN
+    SELECT rd.IDArticolo,
+           a.CodiceGestionale,
+           a.Descrizione,
+           CAST(rd.Quantita * COALESCE(l.ResaAttesa / NULLIF(r.ResaAttesa, 0), r.GiriStandard, 1)
+                AS DECIMAL(18,4)) AS QtaRichiesta,
+           COALESCE(li.ID, 0) AS idLottoIn,
+           li.Lotto,
+           li.DataScad,
+           li.IDFornitore AS Fornitore,
+           COALESCE(ll.Qta, 0) AS Qta
+    FROM Lotto l
+    INNER JOIN Ricetta r ON r.ID = l.IDRicetta
+    INNER JOIN (SELECT d.IDRicetta, d.IDArticolo, SUM(d.Quantita) AS Quantita
+                FROM RicettaDettaglio d
+                GROUP BY d.IDRicetta, d.IDArticolo) rd ON rd.IDRicetta = r.ID
+    LEFT JOIN Articolo a ON a.Codice = rd.IDArticolo
+    LEFT JOIN (Lotto_Lotto ll INNER JOIN Lotto li ON li.ID = ll.IDLottoIN)
+           ON ll.IDLottoOut = l.ID AND li.CodArt = rd.IDArticolo
+    WHERE l.ID = IDLotto
+    UNION ALL
+    SELECT li.CodArt,
+           a.CodiceGestionale,
+           a.Descrizione,
+           0,
+           li.ID,
+           li.Lotto,
+           li.DataScad,
+           li.IDFornitore,
+           ll.Qta
+    FROM Lotto_Lotto ll
+    INNER JOIN Lotto l ON l.ID = ll.IDLottoOut
+    INNER JOIN Lotto li ON li.ID = ll.IDLottoIN
+    LEFT JOIN Articolo a ON a.Codice = li.CodArt
+    WHERE ll.IDLottoOut = IDLotto
+      AND NOT EXISTS (SELECT 1
+                      FROM RicettaDettaglio d
+                      WHERE d.IDRicetta = l.IDRicetta
+                        AND d.IDArticolo = li.CodArt);
+END //
+
+-- RicalcolaVolumeOrdine(CodiceOrdine)
+-- Behind RicalcolaVolumeOrdineTableAdapter.GetData(CodiceOrdine) (frmOrdine.aggiornaDataGrid):
+-- one row with the volume of the order's lines, quantity x Articolo.Volume, split into articles
+-- not frozen (VolumeNonS, Surgelato 0 or NULL) and frozen (VolumeSurg, Surgelato 1). NULL when
+-- the order has no such line.
+CREATE PROCEDURE RicalcolaVolumeOrdine(IN CodiceOrdine INT)
+BEGIN
+    SELECT CAST(SUM(CASE WHEN COALESCE(a.Surgelato, 0) = 0
+                         THEN mo.Quantita * COALESCE(a.Volume, 0) END) AS DECIMAL(18,4)) AS VolumeNonS,
+           CAST(SUM(CASE WHEN a.Surgelato = 1
+                         THEN mo.Quantita * COALESCE(a.Volume, 0) END) AS DECIMAL(18,4)) AS VolumeSurg
+    FROM MovimentoOrdine mo
+    INNER JOIN Articolo a ON a.Codice = mo.CodiceArticolo
+    WHERE mo.CodiceHeaderOrdine = CodiceOrdine;
+END //
+
+DELIMITER ;
