@@ -282,7 +282,7 @@ Partial Public Class frmAddLotto
             Dim ricetta As New dbZalsarexTableAdapters.RicettaTableAdapter
             Dim rw As dbZalsarex.RicettaRow
             rw = (From rigaRicetta In ricetta.GetData()
-                    Where CInt(rigaRicetta.IDRicetta) = CInt(Me.txtIDRicetta.Text) Select rigaRicetta).FirstOrDefault
+                    Where CInt(rigaRicetta.ID) = CInt(Me.txtIDRicetta.Text) Select rigaRicetta).FirstOrDefault
 
             If rw Is Nothing = False Then
                 Me.txtRicetta.Text = rw.Descrizione
