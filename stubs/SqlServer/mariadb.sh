@@ -1,8 +1,9 @@
 #!/bin/bash
 # Stands in for the program's SQL Server instance: (re)starts a local MariaDB on 127.0.0.1 with
 # sql_mode=MSSQL and lower_case_table_names=1 (installing Debian's mariadb-server when mariadbd is
-# missing), then drops and recreates the program's database and user, and loads
-# stubs/SqlServer/*.sql (helpers of the SqlClient stand-in) and db/*.sql, in name order.
+# missing), then, when the program's database is missing or MARIADB_NUOVO=1, drops and recreates it
+# and its user, and loads stubs/SqlServer/*.sql (helpers of the SqlClient stand-in) and db/*.sql,
+# in name order; otherwise the database and its data are kept.
 # Env: MARIADB_PORT (3307), MARIADB_DIR (<repo>/run/mariadb: data, socket, log), MARIADB_DB (Zalsarex),
 # MARIADB_SOCKET (<MARIADB_DIR>/mariadb.sock).
 set -euo pipefail
@@ -44,6 +45,11 @@ if ! alive; then
     --pid-file="$DIR/mariadb.pid" --log-error="$DIR/mariadb.log" </dev/null >/dev/null 2>&1 &
   for _ in $(seq 1 60); do alive && break; sleep 0.5; done
   alive || { echo "mariadb.sh: MariaDB did not start, see $DIR/mariadb.log" >&2; tail -20 "$DIR/mariadb.log" >&2; exit 1; }
+fi
+
+if [ "${MARIADB_NUOVO:-0}" != 1 ] && [ -n "$(client -N -e "SHOW DATABASES LIKE '$DB'")" ]; then
+  echo "MariaDB ready on 127.0.0.1:$PORT (socket $SOCK), database $DB kept"
+  exit 0
 fi
 
 client <<SQL
