@@ -55,10 +55,10 @@ Public Class frmOrdini
             grdListaOrdini.RootTable.Columns("Codice").Caption = "Numero Ordine"
             grdListaOrdini.FilterMode = FilterMode.Automatic
             grdListaOrdini.RootTable.SortKeys.Clear()
-            grdListaOrdini.RootTable.SortKeys.Add(grdListaOrdini.RootTable.Columns("Data"), SortOrder.Descending)
+            grdListaOrdini.RootTable.SortKeys.Add(grdListaOrdini.RootTable.Columns("Data"), Janus.Windows.GridEX.SortOrder.Descending)
             ' CodiceGestionale is hidden but is still the secondary sort key, so orders with the
             ' same Data keep a stable order.
-            grdListaOrdini.RootTable.SortKeys.Add(grdListaOrdini.RootTable.Columns("CodiceGestionale"), SortOrder.Ascending)
+            grdListaOrdini.RootTable.SortKeys.Add(grdListaOrdini.RootTable.Columns("CodiceGestionale"), Janus.Windows.GridEX.SortOrder.Ascending)
             grdListaOrdini.AutoSizeColumns()
             ' The connection must be closed before caricaMovimentiOrdine opens it again.
             frmMain.MDBConnection.Close()
