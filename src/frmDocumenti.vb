@@ -413,7 +413,8 @@ Public Class frmDocumenti
     Private Function caricaPrezzo(ByVal CodiceArticolo As Long,
                                   ByVal CodiceCliente As Long,
                                   ByVal decQuantita As Decimal) As Decimal
-        Return frmListino.caricaPrezzo(CodiceArticolo, CodiceCliente, True, decQuantita)
+        Dim decPrezzoUnivoco As Decimal = Nothing
+        Return frmListino.caricaPrezzo(CodiceArticolo, CodiceCliente, True, decQuantita, decPrezzoUnivoco)
     End Function
 
     ''' <summary>
