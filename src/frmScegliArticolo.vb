@@ -12,6 +12,11 @@ Public Class frmScegliArticolo
         Altro
         MateriePrime
         Essenziali
+        ''' <summary>
+        ''' Passed by frmDocumento as the first argument of avvia(Integer, ...), so its value is
+        ''' the article category: 3, the finished products a document sells.
+        ''' </summary>
+        ListinoCliente = 3
     End Enum
     ''' <summary>
     ''' Chooses which frmMain command CaricaGriglia runs. Altri passes all three checkbox states to

@@ -7,6 +7,16 @@ Public Class frmScegliRicetta
     Private mTipologia As String
     Private mPrefissoPerLotto As String
 
+    ''' <summary>
+    ''' The recipe types that have a lot prefix, with the codes GetPrefissoRicetta maps: 2 "CO.",
+    ''' 3 "SU.", 4 "CF.".
+    ''' </summary>
+    Public Enum TipologiaRicetta
+        Cosmesi = 2
+        Surgelati = 3
+        ConsegnatoFinito = 4
+    End Enum
+
     Public ReadOnly Property CodiceRicetta() As String
         Get
             Return mCodice
