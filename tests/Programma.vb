@@ -11,25 +11,16 @@ Public Module Programma
     Private uiThread As Thread
     Private pronto As New ManualResetEvent(False)
 
-    Public ReadOnly Property Main As frmMain
-        Get
-            Return Global.Zalsarex.My.MyProject.Forms.frmMain
-        End Get
-    End Property
-
-    Public ReadOnly Property Forms As Global.Zalsarex.My.MyProject.MyForms
-        Get
-            Return Global.Zalsarex.My.MyProject.Forms
-        End Get
-    End Property
+    ''' <summary>frmMain's default instance of the UI thread (My.Forms keeps one per thread).</summary>
+    Public Main As frmMain
 
     ''' <summary>Starts the program once, with frmMain shown and loaded.</summary>
     Public Sub Parti()
         If uiThread IsNot Nothing Then Return
         uiThread = New Thread(Sub()
-                                  Dim f As frmMain = Main
-                                  AddHandler f.Shown, Sub() pronto.Set()
-                                  Application.Run(f)
+                                  Main = Global.Zalsarex.My.MyProject.Forms.frmMain
+                                  AddHandler Main.Shown, Sub() pronto.Set()
+                                  Application.Run(Main)
                               End Sub)
         uiThread.SetApartmentState(ApartmentState.STA)
         uiThread.IsBackground = True
@@ -93,9 +84,13 @@ Public Module Programma
     ''' <summary>Runs a SQL text on the program's own connection and returns the first value.</summary>
     Public Function Valore(sql As String, ParamArray parametri() As Object) As Object
         Return UI(Function()
-                      Using cmd As New SqlClient.SqlCommand(sql, Main.MDBConnection)
+                      Using cmd = Main.MDBConnection.CreateCommand()
+                          cmd.CommandText = sql
                           For i = 0 To parametri.Length - 1
-                              cmd.Parameters.AddWithValue("@p" & i, parametri(i))
+                              Dim par = cmd.CreateParameter()
+                              par.ParameterName = "@p" & i
+                              par.Value = parametri(i)
+                              cmd.Parameters.Add(par)
                           Next
                           Dim aperta = Main.MDBConnection.State = ConnectionState.Open
                           If Not aperta Then Main.MDBConnection.Open()
