@@ -17,6 +17,7 @@ Public Module Programma
     ''' <summary>Starts the program once, with frmMain shown and loaded.</summary>
     Public Sub Parti()
         If uiThread IsNot Nothing Then Return
+        LeggiImpostazioni()
         uiThread = New Thread(Sub()
                                   Main = Global.Zalsarex.My.MyProject.Forms.frmMain
                                   AddHandler Main.Shown, Sub() pronto.Set()
@@ -26,6 +27,19 @@ Public Module Programma
         uiThread.IsBackground = True
         uiThread.Start()
         If Not pronto.WaitOne(60000) Then Throw New TimeoutException("frmMain non si è aperto")
+    End Sub
+
+    ''' <summary>
+    ''' Under xunit on Mono the settings provider finds no entry assembly and gives My.Settings its
+    ''' defaults: hand it the program's settings file (src/app.config, this test's config) instead.
+    ''' </summary>
+    Private Sub LeggiImpostazioni()
+        Dim impostazioni = Global.Zalsarex.My.MySettings.Default
+        impostazioni("DBSTRConnection") = Configuration.ConfigurationManager.ConnectionStrings("Zalsarex.My.MySettings.DBSTRConnection").ConnectionString
+        Dim sezione = CType(Configuration.ConfigurationManager.GetSection("applicationSettings/Zalsarex.My.MySettings"), Configuration.ClientSettingsSection)
+        For Each s As Configuration.SettingElement In sezione.Settings
+            impostazioni(s.Name) = s.Value.ValueXml.InnerText
+        Next
     End Sub
 
     Public Function UI(Of T)(f As Func(Of T)) As T
