@@ -35,7 +35,11 @@ Public Module Programma
     ''' </summary>
     Private Sub LeggiImpostazioni()
         Dim impostazioni = Global.Zalsarex.My.MySettings.Default
-        impostazioni("DBSTRConnection") = Configuration.ConfigurationManager.ConnectionStrings("Zalsarex.My.MySettings.DBSTRConnection").ConnectionString
+        Dim connessione = Configuration.ConfigurationManager.ConnectionStrings("Zalsarex.My.MySettings.DBSTRConnection").ConnectionString
+        ' MARIADB_PORT, when set, is the port tests/run.sh started MariaDB on.
+        Dim porta = Environment.GetEnvironmentVariable("MARIADB_PORT")
+        If Not String.IsNullOrEmpty(porta) Then connessione = connessione.Replace("127.0.0.1,3307", "127.0.0.1," & porta)
+        impostazioni("DBSTRConnection") = connessione
         Dim sezione = CType(Configuration.ConfigurationManager.GetSection("applicationSettings/Zalsarex.My.MySettings"), Configuration.ClientSettingsSection)
         For Each s As Configuration.SettingElement In sezione.Settings
             impostazioni(s.Name) = s.Value.ValueXml.InnerText
@@ -74,7 +78,7 @@ Public Module Programma
         Throw New TimeoutException("form non aperto: " & GetType(T).Name)
     End Function
 
-    ''' <summary>Waits for a message box, closes it and returns its text.</summary>
+    ''' <summary>Waits for a message box (Mono's MessageBoxForm), closes it and returns its text.</summary>
     Public Function ChiudiMessaggio() As String
         For i = 1 To 300
             Dim testo = UI(Function()
