@@ -6,6 +6,8 @@ cd "$(dirname "$0")"
 bash scripts/installa.sh
 dotnet build src/Zalsarex.vbproj -v q -nologo
 bash stubs/SqlServer/mariadb.sh
+# MARIADB_PORT, when set, is the port MariaDB was started on.
+[ -n "${MARIADB_PORT:-}" ] && sed -i "s/127.0.0.1,3307/127.0.0.1,$MARIADB_PORT/" src/bin/Zalsarex.exe.config
 . scripts/display.sh
 export LANG=it_IT.UTF-8 LC_ALL=it_IT.UTF-8 MONO_IOMAP=all
 cd src/bin

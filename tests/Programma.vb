@@ -56,6 +56,16 @@ Public Module Programma
         Main.Invoke(a)
     End Sub
 
+    ''' <summary>Presses a button of frmMain's button bar as a user does: its group, then the item.</summary>
+    Public Sub Premi(chiave As String)
+        UI(Sub()
+               Dim barra = Main.ButtonBar1
+               barra.SelectedGroup = barra.Groups.Cast(Of Janus.Windows.ButtonBar.ButtonBarGroup)().First(
+                   Function(g) g.Items.Cast(Of Janus.Windows.ButtonBar.ButtonBarItem)().Any(Function(i) i.Key = chiave))
+               DirectCast(barra.Controls.Find(chiave, True).Single(), Button).PerformClick()
+           End Sub)
+    End Sub
+
     ''' <summary>Starts an action that opens a modal dialog; Finito tells when it has returned.</summary>
     Public Function Avvia(a As Action) As IAsyncResult
         Parti()
@@ -76,6 +86,14 @@ Public Module Programma
             Thread.Sleep(100)
         Next
         Throw New TimeoutException("form non aperto: " & GetType(T).Name)
+    End Function
+
+    ''' <summary>The text of the open message box, if one is open.</summary>
+    Public Function MessaggioAperto() As String
+        Return UI(Function()
+                      Dim f = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.GetType().Name = "MessageBoxForm" AndAlso x.Visible)
+                      Return If(f Is Nothing, Nothing, CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)))
+                  End Function)
     End Function
 
     ''' <summary>Waits for a message box (Mono's MessageBoxForm), closes it and returns its text.</summary>
