@@ -35,15 +35,15 @@ Public Module Programma
     ''' </summary>
     Private Sub LeggiImpostazioni()
         Dim impostazioni = Global.Zalsarex.My.MySettings.Default
-        Dim connessione = Configuration.ConfigurationManager.ConnectionStrings("Zalsarex.My.MySettings.DBSTRConnection").ConnectionString
-        ' MARIADB_PORT, when set, is the port tests/run.sh started MariaDB on.
-        Dim porta = Environment.GetEnvironmentVariable("MARIADB_PORT")
-        If Not String.IsNullOrEmpty(porta) Then connessione = connessione.Replace("127.0.0.1,3307", "127.0.0.1," & porta)
-        impostazioni("DBSTRConnection") = connessione
         Dim sezione = CType(Configuration.ConfigurationManager.GetSection("applicationSettings/Zalsarex.My.MySettings"), Configuration.ClientSettingsSection)
         For Each s As Configuration.SettingElement In sezione.Settings
             impostazioni(s.Name) = s.Value.ValueXml.InnerText
         Next
+        ' MARIADB_PORT, when set, is the port tests/run.sh started MariaDB on.
+        Dim porta = Environment.GetEnvironmentVariable("MARIADB_PORT")
+        If Not String.IsNullOrEmpty(porta) Then
+            impostazioni("DBSTRConnection") = CStr(impostazioni("DBSTRConnection")).Replace("127.0.0.1,3307", "127.0.0.1," & porta)
+        End If
     End Sub
 
     Public Function UI(Of T)(f As Func(Of T)) As T
