@@ -22,4 +22,12 @@ Public Class AvvioTest
         ' On a PC started without Ctrl+Shift the stock ledger stays hidden.
         Assert.False(UI(Function() Main.ButtonBar1.Groups(1).Items(3).Visible))
     End Sub
+
+    <Fact>
+    Public Sub InfoAboutApreLaFinestraDelProgramma()
+        Dim r = Avvia(Sub() Main.AboutToolStripMenuItem.PerformClick())
+        Dim about = Attendi(Of AboutBox)()
+        UI(Sub() about.Close())
+        Finito(r)
+    End Sub
 End Class
