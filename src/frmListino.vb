@@ -121,7 +121,6 @@ Public Class frmListino
     End Sub
 
     Private Sub aggiungiNomeListino()
-        codiceNomeListino = frmMain.assegnaProgressivo("CodiceCliente")
         frmMain.MDBConnection.Open()
         frmMain.cmdAggiungiNomeListino.Parameters("@Codice").Value = codiceNomeListino
         frmMain.cmdAggiungiNomeListino.Parameters("@NomeListino").Value = txtNomeListino.Text
@@ -143,7 +142,7 @@ Public Class frmListino
             aggiungiNomeListino()
         End If
 
-        If txtPrezzo1.Text = "" Then
+        If txtPrezzo1.Text = "" And txtIDListinoRif.Text = "" Then
             MsgBox("Devi prima inserire un prezzo!", MsgBoxStyle.Exclamation)
             Exit Sub
         End If
@@ -770,9 +769,9 @@ Public Class frmListino
 
         ' An empty CodiceListino means the picker was closed without a choice.
         If frm.CodiceListino <> "" Then
+            chkListinoRif.Checked = True
             txtIDListinoRif.Text = frm.CodiceListino
             txtListinoRif.Text = frm.NomeListino
-            chkListinoRif.Checked = True
         Else
             txtIDListinoRif.Text = ""
             txtListinoRif.Text = ""
