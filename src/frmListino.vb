@@ -506,6 +506,7 @@ Public Class frmListino
         Dim tmpRow As Janus.Windows.GridEX.GridEXRow
         ' Only rows ticked in the selector column added by aggiornaDataGrid are processed.
         Dim righe() As Janus.Windows.GridEX.GridEXRow = grdListino.GetCheckedRows()
+        frmMain.MDBConnection.Open()
         For Each tmpRow In righe
             If optPrezzo.Checked Then
                 If chkImpostaPrezzo1.Checked Then
@@ -513,12 +514,15 @@ Public Class frmListino
                     listinoPrezzo1.Parameters("@DataMod").Value = adesso
                     listinoPrezzo1.Parameters("@Codice").Value = txtCodiceNomeListino.Text
                     listinoPrezzo1.Parameters("@CodiceArticolo").Value = tmpRow.Cells("CodiceArticolo").Value
+                    listinoPrezzo1.ExecuteNonQuery()
                 End If
                 If chkImpostaPrezzo2.Checked Then
                     listinoPrezzo2.Parameters("@Prezzo2").Value = Me.txtValorePrezzo.Value
                     listinoPrezzo2.Parameters("@DataMod").Value = adesso
                     listinoPrezzo2.Parameters("@Codice").Value = txtCodiceNomeListino.Text
                     listinoPrezzo2.Parameters("@CodiceArticolo").Value = tmpRow.Cells("CodiceArticolo").Value
+                    listinoPrezzo2.Parameters("@AttivaFascia2").Value = CInt(chkAttivaLaSecondaFascia.Checked)
+                    listinoPrezzo2.ExecuteNonQuery()
                 End If
             End If
 
@@ -528,12 +532,15 @@ Public Class frmListino
                     listinoPerc1.Parameters("@DataMod").Value = adesso
                     listinoPerc1.Parameters("@Codice").Value = txtCodiceNomeListino.Text
                     listinoPerc1.Parameters("@CodiceArticolo").Value = tmpRow.Cells("CodiceArticolo").Value
+                    listinoPerc1.ExecuteNonQuery()
                 End If
                 If chkImpostaPrezzo2.Checked Then
                     listinoPerc2.Parameters("@Perc2").Value = Me.txtValorePercentuale.Value
                     listinoPerc2.Parameters("@DataMod").Value = adesso
                     listinoPerc2.Parameters("@Codice").Value = txtCodiceNomeListino.Text
                     listinoPerc2.Parameters("@CodiceArticolo").Value = tmpRow.Cells("CodiceArticolo").Value
+                    listinoPerc2.Parameters("@AttivaFascia2").Value = CInt(chkAttivaLaSecondaFascia.Checked)
+                    listinoPerc2.ExecuteNonQuery()
                 End If
             End If
 
@@ -543,26 +550,31 @@ Public Class frmListino
                     listinoMagg1.Parameters("@DataMod").Value = adesso
                     listinoMagg1.Parameters("@Codice").Value = txtCodiceNomeListino.Text
                     listinoMagg1.Parameters("@CodiceArticolo").Value = tmpRow.Cells("CodiceArticolo").Value
+                    listinoMagg1.ExecuteNonQuery()
                 End If
                 If chkImpostaPrezzo2.Checked Then
                     listinoMagg2.Parameters("@Magg2").Value = Me.txtValoreDeduzione.Value
                     listinoMagg2.Parameters("@DataMod").Value = adesso
                     listinoMagg2.Parameters("@Codice").Value = txtCodiceNomeListino.Text
                     listinoMagg2.Parameters("@CodiceArticolo").Value = tmpRow.Cells("CodiceArticolo").Value
+                    listinoMagg2.Parameters("@AttivaFascia2").Value = CInt(chkAttivaLaSecondaFascia.Checked)
+                    listinoMagg2.ExecuteNonQuery()
                 End If
             End If
 
             If optListino.Checked Then
                 If txtValoreIDListinoScelto.Text = "" Then
-                    listinoPerc2.Parameters("@ListinoRif").Value = System.DBNull.Value
+                    listinoRif.Parameters("@ListinoRif").Value = System.DBNull.Value
                 Else
-                    listinoPerc2.Parameters("@ListinoRif").Value = txtValoreIDListinoScelto.Text
+                    listinoRif.Parameters("@ListinoRif").Value = txtValoreIDListinoScelto.Text
                 End If
-                listinoPerc2.Parameters("@DataMod").Value = adesso
-                listinoPerc2.Parameters("@Codice").Value = txtCodiceNomeListino.Text
-                listinoPerc2.Parameters("@CodiceArticolo").Value = tmpRow.Cells("CodiceArticolo").Value
+                listinoRif.Parameters("@Codice").Value = txtCodiceNomeListino.Text
+                listinoRif.Parameters("@CodiceArticolo").Value = tmpRow.Cells("CodiceArticolo").Value
+                listinoRif.ExecuteNonQuery()
             End If
         Next
+        frmMain.MDBConnection.Close()
+        aggiornaDataGrid()
     End Sub
 
     Public Function caricaPrezzoNoCliente(ByVal CodiceArticolo As Long, ByVal blnForzaLetturaPrezzo As Boolean, ByVal decQuantita As Decimal, ByRef decPrezzoAnagraficaOriginale As Decimal) As Decimal
