@@ -49,7 +49,9 @@ CREATE TABLE Cliente (
     Tipo             INT NOT NULL DEFAULT 0,
     SyncErwin        INT NOT NULL DEFAULT 0,
     FilialeDefault   VARCHAR(10) NULL,
-    KEY IX_Cliente_CodiceGestionale (CodiceGestionale)
+    KEY IX_Cliente_CodiceGestionale (CodiceGestionale),
+    -- a list its customers use cannot be deleted (frmNomeListini.btnCancella)
+    CONSTRAINT FK_Cliente_NomeListino FOREIGN KEY (Listino) REFERENCES NomeListino (Codice)
 );
 
 -- Branches of a customer (FilialeTableAdapter.GetFilialiDaCliente).

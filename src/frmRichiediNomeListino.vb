@@ -24,6 +24,8 @@ Public Class frmRichiediNomeListino
         txtNomeListino.Text = ""
         mNomeListino = ""
         Me.ShowDialog()
+        ' Closed without a name (Annulla or the window's X): no new list.
+        If mNomeListino = "" Then mcodiceNomeListino = -1
     End Sub
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
         ' An empty name keeps the dialog open.
