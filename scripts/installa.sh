@@ -1,11 +1,12 @@
 #!/usr/bin/env bash
 # Installs what the build, the program and the tests need on this machine, where it is missing:
-# Mono (runs the net48 program), Xvfb and imagemagick (a display and screenshots without a
-# screen), MariaDB (the database behind stubs/SqlServer) and the Italian locale.
+# Mono (runs the net48 program), Xvfb, openbox and imagemagick (a display with a window manager
+# and screenshots without a screen), MariaDB (the database behind stubs/SqlServer) and the Italian locale.
 set -e
 mancanti=""
 command -v mono >/dev/null || mancanti="$mancanti mono-complete"
 command -v Xvfb >/dev/null || mancanti="$mancanti xvfb xauth"
+command -v openbox >/dev/null || mancanti="$mancanti openbox"
 command -v mariadbd >/dev/null || mancanti="$mancanti mariadb-server mariadb-client"
 command -v import >/dev/null || mancanti="$mancanti imagemagick"
 command -v locale-gen >/dev/null || mancanti="$mancanti locales"
