@@ -285,7 +285,7 @@ Partial Public Class frmDocumento
         strRitorno = frmClienti.avvia(True, True)
         ' An empty return means no customer was chosen, so the selection is cleared.
         If strRitorno <> "" Then
-            cmbCodiceCliente.SelectedValue = strRitorno
+            cmbCodiceCliente.SelectedValue = CInt(strRitorno)
         Else
             cmbCodiceCliente.SelectedIndex = -1
         End If
@@ -411,9 +411,9 @@ Partial Public Class frmDocumento
 
     Private Sub StampaScontrino(strScontrino As String, idUnivoco As Integer)
         ' The document id goes before the extension. For example, setting "c:\cassa\scontrino.txt"
-        ' with id 42 gives "C:\CASSA\SCONTRINO42.TXT". Without ".TXT" in the setting, every
+        ' with id 42 gives "c:\cassa\SCONTRINO42.TXT". Without ".TXT" in the setting, every
         ' receipt goes to the same file. CreateText overwrites an existing file.
-        Dim FileOutput As String = My.Settings.FileScontrino.ToUpper
+        Dim FileOutput As String = IO.Path.Combine(IO.Path.GetDirectoryName(My.Settings.FileScontrino), IO.Path.GetFileName(My.Settings.FileScontrino).ToUpper)
         FileOutput = FileOutput.Replace(".TXT", idUnivoco & ".TXT")
         ' A failure creating the file happens outside the Try, so it reaches the caller.
         Dim mySw As System.IO.StreamWriter = System.IO.File.CreateText(FileOutput)
