@@ -59,6 +59,8 @@ Public Class frmClienti
             btnNuovo.Visible = True
             btnAnnulla.Visible = True
             btnConferma.Visible = False
+            ' A pick (above) hides Importa on this same instance.
+            btnSyncErwin.Visible = True
             Me.Show()
             Return ""
         End If
@@ -305,6 +307,8 @@ Public Class frmClienti
 
                     If values.Count <> 25 Then
                         Console.WriteLine(String.Format("Numero campi CSV errato.", Inseriti))
+                        ' Counted, so that the closing message reports the skipped line.
+                        Errori += 1
                         Continue While
                     End If
 

@@ -61,10 +61,11 @@ Public Class frmModificaCliente
                     cmbListino.SelectedValue = rs("CodiceListino")
                 End If
 
-                ' Checking the box enables the combo through CheckStateChanged; the parent is
+                ' Checking the box enables the combo through CheckStateChanged (set through
+                ' CheckState: under Mono, setting Checked raises only CheckedChanged); the parent is
                 ' selected afterwards, because unchecking clears the combo.
                 If rs("CodiceClienteDi") IsNot DBNull.Value Then
-                    chkClienteDi.Checked = True
+                    chkClienteDi.CheckState = CheckState.Checked
                     cmbClienteDi.SelectedValue = rs("CodiceClienteDi")
                 End If
 

@@ -41,7 +41,7 @@ Public Class frmPrezzoPersonalizzato
         Dim reader As SqlDataReader = frmMain.cmdTrovaPrezzoPersonalizzato.ExecuteReader
         If (reader.Read()) Then
 
-            txtPrezzo.Text = reader.Item("Prezzo")
+            txtPrezzo.Text = reader.Item("Prezzo1")
 
             btnAggiungi.Visible = False
             ' Conferma takes Aggiungi's place so the action button stays in the same spot.
@@ -143,9 +143,14 @@ Public Class frmPrezzoPersonalizzato
         If CodiceCliente > -1 And CodiceArticolo > -1 And IsNumeric(txtPrezzo.Text) Then
             Try
                 frmMain.MDBConnection.Open()
+                ' A custom price is a plain Prezzo1: the row's other rules (reference list, bands) stay empty.
+                For Each p As SqlParameter In frmMain.cmdAggiungiListino.Parameters
+                    p.Value = DBNull.Value
+                Next
+                frmMain.cmdAggiungiListino.Parameters.Item("@DataMod").Value = Now
                 frmMain.cmdAggiungiListino.Parameters.Item("@Codice").Value = CodiceCliente
                 frmMain.cmdAggiungiListino.Parameters.Item("@CodiceArticolo").Value = CodiceArticolo
-                frmMain.cmdAggiungiListino.Parameters.Item("@Prezzo").Value = CType(txtPrezzo.Text, Decimal)
+                frmMain.cmdAggiungiListino.Parameters.Item("@Prezzo1").Value = CType(txtPrezzo.Text, Decimal)
                 frmMain.cmdAggiungiListino.ExecuteNonQuery()
                 pulisciCampi()
             Catch ex As Exception
@@ -164,8 +169,9 @@ Public Class frmPrezzoPersonalizzato
         Try
             If MsgBox("Vuoi davvero eliminare prezzo personalizzato?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                 frmMain.MDBConnection.Open()
-                frmMain.cmdCancellaListino.Parameters.Item("@Codice").Value = CodiceCliente
-                frmMain.cmdCancellaListino.ExecuteNonQuery()
+                frmMain.cmdCancellaArticoloListino.Parameters.Item("@Codice").Value = CodiceCliente
+                frmMain.cmdCancellaArticoloListino.Parameters.Item("@CodiceArticolo").Value = CodiceArticolo
+                frmMain.cmdCancellaArticoloListino.ExecuteNonQuery()
             End If
             ' Runs on both Yes and No, so the fields are cleared either way.
             pulisciCampi()
@@ -183,9 +189,14 @@ Public Class frmPrezzoPersonalizzato
         If CodiceCliente > -1 And CodiceArticolo > -1 And IsNumeric(txtPrezzo.Text) Then
             Try
                 frmMain.MDBConnection.Open()
+                ' A custom price is a plain Prezzo1: the row's other rules (reference list, bands) stay empty.
+                For Each p As SqlParameter In frmMain.cmdModificaListino.Parameters
+                    p.Value = DBNull.Value
+                Next
+                frmMain.cmdModificaListino.Parameters.Item("@DataMod").Value = Now
                 frmMain.cmdModificaListino.Parameters.Item("@Codice").Value = CodiceCliente
                 frmMain.cmdModificaListino.Parameters.Item("@CodiceArticolo").Value = CodiceArticolo
-                frmMain.cmdModificaListino.Parameters.Item("@Prezzo").Value = CType(txtPrezzo.Text, Decimal)
+                frmMain.cmdModificaListino.Parameters.Item("@Prezzo1").Value = CType(txtPrezzo.Text, Decimal)
                 frmMain.cmdModificaListino.ExecuteNonQuery()
                 pulisciCampi()
             Catch ex As Exception
