@@ -6,7 +6,8 @@ if [ -z "$DISPLAY" ]; then
   if ! [ -e /tmp/.X11-unix/X$n ]; then
     Xvfb :$n -screen 0 1280x1024x24 -nolisten tcp >/dev/null 2>&1 &
     for i in $(seq 50); do [ -e /tmp/.X11-unix/X$n ] && break; sleep 0.1; done
-    DISPLAY=:$n openbox >/dev/null 2>&1 &
   fi
+  DISPLAY=:$n openbox --replace >/dev/null 2>&1 &
+  sleep 1
   export DISPLAY=:$n
 fi
