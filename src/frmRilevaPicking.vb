@@ -326,7 +326,8 @@ Public Class frmRilevaPicking
 		Dim rdr As SqlDataReader = frmMain.cmdLeggiPickingCliente.ExecuteReader
 		Do While rdr.Read
 			IDArticolo = rdr("IDArticolo")
-			righePicking.Add(New picking(rdr("Codice"), rdr("IDTerminale"), rdr("IDCliente"), rdr("DataOra"), rdr("BarCode"), rdr("Quantita"), rdr("Lotto")))
+			' A lot the terminal left NULL is kept as "", since the snapshot holds the lot as text.
+			righePicking.Add(New picking(rdr("Codice"), rdr("IDTerminale"), rdr("IDCliente"), rdr("DataOra"), rdr("BarCode"), rdr("Quantita"), rdr("Lotto").ToString))
 			newCodMov = frmMain.assegnaProgressivo("CodiceMovimentoDocumento")
 			frmMain.MDBConnectionInsMovDoc.Open()
 			frmMain.cmdInserisciMovimentoDocumento.Parameters("@Codice").Value = newCodMov
@@ -532,7 +533,9 @@ Public Class frmRilevaPicking
 		CodiceCliente = frmClienti.avvia(True, True)
 		' An empty code means no customer was chosen, so the selection is cleared.
 		If CodiceCliente <> "" Then
-			cmbClienti.SelectedValue = CodiceCliente
+			' The combo's values are the Integer codes; Mono matches SelectedValue with Equals, so the
+			' text code would select nothing.
+			cmbClienti.SelectedValue = CInt(CodiceCliente)
 		Else
 			cmbClienti.SelectedIndex = -1
 		End If
