@@ -97,6 +97,10 @@ Public Class frmAddMovimento
             Else
                 frmMain.cmdAggiungiMovimenti.Parameters("@IDLotto").Value = DBNull.Value
             End If
+            ' A manual movement carries no lot note and comes from no transformation; the shared
+            ' command may still hold another screen's values (frmAddLottoPF), so both are reset.
+            frmMain.cmdAggiungiMovimenti.Parameters("@NoteLotto").Value = DBNull.Value
+            frmMain.cmdAggiungiMovimenti.Parameters("@IDTrasformazione").Value = DBNull.Value
 
             frmMain.cmdAggiungiMovimenti.ExecuteNonQuery()
 
@@ -139,7 +143,9 @@ Public Class frmAddMovimento
 
         If CodiceMLK <> 0 Then
             'trovato
-            cmbArticolo.SelectedValue = CodiceMLK
+            ' The combo's values are the Integer codes; Mono matches SelectedValue with Equals, so a
+            ' Long would select nothing.
+            cmbArticolo.SelectedValue = CInt(CodiceMLK)
             txtQuantita.Focus()
         Else
             cmbArticolo.SelectedItem = -1

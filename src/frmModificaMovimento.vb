@@ -144,7 +144,9 @@ Public Class frmModificaMovimento
         frmMain.MDBConnection.Close()
 
         If retVal <> 0 Then
-            cmbArticolo.SelectedValue = retVal
+            ' The combo's values are the Integer codes; Mono matches SelectedValue with Equals, so a
+            ' Long would select nothing.
+            cmbArticolo.SelectedValue = CInt(retVal)
             txtQuantita.Focus()
         Else
             ' Clearing the selection leaves SelectedValue as Nothing, which btnConferma then
