@@ -71,16 +71,14 @@ Public Class PickingTest
         RigaArticolo("PK-S1", "8009000000035", 5.5D)
         Sessione("S1", "131-SC", "8009000000035", 1, "")
         Sessione("S2", "132-SC", "8009000000035", 2, "")
-        ' The fiscal printer's inbox (FileScontrino) is a folder of this machine.
-        Directory.CreateDirectory("SCONTRINI")
         Dim p = ApriPicking()
         Try
             Dim nonFiscale = CreaScontrino(p, "S1", "131-SC", DialogResult.No)
             Dim fiscale = CreaScontrino(p, "S2", "132-SC", DialogResult.Yes)
             Assert.Equal("SC|-|1", Valore("SELECT CONCAT(h.TipoDocumento,'|',COALESCE(h.CodiceCliente,'-'),'|',COUNT(*)) FROM HeaderDocumento h JOIN MovimentoDocumento m ON m.CodiceHeaderDocumento=h.Codice WHERE h.Codice=@p0 GROUP BY h.Codice", nonFiscale))
-            Assert.False(File.Exists(Path.Combine("SCONTRINI", "SCONTRINO" & nonFiscale & ".TXT")))
+            Assert.False(File.Exists(Path.Combine("scontrini", "SCONTRINO" & nonFiscale & ".TXT")))
             ' 2 x 5,50 at VAT 10 (department 2): 12,10.
-            Dim testo = File.ReadAllText(Path.Combine("SCONTRINI", "SCONTRINO" & fiscale & ".TXT"))
+            Dim testo = File.ReadAllText(Path.Combine("scontrini", "SCONTRINO" & fiscale & ".TXT"))
             Assert.Contains("1021 ; 1 ; 1 ; 2 ; 1 ;  ; IVA 10% ; 12,10", testo)
             Assert.Contains("112 ; Dev: S2 - Rif: 132-SC", testo)
             Assert.Contains("1030 ; 1 ; 1 ; ; 12,10", testo)
