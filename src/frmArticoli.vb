@@ -10,6 +10,9 @@ Public Class frmArticoli
     End Sub
 
     Private Sub frmArticoli_Load(sender As Object, e As System.EventArgs) Handles Me.Load
+        ' Mono lays a ToolStripTextBox out 0 pixels wide; the designer's width (100) is its minimum.
+        tsCodice.TextBox.MinimumSize = New Size(100, 0)
+        tsDescrizione.TextBox.MinimumSize = New Size(100, 0)
         Call aggiornaDataGrid()
     End Sub
 

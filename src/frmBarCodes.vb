@@ -7,6 +7,9 @@ Public Class frmBarCodes
     End Sub
 
     Private Sub frmBarCode_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
+        ' Mono lays a ToolStripTextBox out 0 pixels wide; the designer's width (100) is its minimum.
+        tsBarCode.TextBox.MinimumSize = New Size(100, 0)
+        tsDescrizioneArticolo.TextBox.MinimumSize = New Size(100, 0)
         Call aggiornaDataGrid()
     End Sub
 
