@@ -93,7 +93,8 @@ Public Class frmAddBarCode
             frmMain.MDBConnection.Close()
 
             If CodicePlant <> 0 Then
-                cmbArticoli.SelectedValue = CodicePlant
+                ' The combo's Codice values are Integer; Mono's ComboBox matches a Long to none.
+                cmbArticoli.SelectedValue = CInt(CodicePlant)
             Else
                 cmbArticoli.SelectedIndex = -1
             End If

@@ -123,7 +123,8 @@ Public Class frmModificaBarCode
             frmMain.MDBConnection.Close()
 
             If (codiceArticolo <> 0) Then
-                Me.cmbArticoli.SelectedValue = codiceArticolo
+                ' The combo's Codice values are Integer; Mono's ComboBox matches a Long to none.
+                Me.cmbArticoli.SelectedValue = CInt(codiceArticolo)
             Else
                 Me.cmbArticoli.SelectedIndex = -1
             End If
