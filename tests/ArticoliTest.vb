@@ -116,8 +116,9 @@ Public Class ArticoliTest
         Articolo(7501, "ST-AR", "Articolo in stampa", 3.3D, "2", "21")
         Dim f = ApriArticoli()
         Try
-            UI(Sub() f.TTStampaArticoli.PerformClick())
+            Dim rs = Avvia(Sub() f.TTStampaArticoli.PerformClick())
             Dim s = Attendi(Of Stampa)()
+            Finito(rs)
             Try
                 Assert.Contains("ST-AR|Articolo in stampa", RigheStampa(s, "CodiceGestionale", "Descrizione"))
             Finally
@@ -200,8 +201,9 @@ Public Class ArticoliTest
             Assert.Equal("Vuoi davvero eliminare il BarCode?", Rispondi(DialogResult.Yes))
             Finito(r)
             Assert.Equal(0L, Valore("SELECT COUNT(*) FROM Barcode WHERE Codice=7901"))
-            UI(Sub() f.TTStampaBC.PerformClick())
+            Dim rs = Avvia(Sub() f.TTStampaBC.PerformClick())
             Dim s = Attendi(Of Stampa)()
+            Finito(rs)
             Try
                 Dim righe = RigheStampa(s, "CodiceGestionale", "Descrizione", "Barcode")
                 Assert.Contains("CB-1|Articolo stampa barcode|7902000000002", righe)
