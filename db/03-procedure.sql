@@ -158,20 +158,4 @@ BEGIN
                         AND d.IDArticolo = li.CodArt);
 END //
 
--- RicalcolaVolumeOrdine(CodiceOrdine)
--- Behind RicalcolaVolumeOrdineTableAdapter.GetData(CodiceOrdine) (frmOrdine.aggiornaDataGrid):
--- one row with the volume of the order's lines, quantity x Articolo.Volume, split into articles
--- not frozen (VolumeNonS, Surgelato 0 or NULL) and frozen (VolumeSurg, Surgelato 1). NULL when
--- the order has no such line.
-CREATE PROCEDURE RicalcolaVolumeOrdine(IN CodiceOrdine INT)
-BEGIN
-    SELECT CAST(SUM(CASE WHEN COALESCE(a.Surgelato, 0) = 0
-                         THEN mo.Quantita * COALESCE(a.Volume, 0) END) AS DECIMAL(18,4)) AS VolumeNonS,
-           CAST(SUM(CASE WHEN a.Surgelato = 1
-                         THEN mo.Quantita * COALESCE(a.Volume, 0) END) AS DECIMAL(18,4)) AS VolumeSurg
-    FROM MovimentoOrdine mo
-    INNER JOIN Articolo a ON a.Codice = mo.CodiceArticolo
-    WHERE mo.CodiceHeaderOrdine = CodiceOrdine;
-END //
-
 DELIMITER ;

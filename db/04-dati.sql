@@ -44,9 +44,11 @@ INSERT INTO Desvar (Chiave, Codice, Descrizione, Sequenza, UserIns, DataIns, Not
 -- TFS, fiscal type of the article (printed on documents).
 ('TFS', '1', 'Merce', 1, 'setup', NOW(), ''),
 ('TFS', '2', 'Omaggio', 2, 'setup', NOW(), ''),
--- TCF, packaging type of the article.
-('TCF', '1', 'Sfuso', 1, 'setup', NOW(), ''),
-('TCF', '2', 'Confezionato', 2, 'setup', NOW(), ''),
+-- TCF, packaging type of the article, stored in Articolo.Surgelato: the order volumes split
+-- articles by Surgelato 0 and 1 (cmdReportOrdine, RicalcolaVolumeOrdineTableAdapter), and
+-- frmAddArticolo starts on 0.
+('TCF', '0', 'Non surgelato', 1, 'setup', NOW(), ''),
+('TCF', '1', 'Surgelato', 2, 'setup', NOW(), ''),
 -- IVA, VAT rate (Articolo.IVA = Codice); Sequenza is the department of the fiscal printer.
 ('IVA', '4', 'IVA 4%', 1, 'setup', NOW(), ''),
 ('IVA', '10', 'IVA 10%', 2, 'setup', NOW(), ''),
