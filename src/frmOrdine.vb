@@ -75,7 +75,7 @@ Public Class frmOrdine
             frmMain.cmdLeggiHeaderOrdine.Parameters("@Codice").Value = Codice
             rs = frmMain.cmdLeggiHeaderOrdine.ExecuteReader
             If rs.Read Then
-                txtData.Text = rs("Data")
+                txtData.Value = rs("Data")
                 cmbCodiceCliente.SelectedValue = rs("CodiceCliente")
             End If
 
