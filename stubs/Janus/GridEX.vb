@@ -19,6 +19,11 @@ Namespace Janus.Windows.GridEX
             sb.Value = Math.Max(sb.Minimum, Math.Min(i * RowTemplate.Height, sb.Maximum))
             GetType(ScrollBar).GetMethod("OnScroll", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(sb, {New ScrollEventArgs(ScrollEventType.ThumbPosition, sb.Value)})
         End Sub
+        ' Mono makes the form's BindingContext at its first use (e.g. when another grid of the form is
+        ' bound) and then rebinds this grid, which has no DataSource, moving its current cell to the
+        ' first row: the grid's current row would change (and SelectionChanged be raised) by itself.
+        Protected Overrides Sub OnBindingContextChanged(e As EventArgs)
+        End Sub
     End Class
 
     Public Class GridEX
