@@ -753,7 +753,7 @@ Public Class frmOrdine
         ' An empty result clears the selection. Add and confirm then refuse with "selezionare un
         ' cliente".
         If ChoosedCostumer <> "" Then
-            cmbCodiceCliente.SelectedValue = ChoosedCostumer
+            cmbCodiceCliente.SelectedValue = CInt(ChoosedCostumer)
         Else
             cmbCodiceCliente.SelectedIndex = -1
         End If

@@ -45,4 +45,8 @@ class Servizio(BaseHTTPRequestHandler):
     def log_message(self, *args):
         pass
 
-HTTPServer(("127.0.0.1", porta), Servizio).serve_forever()
+try:
+    servizio = HTTPServer(("127.0.0.1", porta), Servizio)
+except OSError as e:
+    sys.exit("ordiniweb.py: porta %d: %s" % (porta, e.strerror))
+servizio.serve_forever()

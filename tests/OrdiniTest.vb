@@ -1,0 +1,168 @@
+Imports System.Drawing
+Imports System.Reflection
+Imports System.Threading
+Imports Zalsarex
+
+''' <summary>
+''' The jobs of the orders screens (button btnOrdini): list, new, modify, delete, prints, delivery
+''' note from an order, web orders. Each test makes its customers, articles and orders with codes
+''' of its own (9100 and up, above what the program's counters give in a test run).
+''' </summary>
+Public Class OrdiniTest
+
+#Region "Data and helpers"
+    Private Shared Sub Cliente(codice As Integer, nome As String)
+        Valore("INSERT INTO Cliente (Codice, CodiceGestionale, RagioneSociale, Citta, Tipo) VALUES (@p0, @p1, @p2, 'Roma', 0)", codice, "C" & codice, nome)
+    End Sub
+
+    ''' <summary>A finished product at the base list's price, packed in cartons of 6.</summary>
+    Private Shared Sub Articolo(codice As Integer, gestionale As String, prezzo As Decimal, peso As Double, volume As Decimal, surgelato As Integer)
+        Valore("INSERT INTO Articolo (Codice, CodiceGestionale, Descrizione, Prezzo, UnitaMisura, Peso, IVA, PezziXCollo, UnitaMisura2, QtaXConf, Categoria, SottoCategoria, Surgelato, Volume, UsaListinoAutomatico) " &
+               "VALUES (@p0, @p1, @p2, @p3, 'PZ', @p4, 10, 6, 'CT', 6, '3', '31', @p5, @p6, 0)", codice, gestionale, "Articolo " & gestionale, prezzo, peso, surgelato, volume)
+        Valore("INSERT INTO Listino (Codice, CodiceArticolo, Prezzo1) VALUES (0, @p0, @p1)", codice, prezzo)
+    End Sub
+
+    Private Shared Sub Ordine(codice As Integer, cliente As Integer, ParamArray righe()() As Object)
+        Valore("INSERT INTO HeaderOrdine (Codice, CodiceCliente, Data, Note, NoteStampa) VALUES (@p0, @p1, @p2, '', '')", codice, cliente, Date.Today)
+        For i = 0 To righe.Length - 1
+            ' { article, ordered, delivered, price }
+            Valore("INSERT INTO MovimentoOrdine VALUES (@p0, @p1, @p2, @p3, @p4, @p5)", codice * 10 + i, codice, righe(i)(0), righe(i)(1), righe(i)(2), righe(i)(3))
+        Next
+    End Sub
+
+    ''' <summary>Opens the orders screen from the bar and selects the order, as a click on its row does.</summary>
+    Private Shared Function ApriOrdine(codice As Integer) As frmOrdini
+        Premi("btnOrdini")
+        Dim f = Attendi(Of frmOrdini)()
+        UI(Sub()
+               Dim righe = f.grdListaOrdini.GetRows()
+               f.grdListaOrdini.Row = Array.FindIndex(righe, Function(r) CInt(r.Cells("Codice").Value) = codice)
+           End Sub)
+        Return f
+    End Function
+
+    ''' <summary>A key pressed in a control (Enter is ChrW(13)).</summary>
+    Private Shared Sub Tasto(c As Control, tasto As Char)
+        GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {New KeyPressEventArgs(tasto)})
+    End Sub
+
+    ''' <summary>Answers the open message box with the button given and returns its text.</summary>
+    Private Shared Function Rispondi(risposta As DialogResult) As String
+        For i = 1 To 300
+            Dim testo = UI(Function()
+                               For Each f As Form In Application.OpenForms
+                                   If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible Then
+                                       Dim s = CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f))
+                                       f.DialogResult = risposta
+                                       Return s
+                                   End If
+                               Next
+                               Return Nothing
+                           End Function)
+            If testo IsNot Nothing Then Return testo
+            Thread.Sleep(100)
+        Next
+        Throw New TimeoutException("nessun messaggio")
+    End Function
+
+    ''' <summary>The rows of a grid of the program, as the values of one column.</summary>
+    Private Shared Function Colonna(g As DataGridView, nome As String) As List(Of String)
+        Return UI(Function() g.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) Convert.ToString(r.Cells(nome).Value)).ToList())
+    End Function
+#End Region
+
+    ' 1. The list shows the orders; choosing one shows its lines, those fully delivered in red.
+    <Fact>
+    Public Sub ElencoOrdiniConLeRigheDellOrdineScelto()
+        Cliente(9101, "Bar Elenco")
+        Articolo(9101, "EL-A", 2D, 1, 0D, 0)
+        Articolo(9102, "EL-B", 3D, 1, 0D, 0)
+        Ordine(9101, 9101, {9101, 10, 10, 2D}, {9102, 5, 2, 3D})
+        Dim f = ApriOrdine(9101)
+        Assert.Equal("Bar Elenco", UI(Function() CStr(f.grdListaOrdini.GetValue("RagioneSociale"))))
+        Assert.Equal({"EL-A", "EL-B"}, Colonna(f.DataGridMovimentiOrdine, "CodiceGestionale").OrderBy(Function(x) x))
+        Dim rosse = UI(Function() f.DataGridMovimentiOrdine.Rows.Cast(Of DataGridViewRow)().Where(Function(r) r.DefaultCellStyle.BackColor = Color.Red).Select(Function(r) CStr(r.Cells("CodiceGestionale").Value)).ToList())
+        Assert.Equal({"EL-A"}, rosse)
+        UI(Sub() f.Close())
+    End Sub
+
+    ' 2. A new order: customer chosen in frmClienti, lines by management code (with the pack
+    '    converter), by barcode and from frmScegliArticolo; the same article twice is summed.
+    <Fact>
+    Public Sub NuovoOrdine()
+        Cliente(9201, "Bar Nuovo")
+        Articolo(9201, "NU-A", 4.5D, 1, 0.5D, 0)
+        Articolo(9202, "NU-B", 2D, 3, 0.25D, 1)
+        Valore("INSERT INTO Barcode VALUES (9202, '8009202000001', 9202)")
+        Premi("btnOrdini")
+        Dim elenco = Attendi(Of frmOrdini)()
+        Dim nuovo = Avvia(Sub() elenco.btnNuovo.PerformClick())
+        Dim o = Attendi(Of frmOrdine)()
+        Dim codice = UI(Function() CInt(o.txtCodiceOrdine.Text))
+
+        ' The customer from frmClienti in pick mode.
+        Dim scelta = Avvia(Sub() o.btnSceltaCliente.PerformClick())
+        Dim clienti = Attendi(Of frmClienti)()
+        UI(Sub()
+               Dim g = clienti.DataGridCliente
+               g.Row = Array.FindIndex(g.GetRows(), Function(r) CInt(r.Cells("Codice").Value) = 9201)
+               clienti.btnConferma.PerformClick()
+           End Sub)
+        Finito(scelta)
+        Assert.Equal(9201, UI(Function() CInt(o.cmbCodiceCliente.SelectedValue)))
+
+        ' By management code, 24 pieces converted into 4 cartons.
+        UI(Sub()
+               o.txtCodiceGenerale.Text = "NU-A"
+               Tasto(o.txtCodiceGenerale, ChrW(13))
+           End Sub)
+        Dim confezioni = Avvia(Sub() o.Button1.PerformClick())
+        Dim qta = Attendi(Of frmQtaUnitaMisura2)()
+        UI(Sub()
+               qta.txtQuantita.Text = "24"
+               qta.btnConferma.PerformClick()
+           End Sub)
+        Finito(confezioni)
+        Assert.Equal("4", UI(Function() o.txtQuantita.Text))
+        Assert.Equal(4.5D, UI(Function() CDec(o.txtPrezzo.Text)))
+        UI(Sub() o.btnAggiungi.PerformClick())
+
+        ' By barcode.
+        UI(Sub()
+               o.txtCodiceGenerale.Text = "8009202000001"
+               Tasto(o.txtCodiceGenerale, ChrW(13))
+               o.txtQuantita.Text = "3"
+               o.btnAggiungi.PerformClick()
+           End Sub)
+
+        ' From the article picker, the first article again: its quantity is added.
+        Dim cerca = Avvia(Sub() o.cmdCercaArticolo.PerformClick())
+        Dim art = Attendi(Of frmScegliArticolo)()
+        UI(Sub()
+               Dim g = art.grdArticolo
+               g.Row = Array.FindIndex(g.GetRows(), Function(r) CStr(r.Cells("CodiceGestionale").Value) = "NU-A")
+               art.btnOK.PerformClick()
+           End Sub)
+        Finito(cerca)
+        Assert.Equal("NU-A", UI(Function() o.txtCodiceGenerale.Text))
+        Dim somma = Avvia(Sub()
+                              o.txtQuantita.Text = "2"
+                              o.btnAggiungi.PerformClick()
+                          End Sub)
+        Assert.Contains("gia in ordine", Rispondi(DialogResult.Yes))
+        Finito(somma)
+
+        ' Volumes: 6 x 0,5 not frozen, 3 x 0,25 frozen.
+        Assert.Equal({"3,00", "0,75", "3,75"}, UI(Function() {o.txtVolumeNonS.Text, o.txtVolumeSurg.Text, o.txtVolumeTotale.Text}))
+        UI(Sub() o.btnConferma.PerformClick())
+        Finito(nuovo)
+
+        Assert.Equal(9201, CInt(Valore("SELECT CodiceCliente FROM HeaderOrdine WHERE Codice = @p0", codice)))
+        Assert.Equal(6.0, CDbl(Valore("SELECT Quantita FROM MovimentoOrdine WHERE CodiceHeaderOrdine = @p0 AND CodiceArticolo = 9201", codice)))
+        Assert.Equal(4.5D, CDec(Valore("SELECT Prezzo FROM MovimentoOrdine WHERE CodiceHeaderOrdine = @p0 AND CodiceArticolo = 9201", codice)))
+        Assert.Equal(3.0, CDbl(Valore("SELECT Quantita FROM MovimentoOrdine WHERE CodiceHeaderOrdine = @p0 AND CodiceArticolo = 9202", codice)))
+        Assert.Equal(2L, CLng(Valore("SELECT COUNT(*) FROM MovimentoOrdine WHERE CodiceHeaderOrdine = @p0", codice)))
+        UI(Sub() elenco.Close())
+    End Sub
+
+End Class
