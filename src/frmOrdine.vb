@@ -28,6 +28,7 @@ Public Class frmOrdine
             txtData.Value = Now
             txtNote.Text = ""
             txtNoteStampa.Text = ""
+            txtRirfOrdineCliente.Text = ""
             Dim da As New SqlDataAdapter(frmMain.cmdLeggiClienti)
             Dim dt As New DataTable()
             da.Fill(dt)
@@ -319,7 +320,6 @@ Public Class frmOrdine
         txtCodice.Text = ""
         txtUnitaMisura.Text = ""
         txtPeso.Text = ""
-        txtRirfOrdineCliente.Text = ""
     End Sub
     '----------------------------------------------------------------------------------
     Public Sub aggiornaDataGrid()

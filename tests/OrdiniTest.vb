@@ -34,12 +34,37 @@ Public Class OrdiniTest
     Private Shared Function ApriOrdine(codice As Integer) As frmOrdini
         Premi("btnOrdini")
         Dim f = Attendi(Of frmOrdini)()
-        UI(Sub()
-               Dim righe = f.grdListaOrdini.GetRows()
-               f.grdListaOrdini.Row = Array.FindIndex(righe, Function(r) CInt(r.Cells("Codice").Value) = codice)
-           End Sub)
+        Seleziona(f, codice)
         Return f
     End Function
+
+    Private Shared Sub Seleziona(f As frmOrdini, codice As Integer)
+        ' Selected again until the screen, done loading (it reloads when activated), keeps it.
+        Aspetta(Function()
+                    Application.DoEvents()
+                    Dim g = f.grdListaOrdini
+                    If g.GetRow() IsNot Nothing AndAlso CInt(g.GetValue("Codice")) = codice Then Return True
+                    g.Row = Array.FindIndex(g.GetRows(), Function(r) CInt(r.Cells("Codice").Value) = codice)
+                    Return False
+                End Function)
+    End Sub
+
+    ''' <summary>Waits until the condition, checked on the UI thread, holds (e.g. a grid is filled).</summary>
+    Private Shared Sub Aspetta(cond As Func(Of Boolean))
+        For i = 1 To 300
+            If UI(Function() cond()) Then Return
+            Thread.Sleep(100)
+        Next
+        Throw New TimeoutException("condizione non raggiunta")
+    End Sub
+
+    ''' <summary>
+    ''' The activation a window manager gives a dialog when it opens (Xvfb has none, so Mono raises
+    ''' Activated only for MDI children).
+    ''' </summary>
+    Private Shared Sub Attiva(f As Form)
+        UI(Sub() GetType(Form).GetMethod("OnActivated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {EventArgs.Empty}))
+    End Sub
 
     ''' <summary>A key pressed in a control (Enter is ChrW(13)).</summary>
     Private Shared Sub Tasto(c As Control, tasto As Char)
@@ -164,5 +189,89 @@ Public Class OrdiniTest
         Assert.Equal(2L, CLng(Valore("SELECT COUNT(*) FROM MovimentoOrdine WHERE CodiceHeaderOrdine = @p0", codice)))
         UI(Sub() elenco.Close())
     End Sub
+
+    ' 3. Modify an order: its header, a line changed, a line removed.
+    <Fact>
+    Public Sub ModificaOrdine()
+        Cliente(9301, "Bar Modifica")
+        Articolo(9301, "MO-A", 2D, 1, 0.5D, 0)
+        Articolo(9302, "MO-B", 3D, 1, 0.5D, 0)
+        Ordine(9301, 9301, {9301, 10, 0, 2D}, {9302, 5, 0, 3D})
+        Dim f = ApriOrdine(9301)
+        Dim modifica = Avvia(Sub() f.btnModifica.PerformClick())
+        Dim o = Attendi(Of frmOrdine)()
+        Attiva(o)
+        Aspetta(Function() o.DataGridArticoliOrdinati.RowCount = 2)
+        UI(Sub()
+               o.txtRirfOrdineCliente.Text = "RIF-93"
+               o.txtNote.Text = "consegna al mattino"
+               o.dtaDataConsegna.Checked = True
+               o.dtaDataConsegna.Value = New Date(2030, 1, 15)
+               Dim g = o.DataGridArticoliOrdinati
+               g.CurrentCell = g.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells("CodiceGestionale").Value) = "MO-A").Cells("Quantita")
+               o.btnModifica.PerformClick()
+               o.txtQuantita.Text = "12"
+               o.btnConfermaModifica.PerformClick()
+               g.CurrentCell = g.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells("CodiceGestionale").Value) = "MO-B").Cells("Quantita")
+           End Sub)
+        Dim togli = Avvia(Sub() o.btnTogli.PerformClick())
+        Assert.Contains("togliere", Rispondi(DialogResult.Yes))
+        Finito(togli)
+        UI(Sub() o.btnConferma.PerformClick())
+        Finito(modifica)
+
+        Assert.Equal("RIF-93", Valore("SELECT RifOrdineCliente FROM HeaderOrdine WHERE Codice = 9301"))
+        Assert.Equal("consegna al mattino", Valore("SELECT Note FROM HeaderOrdine WHERE Codice = 9301"))
+        Assert.Equal(New Date(2030, 1, 15), CDate(Valore("SELECT DataConsegnaCliente FROM HeaderOrdine WHERE Codice = 9301")).Date)
+        Assert.Equal(6D, CDec(Valore("SELECT VolumeNonS FROM HeaderOrdine WHERE Codice = 9301")))
+        Assert.Equal(12.0, CDbl(Valore("SELECT Quantita FROM MovimentoOrdine WHERE CodiceHeaderOrdine = 9301 AND CodiceArticolo = 9301")))
+        Assert.Equal(1L, CLng(Valore("SELECT COUNT(*) FROM MovimentoOrdine WHERE CodiceHeaderOrdine = 9301")))
+        UI(Sub() f.Close())
+    End Sub
+
+    ' 4. Delete an order, after the user's confirmation: its lines go with it.
+    <Fact>
+    Public Sub CancellaOrdineDopoConferma()
+        Cliente(9401, "Bar Cancella")
+        Articolo(9401, "CA-A", 2D, 1, 0D, 0)
+        Ordine(9401, 9401, {9401, 1, 0, 2D})
+        Dim f = ApriOrdine(9401)
+        Dim no = Avvia(Sub() f.btnCancella.PerformClick())
+        Assert.Contains("eliminare l'ordine", Rispondi(DialogResult.No))
+        Finito(no)
+        Assert.Equal(1L, CLng(Valore("SELECT COUNT(*) FROM HeaderOrdine WHERE Codice = 9401")))
+        Seleziona(f, 9401)
+        Dim si = Avvia(Sub() f.btnCancella.PerformClick())
+        Assert.Contains("eliminare l'ordine", Rispondi(DialogResult.Yes))
+        Finito(si)
+        Assert.Equal(0L, CLng(Valore("SELECT COUNT(*) FROM HeaderOrdine WHERE Codice = 9401")))
+        Assert.Equal(0L, CLng(Valore("SELECT COUNT(*) FROM MovimentoOrdine WHERE CodiceHeaderOrdine = 9401")))
+        Assert.DoesNotContain(UI(Function() f.grdListaOrdini.GetRows()), Function(r) CInt(r.Cells("Codice").Value) = 9401)
+        UI(Sub() f.Close())
+    End Sub
+
+    ' 5. The pick list (heaviest first) and the order proposal open in the report viewer.
+    <Fact>
+    Public Sub ListaPrelievoEPropostaOrdine()
+        Cliente(9501, "Bar Stampe")
+        Articolo(9501, "ST-A", 2D, 1, 0D, 0)
+        Articolo(9502, "ST-Z", 3D, 5, 0D, 0)
+        Ordine(9501, 9501, {9501, 4, 0, 2D}, {9502, 2, 0, 3D})
+        Dim f = ApriOrdine(9501)
+        UI(Sub() f.btnStampa.PerformClick())
+        Assert.Equal({"ST-Z", "ST-A"}, RigheStampate("LSOR"))
+        UI(Sub() f.btnPropostaOrdine.PerformClick())
+        Assert.Equal({"ST-A", "ST-Z"}, RigheStampate("PROR"))
+        UI(Sub() f.Close())
+    End Sub
+
+    ''' <summary>The articles in the report viewer of the print open, which is then closed.</summary>
+    Private Shared Function RigheStampate(tipo As String) As List(Of String)
+        Dim s = Attendi(Of Stampa)(Function(x) x.TipoDocumento = tipo)
+        Dim griglia = UI(Function() s.CrystalReportViewer1.Controls.OfType(Of DataGridView)().Single())
+        Dim righe = Colonna(griglia, "CodiceGestionale")
+        UI(Sub() s.btnChiudi.PerformClick())
+        Return righe
+    End Function
 
 End Class
