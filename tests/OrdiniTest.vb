@@ -265,6 +265,45 @@ Public Class OrdiniTest
         UI(Sub() f.Close())
     End Sub
 
+    ' 6. A delivery note from an order: the quantities still to deliver, one changed with
+    '    frmNuovaQta, those at 0 left out; the document opens in frmDocumento.
+    <Fact>
+    Public Sub BollaDaOrdine()
+        Cliente(9601, "Bar Bolla")
+        Articolo(9601, "DO-A", 2D, 1, 0D, 0)
+        Articolo(9602, "DO-B", 3D, 1, 0D, 0)
+        Articolo(9603, "DO-C", 4D, 1, 0D, 0)
+        Ordine(9601, 9601, {9601, 10, 4, 2D}, {9602, 5, 5, 3D}, {9603, 8, 0, 4D})
+        Dim f = ApriOrdine(9601)
+        Dim crea = Avvia(Sub() f.btnCreaDocumento.PerformClick())
+        Dim c = Attendi(Of frmCreaDocumentoDaOrdine)()
+        Dim g = c.DataGridMovimentiOrdine
+        Assert.Equal({"DO-A 6", "DO-B 0", "DO-C 8"}, UI(Function() g.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells("CodiceGestionale").Value & " " & r.Cells("Quantita").Value).OrderBy(Function(x) x).ToList()))
+        Dim cambia = Avvia(Sub()
+                               g.CurrentCell = g.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells("CodiceGestionale").Value) = "DO-C").Cells("Quantita")
+                               GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(g, {EventArgs.Empty})
+                           End Sub)
+        Dim n = Attendi(Of frmNuovaQta)()
+        UI(Sub()
+               n.txtQta.Text = "3"
+               n.btnOK.PerformClick()
+           End Sub)
+        Finito(cambia)
+        Dim conferma = Avvia(Sub() c.btnConferma.PerformClick())
+        Dim d = Attendi(Of frmDocumento)()
+        Dim documento = UI(Function() CInt(d.txtCodiceDocumento.Text))
+        Assert.Equal(9601, CInt(Valore("SELECT CodiceHeaderOrdine FROM HeaderDocumento WHERE Codice = @p0 AND TipoDocumento = 'BL' AND CodiceCliente = 9601", documento)))
+        Dim righe = Colonna(d.DataGridArticoliOrdinati, "CodiceGestionale")
+        Assert.Equal({"DO-A", "DO-C"}, righe.OrderBy(Function(x) x))
+        Assert.Equal(6.0, CDbl(Valore("SELECT Quantita FROM MovimentoDocumento WHERE CodiceHeaderDocumento = @p0 AND CodiceArticolo = 9601", documento)))
+        Assert.Equal(3.0, CDbl(Valore("SELECT Quantita FROM MovimentoDocumento WHERE CodiceHeaderDocumento = @p0 AND CodiceArticolo = 9603", documento)))
+        Assert.Equal(4D, CDec(Valore("SELECT Prezzo FROM MovimentoDocumento WHERE CodiceHeaderDocumento = @p0 AND CodiceArticolo = 9603", documento)))
+        UI(Sub() d.btnAnnulla.PerformClick())
+        Finito(conferma)
+        Finito(crea)
+        UI(Sub() f.Close())
+    End Sub
+
     ''' <summary>The articles in the report viewer of the print open, which is then closed.</summary>
     Private Shared Function RigheStampate(tipo As String) As List(Of String)
         Dim s = Attendi(Of Stampa)(Function(x) x.TipoDocumento = tipo)
