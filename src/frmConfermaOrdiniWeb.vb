@@ -60,7 +60,7 @@ Public Class frmConfermaOrdiniWeb
     End Sub
 
 
-    Private Sub GridEX1_ColumnButtonClick(ByVal sender As Object, ByVal e As Janus.Windows.GridEX.ColumnActionEventArgs)
+    Private Sub GridEX1_ColumnButtonClick(ByVal sender As Object, ByVal e As Janus.Windows.GridEX.ColumnActionEventArgs) Handles GridEX1.ColumnButtonClick
         SelezionaDescrizioneCliente(GridEX1.GetRow(GridEX1.Row))
     End Sub
 

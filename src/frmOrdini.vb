@@ -281,6 +281,7 @@ Public Class frmOrdini
             strClienteNonCodificato = ""
             listOfordini = New List(Of OrdineWebAPP)
             ordineJson = inCuscito.ReadToEnd()
+            inCuscito.Close()
             datiOrdini = JsonConvert.DeserializeObject(ordineJson, GetType(Ordini))
             ' The user is asked to confirm only when the server returned at least one order.
             If datiOrdini.h.Count > 0 Then
@@ -321,6 +322,11 @@ Public Class frmOrdini
                             frmMain.cmdInserisciHeaderOrdine.Parameters("@Data").Value = thisOrdineWeb.dataCreazione
                             frmMain.cmdInserisciHeaderOrdine.Parameters("@Note").Value = "Ordine WEB numero: " & thisOrdineWeb.OrdineN
                             frmMain.cmdInserisciHeaderOrdine.Parameters("@NoteStampa").Value = ""
+                            frmMain.cmdInserisciHeaderOrdine.Parameters("@RifOrdineCliente").Value = DBNull.Value
+                            frmMain.cmdInserisciHeaderOrdine.Parameters("@DataOrdineCliente").Value = thisOrdineWeb.dataCreazione
+                            frmMain.cmdInserisciHeaderOrdine.Parameters("@DataConsegnaCliente").Value = DBNull.Value
+                            frmMain.cmdInserisciHeaderOrdine.Parameters("@VolumeNonS").Value = 0
+                            frmMain.cmdInserisciHeaderOrdine.Parameters("@VolumeSurg").Value = 0
                             Try
                                 ' A failed header insert stops the whole import. Orders already
                                 ' written stay, and the grid is not refreshed.
@@ -364,6 +370,7 @@ Public Class frmOrdini
                                 r = theWebClient.OpenRead(My.Settings.WSPath & "&o=" & thisOrdineWeb.OrdineN)
                                 inCuscito = New StreamReader(r)
                                 ordineJson = inCuscito.ReadToEnd()
+                                inCuscito.Close()
                                 If ordineJson.Trim.ToUpper <> "ORDINE " & thisOrdineWeb.OrdineN & " ESEGUITO." Then
                                     MsgBox("Attenzione! Nella conferma dell'avvenuta elaborazione dell'ordine: " & thisOrdineWeb.OrdineN & " il server ha risposto:" & ordineJson, MsgBoxStyle.Exclamation)
                                 End If

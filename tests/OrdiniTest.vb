@@ -304,6 +304,87 @@ Public Class OrdiniTest
         UI(Sub() f.Close())
     End Sub
 
+    ''' <summary>
+    ''' Writes the orders the web-orders stand-in serves as pending (tests/run.sh starts it on
+    ''' run/ordiniweb.json): each { order number, web user, { code, quantity }... }.
+    ''' </summary>
+    Private Shared Sub OrdiniWeb(ParamArray ordini()() As Object)
+        Dim h = ordini.Select(Function(o) "{""testata"":{""OrdineN"":""" & o(0) & """,""codiceUtente"":""" & o(1) & """,""email"":""" & o(1) & "@example.com"",""dataCreazione"":""2024-05-03 10:15:00"",""ragioneSociale"":""Web " & o(1) & """,""nome"":""Mario"",""cognome"":""Rossi"",""citta"":""Roma"",""telefono"":""06""},""righe"":[" &
+                                  String.Join(",", o.Skip(2).Cast(Of Object()).Select(Function(r) "{""codice"":""" & r(0) & """,""qta"":" & r(1) & "}")) & "]}")
+        IO.File.WriteAllText(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "run", "ordiniweb.json"), "{""h"":[" & String.Join(",", h) & "]}")
+    End Sub
+
+    ''' <summary>What the web-orders service still serves as pending.</summary>
+    Private Shared Function InAttesa() As String
+        Using w As New Net.WebClient()
+            Return w.DownloadString(Global.Zalsarex.My.MySettings.Default.WSPath)
+        End Using
+    End Function
+
+    ''' <summary>Presses "Importa Ordine" and waits for the web orders to confirm.</summary>
+    Private Shared Function ImportaOrdini(ByRef elenco As frmOrdini) As IAsyncResult
+        Premi("btnOrdini")
+        Dim f = Attendi(Of frmOrdini)()
+        elenco = f
+        Return Avvia(Sub() f.cmdImportaHTTP.PerformClick())
+    End Function
+
+    Private Shared Function RigaWeb(w As frmConfermaOrdiniWeb, ordine As String) As Janus.Windows.GridEX.GridEXRow
+        Return UI(Function() w.GridEX1.GetRows().First(Function(r) CStr(r.Cells("OrdineN").Value) = ordine))
+    End Function
+
+    ''' <summary>Chooses the customer of a web order with the button of its Cliente cell, in frmClienti.</summary>
+    Private Shared Sub ScegliClienteWeb(w As frmConfermaOrdiniWeb, ordine As String, cliente As Integer)
+        Dim scelta = Avvia(Sub()
+                               Dim g = w.GridEX1
+                               g.Row = Array.FindIndex(g.GetRows(), Function(r) CStr(r.Cells("OrdineN").Value) = ordine)
+                               Dim griglia = g.Controls.OfType(Of DataGridView)().First()
+                               Dim colonna = griglia.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.HeaderText = "Cliente").Index
+                               GetType(DataGridView).GetMethod("OnCellContentClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(griglia, {New DataGridViewCellEventArgs(colonna, griglia.CurrentCell.RowIndex)})
+                           End Sub)
+        Dim clienti = Attendi(Of frmClienti)()
+        UI(Sub()
+               Dim g = clienti.DataGridCliente
+               g.Row = Array.FindIndex(g.GetRows(), Function(r) CInt(r.Cells("Codice").Value) = cliente)
+               clienti.btnConferma.PerformClick()
+           End Sub)
+        Finito(scelta)
+    End Sub
+
+    ' 7. Web orders: the pending ones are shown, those ticked become orders with lines and prices
+    '    and are confirmed to the service; a ticked one whose customer is not linked is reported.
+    <Fact>
+    Public Sub ImportaOrdiniWeb()
+        Cliente(9701, "Bar Web")
+        Valore("INSERT INTO ClienteWeb (CodiceUtente, IDCliente) VALUES ('web9701', 9701)")
+        Articolo(9701, "WE-A", 3D, 1, 0D, 0)
+        Articolo(9702, "WE-B", 5D, 1, 0D, 0)
+        OrdiniWeb(New Object() {"9701", "web9701", New Object() {"WE-A", 2}, New Object() {"WE-B", 1}}, New Object() {"9702", "web9702", New Object() {"WE-A", 1}})
+        Dim f As frmOrdini = Nothing
+        Dim importa = ImportaOrdini(f)
+        Dim w = Attendi(Of frmConfermaOrdiniWeb)()
+        Assert.Equal("Bar Web", RigaWeb(w, "9701").Cells("ClienteDaID").Value)
+        Assert.Equal(Janus.Windows.GridEX.RowCheckState.Checked, RigaWeb(w, "9701").CheckState)
+        Assert.Equal(Janus.Windows.GridEX.RowCheckState.Unchecked, RigaWeb(w, "9702").CheckState)
+        UI(Sub()
+               RigaWeb(w, "9702").CheckState = Janus.Windows.GridEX.RowCheckState.Checked
+               w.OK_Button.PerformClick()
+           End Sub)
+        Assert.Contains("9702", ChiudiMessaggio())
+        Finito(importa)
+
+        Dim codice = CInt(Valore("SELECT Codice FROM HeaderOrdine WHERE Note = 'Ordine WEB numero: 9701'"))
+        Assert.Equal(9701, CInt(Valore("SELECT CodiceCliente FROM HeaderOrdine WHERE Codice = @p0", codice)))
+        Assert.Equal(New Date(2024, 5, 3), CDate(Valore("SELECT Data FROM HeaderOrdine WHERE Codice = @p0", codice)).Date)
+        Assert.Equal(2.0, CDbl(Valore("SELECT Quantita FROM MovimentoOrdine WHERE CodiceHeaderOrdine = @p0 AND CodiceArticolo = 9701", codice)))
+        Assert.Equal(5D, CDec(Valore("SELECT Prezzo FROM MovimentoOrdine WHERE CodiceHeaderOrdine = @p0 AND CodiceArticolo = 9702", codice)))
+        Assert.Equal(0L, CLng(Valore("SELECT COUNT(*) FROM HeaderOrdine WHERE Note = 'Ordine WEB numero: 9702'")))
+        Dim pendenti = InAttesa()
+        Assert.DoesNotContain("""9701""", pendenti)
+        Assert.Contains("""9702""", pendenti)
+        UI(Sub() f.Close())
+    End Sub
+
     ''' <summary>The articles in the report viewer of the print open, which is then closed.</summary>
     Private Shared Function RigheStampate(tipo As String) As List(Of String)
         Dim s = Attendi(Of Stampa)(Function(x) x.TipoDocumento = tipo)
