@@ -190,6 +190,40 @@ Public Class OrdiniTest
         UI(Sub() elenco.Close())
     End Sub
 
+    ' Refused lines: an unknown code, the pack converter for an article without packs, no quantity.
+    <Fact>
+    Public Sub RigheRifiutate()
+        Cliente(9211, "Bar Rifiuti")
+        Articolo(9211, "RI-A", 2D, 1, 0D, 0)
+        Valore("UPDATE Articolo SET QtaXConf = NULL WHERE Codice = 9211")
+        Premi("btnOrdini")
+        Dim elenco = Attendi(Of frmOrdini)()
+        Dim nuovo = Avvia(Sub() elenco.btnNuovo.PerformClick())
+        Dim o = Attendi(Of frmOrdine)()
+        Dim codice = UI(Function() CInt(o.txtCodiceOrdine.Text))
+        UI(Sub() o.cmbCodiceCliente.SelectedValue = 9211)
+        Dim sconosciuto = Avvia(Sub()
+                                    o.txtCodiceGenerale.Text = "RI-ZZ"
+                                    Tasto(o.txtCodiceGenerale, ChrW(13))
+                                End Sub)
+        Assert.Contains("Articolo inesistente", ChiudiMessaggio())
+        Finito(sconosciuto)
+        UI(Sub()
+               o.txtCodiceGenerale.Text = "RI-A"
+               Tasto(o.txtCodiceGenerale, ChrW(13))
+           End Sub)
+        Dim confezioni = Avvia(Sub() o.Button1.PerformClick())
+        Assert.Contains("inserire i campi sull'articolo", ChiudiMessaggio())
+        Finito(confezioni)
+        Dim aggiungi = Avvia(Sub() o.btnAggiungi.PerformClick())
+        Assert.Contains("inserire una quantità", ChiudiMessaggio())
+        Finito(aggiungi)
+        UI(Sub() o.btnAnnulla.PerformClick())
+        Finito(nuovo)
+        Assert.Equal(0L, CLng(Valore("SELECT COUNT(*) FROM MovimentoOrdine WHERE CodiceHeaderOrdine = @p0", codice)))
+        UI(Sub() elenco.Close())
+    End Sub
+
     ' 3. Modify an order: its header, a line changed, a line removed.
     <Fact>
     Public Sub ModificaOrdine()
@@ -382,6 +416,60 @@ Public Class OrdiniTest
         Dim pendenti = InAttesa()
         Assert.DoesNotContain("""9701""", pendenti)
         Assert.Contains("""9702""", pendenti)
+        UI(Sub() f.Close())
+    End Sub
+
+    ' A customer chosen for a web order in the grid: the order is ticked and imported for it, and
+    ' its web user is linked to it; a link already there is replaced only with "Sovrascrivi".
+    <Fact>
+    Public Sub ClienteSceltoPerOrdineWebELegameDellUtente()
+        Cliente(9711, "Bar Legato")
+        Cliente(9712, "Bar Altro")
+        Articolo(9711, "WL-A", 3D, 1, 0D, 0)
+        OrdiniWeb(New Object() {"9711", "web9711", New Object() {"WL-A", 1}}, New Object() {"9712", "web9711", New Object() {"WL-A", 2}})
+        Dim f As frmOrdini = Nothing
+        Dim importa = ImportaOrdini(f)
+        Dim w = Attendi(Of frmConfermaOrdiniWeb)()
+        ScegliClienteWeb(w, "9711", 9711)
+        ScegliClienteWeb(w, "9712", 9712)
+        Assert.Equal("Bar Legato", RigaWeb(w, "9711").Cells("ClienteDaID").Value)
+        Assert.Equal(Janus.Windows.GridEX.RowCheckState.Checked, RigaWeb(w, "9712").CheckState)
+        UI(Sub() w.OK_Button.PerformClick())
+        Finito(importa)
+        Assert.Equal(9712, CInt(Valore("SELECT CodiceCliente FROM HeaderOrdine WHERE Note = 'Ordine WEB numero: 9712'")))
+        Assert.Equal(9711, CInt(Valore("SELECT IDCliente FROM ClienteWeb WHERE CodiceUtente = 'web9711'")))
+
+        OrdiniWeb(New Object() {"9713", "web9711", New Object() {"WL-A", 3}})
+        importa = ImportaOrdini(f)
+        w = Attendi(Of frmConfermaOrdiniWeb)()
+        Assert.Equal("Bar Legato", RigaWeb(w, "9713").Cells("ClienteDaID").Value)
+        ScegliClienteWeb(w, "9713", 9712)
+        UI(Sub()
+               w.chkSovrascriviLegami.Checked = True
+               w.OK_Button.PerformClick()
+           End Sub)
+        Finito(importa)
+        Assert.Equal(9712, CInt(Valore("SELECT IDCliente FROM ClienteWeb WHERE CodiceUtente = 'web9711'")))
+        UI(Sub() f.Close())
+    End Sub
+
+    ' A web order with an article not in the catalogue is not imported and stays pending.
+    <Fact>
+    Public Sub OrdineWebConArticoloNonInAnagrafica()
+        Cliente(9721, "Bar Articoli")
+        Valore("INSERT INTO ClienteWeb (CodiceUtente, IDCliente) VALUES ('web9721', 9721)")
+        Articolo(9721, "WN-A", 3D, 1, 0D, 0)
+        OrdiniWeb(New Object() {"9721", "web9721", New Object() {"WN-A", 1}, New Object() {"WN-ZZ", 2}})
+        Dim f As frmOrdini = Nothing
+        Dim importa = ImportaOrdini(f)
+        Dim w = Attendi(Of frmConfermaOrdiniWeb)()
+        UI(Sub() w.OK_Button.PerformClick())
+        Dim messaggio = ChiudiMessaggio()
+        Assert.Contains("articoli non presenti in anagrafica", messaggio)
+        Assert.Contains("WN-ZZ", messaggio)
+        Finito(importa)
+        Assert.Equal(0L, CLng(Valore("SELECT COUNT(*) FROM HeaderOrdine WHERE Note = 'Ordine WEB numero: 9721'")))
+        Assert.Contains("""9721""", InAttesa())
         UI(Sub() f.Close())
     End Sub
 
