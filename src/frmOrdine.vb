@@ -28,6 +28,7 @@ Public Class frmOrdine
             txtData.Value = Now
             txtNote.Text = ""
             txtNoteStampa.Text = ""
+            txtRirfOrdineCliente.Text = ""
             Dim da As New SqlDataAdapter(frmMain.cmdLeggiClienti)
             Dim dt As New DataTable()
             da.Fill(dt)
@@ -75,7 +76,7 @@ Public Class frmOrdine
             frmMain.cmdLeggiHeaderOrdine.Parameters("@Codice").Value = Codice
             rs = frmMain.cmdLeggiHeaderOrdine.ExecuteReader
             If rs.Read Then
-                txtData.Text = rs("Data")
+                txtData.Value = rs("Data")
                 cmbCodiceCliente.SelectedValue = rs("CodiceCliente")
             End If
 
@@ -319,7 +320,6 @@ Public Class frmOrdine
         txtCodice.Text = ""
         txtUnitaMisura.Text = ""
         txtPeso.Text = ""
-        txtRirfOrdineCliente.Text = ""
     End Sub
     '----------------------------------------------------------------------------------
     Public Sub aggiornaDataGrid()
@@ -753,7 +753,7 @@ Public Class frmOrdine
         ' An empty result clears the selection. Add and confirm then refuse with "selezionare un
         ' cliente".
         If ChoosedCostumer <> "" Then
-            cmbCodiceCliente.SelectedValue = ChoosedCostumer
+            cmbCodiceCliente.SelectedValue = CInt(ChoosedCostumer)
         Else
             cmbCodiceCliente.SelectedIndex = -1
         End If
