@@ -39,7 +39,7 @@ Public Class frmRicetta
             If drRead.Item("IDArticoloProdotto") Is DBNull.Value Then
                 cmbArticolo.SelectedValue = Nothing
             Else
-                cmbArticolo.SelectedValue = CType(drRead.Item("IDArticoloProdotto"), Long)
+                cmbArticolo.SelectedValue = CType(drRead.Item("IDArticoloProdotto"), Integer)
                 ImpostaCodiceCorrettoRicetta()
             End If
 
@@ -222,12 +222,12 @@ Public Class frmRicetta
             cmd.Parameters("@Evento4").Value = txtEvento4.Text
             cmd.Parameters("@EtichettaTipo").Value = txtEtichettaTipo.Text
 
-            ' After either the insert or the update the ID is reread from cmdLeggiUtlimoIDRicetta
-            ' into txtID; a non-empty txtID sends every later save to cmdModificaRicetta.
+            ' After the insert the new ID is read from cmdLeggiUtlimoIDRicetta into txtID; a
+            ' non-empty txtID sends every later save to cmdModificaRicetta.
             cmd.ExecuteNonQuery()
 
             ' Aggiorno l'ID nel caso fosse stata una nuova ricetta
-            txtID.Text = frmMain.cmdLeggiUtlimoIDRicetta.ExecuteScalar()
+            If cmd Is frmMain.cmdCreaRicetta Then txtID.Text = frmMain.cmdLeggiUtlimoIDRicetta.ExecuteScalar()
 
             Return True
         Catch ex As Exception
@@ -626,7 +626,7 @@ Public Class frmRicetta
                 If drRead.Item("IDArticolo") Is Nothing Then
                     cmbArticoloDettaglio.SelectedValue = Nothing
                 Else
-                    cmbArticoloDettaglio.SelectedValue = CLng(drRead.Item("IDArticolo"))
+                    cmbArticoloDettaglio.SelectedValue = CInt(drRead.Item("IDArticolo"))
                     ImpostaCodiceCorrettoDettaglio()
                 End If
             End If
