@@ -9,8 +9,10 @@ DELIMITER //
 -- once with Direzione 1 and once with -1, after seeding tmpAlbero with the chosen lot at Livello 0.
 -- Walks Lotto_Lotto from the rows of the user at level Livello, one level at a time, and adds to
 -- tmpAlbero each lot reached: Direzione 1 the lots made from it (Livello 1, 2, ...), -1 the lots it
--- was made from (Livello -1, -2, ...). QtaUtil is the quantity on the link that reached the lot.
--- A lot already in the tree on that side (or the seed) is not added again, so a loop ends.
+-- was made from (Livello -1, -2, ...). A lot already in the tree on that side (or the seed) is not
+-- added again, so a loop ends; a lot reached from several lots of one level gets one row, whose
+-- QtaUtil is the sum of the quantities on those links (the documents grid sums document lines per
+-- tmpAlbero row, so a lot must not be there twice).
 CREATE PROCEDURE elementi(IN IDUtente INT, IN Livello INT, IN Direzione INT)
 BEGIN
     DECLARE lv INT DEFAULT Livello;
@@ -19,21 +21,21 @@ BEGIN
 
     WHILE aggiunti > 0 DO
         INSERT INTO tmpAlbero (IDUtente, IDLotto, Livello, QtaUtil)
-        SELECT IDUtente,
-               CASE WHEN dir = 1 THEN ll.IDLottoOut ELSE ll.IDLottoIN END,
-               lv + dir,
-               ll.Qta
-        FROM tmpAlbero t
-        INNER JOIN Lotto_Lotto ll
-                ON (dir = 1 AND ll.IDLottoIN = t.IDLotto)
-                OR (dir = -1 AND ll.IDLottoOut = t.IDLotto)
-        WHERE t.IDUtente = IDUtente
-          AND t.Livello = lv
-          AND NOT EXISTS (SELECT 1
+        SELECT IDUtente, r.IDLotto, lv + dir, SUM(r.Qta)
+        FROM (SELECT CASE WHEN dir = 1 THEN ll.IDLottoOut ELSE ll.IDLottoIN END AS IDLotto,
+                     ll.Qta
+              FROM Lotto_Lotto ll
+              WHERE EXISTS (SELECT 1
+                            FROM tmpAlbero t
+                            WHERE t.IDUtente = IDUtente
+                              AND t.Livello = lv
+                              AND t.IDLotto = CASE WHEN dir = 1 THEN ll.IDLottoIN ELSE ll.IDLottoOut END)) r
+        WHERE NOT EXISTS (SELECT 1
                           FROM tmpAlbero x
                           WHERE x.IDUtente = IDUtente
-                            AND x.IDLotto = CASE WHEN dir = 1 THEN ll.IDLottoOut ELSE ll.IDLottoIN END
-                            AND (x.Livello = 0 OR SIGN(x.Livello) = dir));
+                            AND x.IDLotto = r.IDLotto
+                            AND (x.Livello = 0 OR SIGN(x.Livello) = dir))
+        GROUP BY r.IDLotto;
         SET aggiunti = ROW_COUNT();
         SET lv = lv + dir;
     END WHILE;

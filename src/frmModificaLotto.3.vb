@@ -183,7 +183,7 @@ Partial Public Class frmModificaLotto
                 res2 = frmMain.cmdLeggiArticolo.ExecuteReader()
                 If res2.Read Then
                     txtGestionale.Text = CStr(res2("CodiceGestionale"))
-                    cmbArticolo.SelectedValue = CLng(res2("Codice"))
+                    cmbArticolo.SelectedValue = CInt(res2("Codice"))
                     ImpostaCodificaArticolo(txtGestionale.Text)
                     res2.Close()
                 End If

@@ -199,10 +199,11 @@ Public Class frmScegliLotto
 	End Sub
 	''' <summary>
 	''' The fields must be set before ShowDialog, because Load reads them. CodiceLotto stays Nothing
-	''' if the dialog closes without a choice.
+	''' and IDLotto -1 if the dialog closes without a choice.
 	''' </summary>
 	Public Sub avvia(ByVal strCodiceArticolo As String, ByVal blnSoloLottiConMovimenti As Boolean, Optional ByVal TipoVisualizzazione As TipoVisualizzazioneGrigliaSceltaLotto = TipoVisualizzazioneGrigliaSceltaLotto.Altro, Optional ByVal EscludiEsauriti As Boolean = True)
 		mCodice = Nothing
+		mIDLotto = -1
 		mDataScadenza = Nothing
 		mCodiceArticolo = strCodiceArticolo
 		blnSoloLottiMovimentati = blnSoloLottiConMovimenti

@@ -52,11 +52,17 @@ Public Class RicetteTest
         Throw New TimeoutException("nessun messaggio")
     End Function
 
-    ''' <summary>Makes the row whose column has this value current, as a click on it does.</summary>
+    ''' <summary>Makes the record whose column has this value current, as a click on it does.</summary>
     Friend Shared Sub ScegliRiga(g As Janus.Windows.GridEX.GridEX, colonna As String, valore As Object)
         UI(Sub()
-               Dim righe = g.GetRows()
-               g.Row = Array.FindIndex(righe, Function(x) Object.Equals(CStr(x.Cells(colonna).Value), CStr(valore)))
+               For p = 0 To g.RowCount - 1
+                   Dim r = g.GetRow(p)
+                   If r IsNot Nothing AndAlso r.RowType = Janus.Windows.GridEX.RowType.Record AndAlso CStr(r.Cells(colonna).Value) = CStr(valore) Then
+                       g.Row = p
+                       Return
+                   End If
+               Next
+               Throw New ArgumentException("riga non trovata: " & colonna & " = " & CStr(valore))
            End Sub)
     End Sub
 
@@ -85,7 +91,7 @@ Public Class RicetteTest
     ''' Enters a recipe through btnRicette > Nuovo (frmRicetta): header and ingredients (code,
     ''' article, quantity), then closes the dialog; returns the new recipe's ID.
     ''' </summary>
-    Private Shared Function NuovaRicetta(descrizione As String, tipologia As String, prodotto As Integer,
+    Friend Shared Function NuovaRicetta(descrizione As String, tipologia As String, prodotto As Integer,
                                          ParamArray ingredienti() As Object) As Integer
         Dim f = Ricette()
         Dim r = Avvia(Sub() f.btnNuovo.PerformClick())

@@ -19,6 +19,17 @@ Namespace Janus.Windows.GridEX
             sb.Value = Math.Max(sb.Minimum, Math.Min(i * RowTemplate.Height, sb.Maximum))
             GetType(ScrollBar).GetMethod("OnScroll", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(sb, {New ScrollEventArgs(ScrollEventType.ThumbPosition, sb.Value)})
         End Sub
+        ' Under Mono the grid drops its current cell while it rebinds on handle creation (a form shown
+        ' after its grid was filled); for the user the current row has not changed.
+        Friend Rebinding As Boolean
+        Protected Overrides Sub OnHandleCreated(e As EventArgs)
+            Rebinding = True
+            Try
+                MyBase.OnHandleCreated(e)
+            Finally
+                Rebinding = False
+            End Try
+        End Sub
     End Class
 
     Public Class GridEX
@@ -444,6 +455,8 @@ Namespace Janus.Windows.GridEX
             If r IsNot Nothing Then
                 Dim c = r.Table.Columns(name)
                 If value Is Nothing OrElse (TypeOf value Is String AndAlso CStr(value) = "" AndAlso c.DataType IsNot GetType(String)) Then value = DBNull.Value
+                ' Writing back the value the record holds (a cell passed ByRef) leaves the record alone.
+                If Object.Equals(r(c), value) Then Return
                 r(c) = value
                 Return
             End If
@@ -1058,7 +1071,7 @@ Namespace Janus.Windows.GridEX
         End Function
 
         Private Sub dgv_CurrentCellChanged(sender As Object, e As EventArgs) Handles dgv.CurrentCellChanged
-            If Not suppress Then CurrentMaybeChanged(True)
+            If Not suppress AndAlso Not dgv.Rebinding Then CurrentMaybeChanged(True)
         End Sub
 
         Private Sub dgv_ColumnHeaderMouseClick(sender As Object, e As DataGridViewCellMouseEventArgs) Handles dgv.ColumnHeaderMouseClick
