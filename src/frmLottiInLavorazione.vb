@@ -83,6 +83,8 @@ Public Class frmLottiInLavorazione
         Dim frmModificaMP As frmAddLottoMP
         Dim frmModificaPF As frmAddLottoPF
 
+        ' Only a lot row can be edited (an empty list or the filter row has none).
+        If DataGridArticoli.CurrentRow Is Nothing OrElse DataGridArticoli.CurrentRow.RowType <> RowType.Record Then Exit Sub
         ' A batch without a processing type opens the general edit dialog. Type 1 and type 5 get
         ' their own dialogs.
         If DataGridArticoli.CurrentRow.Cells("TipoLavorazione").Value Is DBNull.Value Then

@@ -272,6 +272,21 @@ Public Class TrasformazioniTest
     End Sub
 
     <Fact>
+    Public Sub ModificaSenzaUnLottoNonApreNulla()
+        Premi("btnLottiInLavorazione")
+        Dim f = Attendi(Of frmLottiInLavorazione)()
+        ' A filter no lot matches: no lot row to edit.
+        UI(Sub()
+               f.DataGridArticoli.Row = -2
+               f.DataGridArticoli.CurrentRow.Cells("Lotto").Value = "nessun lotto"
+           End Sub)
+        Assert.Equal("", Colonna(f.DataGridArticoli, "ID"))
+        Finito(Avvia(Sub() f.btnModifica.PerformClick()))
+        Assert.True(UI(Function() f.Visible AndAlso Not Application.OpenForms.OfType(Of frmModificaLotto)().Any()))
+        UI(Sub() f.Close())
+    End Sub
+
+    <Fact>
     Public Sub SceltaLottoNeiSuoiModi()
         Dim l = Filiera("SC", "4004")
         Dim fornitore = CInt(Valore("SELECT Codice FROM Cliente WHERE CodiceGestionale = '4004'"))
