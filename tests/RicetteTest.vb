@@ -295,4 +295,24 @@ Public Class RicetteTest
         Finito(r)
         Assert.Equal(0L, CLng(Valore("SELECT COUNT(*) FROM Ricetta WHERE Descrizione = 'RR regole'")))
     End Sub
+    <Fact>
+    Public Sub IngredienteNonPuoEssereIlProdottoNeUnoGiaPresente()
+        Dim prodotto = NuovoArticolo("RI-SUGO", "Sugo ingredienti", "2", "21")
+        Dim pomodoro = NuovoArticolo("RI-POM", "Pomodoro ingredienti", "1", "11")
+        Dim id = NuovaRicetta("RI ragu", "2", prodotto, "RI-POM", pomodoro, "2")
+        Dim r As IAsyncResult = Nothing
+        Dim ric = ApriRicetta(id, r)
+        For Each caso In {Tuple.Create(prodotto, "ingrediente di se stesso"), Tuple.Create(pomodoro, "già presente come ingrediente")}
+            Dim c = Avvia(Sub() ric.cmdCercaArticoloDettaglio.PerformClick())
+            Dim art = Attendi(Of frmScegliArticolo)()
+            ScegliRiga(art.grdArticolo, "Codice", caso.Item1)
+            UI(Sub() art.btnOK.PerformClick())
+            Assert.Contains(caso.Item2, ChiudiMessaggio())
+            Finito(c)
+            Assert.Equal("", UI(Function() ric.txtGestionaleDettaglio.Text))
+        Next
+        UI(Sub() ric.cmdAnnulla.PerformClick())
+        Finito(r)
+        Assert.Equal("RI-POM=2", Ingredienti(id))
+    End Sub
 End Class
