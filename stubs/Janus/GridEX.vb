@@ -24,6 +24,17 @@ Namespace Janus.Windows.GridEX
         ' first row: the grid's current row would change (and SelectionChanged be raised) by itself.
         Protected Overrides Sub OnBindingContextChanged(e As EventArgs)
         End Sub
+        ' Under Mono the grid drops its current cell while it rebinds on handle creation (a form shown
+        ' after its grid was filled); for the user the current row has not changed.
+        Friend Rebinding As Boolean
+        Protected Overrides Sub OnHandleCreated(e As EventArgs)
+            Rebinding = True
+            Try
+                MyBase.OnHandleCreated(e)
+            Finally
+                Rebinding = False
+            End Try
+        End Sub
     End Class
 
     Public Class GridEX
@@ -449,6 +460,8 @@ Namespace Janus.Windows.GridEX
             If r IsNot Nothing Then
                 Dim c = r.Table.Columns(name)
                 If value Is Nothing OrElse (TypeOf value Is String AndAlso CStr(value) = "" AndAlso c.DataType IsNot GetType(String)) Then value = DBNull.Value
+                ' Writing back the value the record holds (a cell passed ByRef) leaves the record alone.
+                If Object.Equals(r(c), value) Then Return
                 r(c) = value
                 Return
             End If
@@ -1063,7 +1076,7 @@ Namespace Janus.Windows.GridEX
         End Function
 
         Private Sub dgv_CurrentCellChanged(sender As Object, e As EventArgs) Handles dgv.CurrentCellChanged
-            If Not suppress Then CurrentMaybeChanged(True)
+            If Not suppress AndAlso Not dgv.Rebinding Then CurrentMaybeChanged(True)
         End Sub
 
         Private Sub dgv_ColumnHeaderMouseClick(sender As Object, e As DataGridViewCellMouseEventArgs) Handles dgv.ColumnHeaderMouseClick
