@@ -319,7 +319,7 @@ Public Class frmAddLottoMP
         codice = CLng(frmMain.cmdTrovaCodiceArticoloDaCodiceGestionale.ExecuteScalar)
         frmMain.MDBConnection.Close()
         If codice <> 0 Then
-            cmbArticolo.SelectedValue = codice
+            cmbArticolo.SelectedValue = CInt(codice)
             txtQuantita.Focus()
         Else
             cmbArticolo.SelectedItem = -1

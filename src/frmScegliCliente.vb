@@ -15,13 +15,14 @@ Public Class frmScegliCliente
 
     Private blnSoloFornitori As Boolean
     Private TipoVisualizzazioneScelta As TipoVisualizzazioneGrigliaCliente
-    Private mCodiceCliente As String
+    Private mCodiceCliente As Object
     Private mCodiceGestionale As String
 
     ''' <summary>
-    ''' The chosen Cliente.Codice as text; Nothing when the dialog was closed without a choice.
+    ''' The chosen Cliente.Codice (an Integer, as the callers' supplier combos hold it, which
+    ''' they also write as text); Nothing when the dialog was closed without a choice.
     ''' </summary>
-    Public ReadOnly Property CodiceCliente() As String
+    Public ReadOnly Property CodiceCliente() As Object
         Get
             Return mCodiceCliente
         End Get
@@ -110,7 +111,7 @@ Public Class frmScegliCliente
     End Sub
 
     Private Sub conferma()
-        mCodiceCliente = CStr(grdCliente.GetValue("Codice"))
+        mCodiceCliente = grdCliente.GetValue("Codice")
         If grdCliente.GetValue("CodiceGestionale") Is DBNull.Value Then
             mCodiceGestionale = ""
         Else
