@@ -32,6 +32,43 @@ Public Class LottiTest
         ChiudiLista()
     End Sub
 
+    <Fact>
+    Public Sub LottoDiProdottoFinitoConLottoDiOrigine()
+        ' The origin lot is a lot of the same article (the screen keeps its article).
+        Articolo(9202, "L-PF2", "Formaggio lotti", "1", "31")
+        Fornitore(9201, "40201", "Caseificio dei lotti")
+        Dim origine = NuovoLottoMP("L-PF2", 9201, "LT5", "200", "DDT 9")
+        Premi("btnPF")
+        Dim f = Attendi(Of frmAddLottoPF)()
+        UI(Sub()
+               f.txtGestionale.Text = "L-PF2"
+               Tasto(f.txtGestionale, Keys.Enter)
+           End Sub)
+        Scegli(Of frmScegliLotto)(f.cmdScegliLottoOrigine, Function(s) s.grdLotto, "ID", origine, Function(s) s.btnOK)
+        UI(Sub()
+               Assert.Equal("LT5.1", f.txtLottoOrigine.Text)
+               f.txtLotto.Text = "PF-T2"
+               f.txtQuantita.Text = "40"
+           End Sub)
+        Assert.Null(Clic(f.btnConferma))
+        Dim id = CInt(Valore("SELECT ID FROM Lotto WHERE Lotto = 'PF-T2' AND CodArt = 9202"))
+        Assert.Equal("5", Valore("SELECT TipoLavorazione FROM Lotto WHERE ID = @p0", id))
+        Assert.Equal(40D, CDec(Valore("SELECT Qta FROM Lotto_Lotto WHERE IDLottoIN = @p0 AND IDLottoOut = @p1", origine, id)))
+        Assert.Equal(40.0, CDbl(Valore("SELECT Quantita FROM Movimenti WHERE IDLotto = @p0 AND Stato = 'C' AND NoteLotto = 'CPF'", id)))
+
+        ' Edit from the lot list: the new quantity goes to the lot, its link and its load movement.
+        Dim m = ApriDaLista(Of frmAddLottoPF)(id)
+        UI(Sub()
+               Assert.Equal("LT5.1", m.txtLottoOrigine.Text)
+               m.txtQuantita.Text = "35"
+           End Sub)
+        Assert.Null(Clic(m.btnConferma))
+        ChiudiLista()
+        Assert.Equal(35D, CDec(Valore("SELECT Qta FROM Lotto WHERE ID = @p0", id)))
+        Assert.Equal("35.0000", CStr(Valore("SELECT GROUP_CONCAT(Qta) FROM Lotto_Lotto WHERE IDLottoOut = @p0", id)))
+        Assert.Equal("35", CStr(Valore("SELECT GROUP_CONCAT(Quantita) FROM Movimenti WHERE IDLotto = @p0", id)))
+    End Sub
+
 #End Region
 
 #Region "Data and helpers"
@@ -48,7 +85,7 @@ Public Class LottiTest
     End Sub
 
     ''' <summary>A raw-material lot entered on the btnMP screen: article by its code and Enter,
-    ''' supplier from the picker, the supplier's lot number, quantity and DDT; returns its ID.</summary>
+    ''' supplier from the picker, the supplier's lot number, quantity, DDT and expiry; returns its ID.</summary>
     Private Shared Function NuovoLottoMP(gestionale As String, fornitore As Integer, lottoFornitore As String, qta As String, ddt As String) As Integer
         Premi("btnMP")
         Dim f = Attendi(Of frmAddLottoMP)()
@@ -56,22 +93,30 @@ Public Class LottiTest
                f.txtGestionale.Text = gestionale
                Tasto(f.txtGestionale, Keys.Enter)
            End Sub)
-        Dim r = Avvia(Sub() f.cmdScegliFornitore.PerformClick())
-        Dim scelta = Attendi(Of frmScegliCliente)()
-        UI(Sub()
-               VaiA(scelta.grdCliente, "Codice", fornitore)
-               scelta.btnOK.PerformClick()
-           End Sub)
-        Finito(r)
+        Scegli(Of frmScegliCliente)(f.cmdScegliFornitore, Function(s) s.grdCliente, "Codice", fornitore, Function(s) s.btnOK)
         UI(Sub()
                f.txtRifLottoFornitore.Text = lottoFornitore
                f.txtQuantita.Text = qta
                f.txtRifDDT.Text = ddt
+               f.dtaScadenza.Checked = True
+               f.dtaScadenza.Value = Today.AddMonths(6)
            End Sub)
         Assert.Null(Clic(f.btnConferma))
         UI(Sub() f.Close())
         Return CInt(Valore("SELECT MAX(ID) FROM Lotto WHERE CodArt = (SELECT Codice FROM Articolo WHERE CodiceGestionale = @p0)", gestionale))
     End Function
+
+    ''' <summary>Presses a button that opens a picker, makes current the row whose column holds
+    ''' the value and confirms.</summary>
+    Private Shared Sub Scegli(Of T As Form)(pulsante As Control, griglia As Func(Of T, Janus.Windows.GridEX.GridEX), colonna As String, valore As Object, ok As Func(Of T, Control))
+        Dim r = Avvia(Sub() DirectCast(pulsante, Button).PerformClick())
+        Dim s = Attendi(Of T)()
+        UI(Sub()
+               VaiA(griglia(s), colonna, valore)
+               DirectCast(ok(s), Button).PerformClick()
+           End Sub)
+        Finito(r)
+    End Sub
 
     ''' <summary>Opens the lot list, selects the lot and presses Modifica; returns the screen it
     ''' opens (a modal dialog, so the list waits for it).</summary>
