@@ -51,11 +51,10 @@ Partial Public Class frmAddLotto
 
 
                     End Select
-                    ' The grid is reloaded only in this branch. Without the lot code prompt, the
-                    ' grid keeps its old totals.
-                    CaricaGriglia()
 
                 End If
+                ' The grid shows the new link and the next proposal reads its totals.
+                CaricaGriglia()
 
 
                 ' When there is no current row, decGiacenzaLotto stays 0, so any positive quantity

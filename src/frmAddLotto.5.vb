@@ -134,7 +134,7 @@ Partial Public Class frmAddLotto
 
         If grdTrasformazioni.CurrentRow Is Nothing Then
             IDArticoloProdotto = Nothing
-        ElseIf grdTrasformazioni.CurrentRow.RowType = Janus.Windows.GridEX.RowType.RecordRoot Then
+        ElseIf grdTrasformazioni.CurrentRow.RowType = Janus.Windows.GridEX.RowType.GroupHeader Then
             ' A root row takes the article from its first child record, while a detail row uses
             ' its own. A null IDArticolo clears the lot grid.
             If grdTrasformazioni.GetValue("IDArticolo") IsNot DBNull.Value Then

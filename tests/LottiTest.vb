@@ -7,6 +7,16 @@ Imports Zalsarex
 ''' </summary>
 Public Class LottiTest
 
+    ''' <summary>Each test starts from the main window alone: what an earlier failed test left
+    ''' open is closed, the innermost first.</summary>
+    Public Sub New()
+        UI(Sub()
+               For Each f In Application.OpenForms.Cast(Of Form)().Reverse().ToList()
+                   If f IsNot Main Then f.Close()
+               Next
+           End Sub)
+    End Sub
+
 #Region "Jobs"
 
     <Fact>
@@ -69,6 +79,58 @@ Public Class LottiTest
         Assert.Equal("35", CStr(Valore("SELECT GROUP_CONCAT(Quantita) FROM Movimenti WHERE IDLotto = @p0", id)))
     End Sub
 
+    <Fact>
+    Public Sub LottoSemilavoratoDaRicettaConLottiDiOrigine()
+        Articolo(9301, "L-MP3A", "Pomodoro lotti", "1", "11")
+        Articolo(9302, "L-MP3B", "Sale lotti", "1", "11")
+        Articolo(9303, "L-MP3C", "Basilico lotti", "1", "11")
+        Articolo(9304, "L-SL3", "Sugo lotti", "1", "21")
+        Fornitore(9301, "40301", "Orto dei lotti")
+        Dim pomodoro = NuovoLottoMP("L-MP3A", 9301, "PO1", "100", "DDT 1")
+        Dim sale = NuovoLottoMP("L-MP3B", 9301, "SA1", "50", "DDT 1")
+        Dim basilico = NuovoLottoMP("L-MP3C", 9301, "BA1", "30", "DDT 1")
+        ' 2 runs of 10 kg; per run 5 kg of tomato and 2 kg of salt.
+        Dim ricetta = NuovaRicetta("Sugo dei lotti", "2", "L-SL3", "10", "2", {"L-MP3A", "5", "L-MP3B", "2"})
+
+        Dim f = NuovoLottoDaRicetta(ricetta)
+        Dim id = CInt(UI(Function() f.txtIDLotto.Text))
+        Assert.StartsWith("CO.", CStr(Valore("SELECT Lotto FROM Lotto WHERE ID = @p0", id)))
+        Assert.Equal(20D, CDec(Valore("SELECT Qta FROM Lotto WHERE ID = @p0", id)))
+        ' The first ingredient's group is current and its lots are listed.
+        Assert.Equal(pomodoro, CInt(UI(Function() f.grdLotto.GetValue("ID"))))
+        UI(Sub() VaiA(f.grdTrasformazioni, "IDArticolo", 9301))
+        Assert.Equal(10D, CDec(UI(Function() f.grdTrasformazioni.GetValue("QtaRichiesta"))))
+        Assert.Equal(10D, CDec(Associa(f, 9301, pomodoro, Nothing)))
+        Associa(f, 9302, sale, "4")
+        Assert.Equal(1, CInt(Valore("SELECT Stato FROM Lotto WHERE ID = @p0", id)))
+
+        ' The salt link removed: the lot is in preparation again.
+        UI(Sub() VaiA(f.grdTrasformazioni, "idLottoIn", sale))
+        Assert.Null(Clic(f.cmdEliminaAssociazione))
+        Assert.Equal(0, CInt(Valore("SELECT COUNT(*) FROM Lotto_Lotto WHERE IDLottoOut = @p0 AND IDLottoIN = @p1", id, sale)))
+        Assert.Equal(0, CInt(Valore("SELECT Stato FROM Lotto WHERE ID = @p0", id)))
+
+        ' Another ingredient, not in the recipe.
+        Dim r = Avvia(Sub() f.btnAggiungiAltroIngrediente.PerformClick())
+        Dim sa = Attendi(Of frmScegliArticolo)()
+        UI(Sub()
+               VaiA(sa.grdArticolo, "Codice", 9303)
+               sa.btnOK.PerformClick()
+           End Sub)
+        Dim sl = Attendi(Of frmScegliLotto)()
+        UI(Sub()
+               VaiA(sl.grdLotto, "ID", basilico)
+               sl.btnOK.PerformClick()
+           End Sub)
+        Quantita("1,5")
+        Finito(r)
+        Assert.Equal(1.5D, CDec(Valore("SELECT Qta FROM Lotto_Lotto WHERE IDLottoOut = @p0 AND IDLottoIN = @p1", id, basilico)))
+        UI(Sub() VaiA(f.grdTrasformazioni, "idLottoIn", basilico))
+        Assert.Equal(0D, CDec(UI(Function() f.grdTrasformazioni.GetValue("QtaRichiesta"))))
+        UI(Sub() f.Close())
+        ChiudiLista()
+    End Sub
+
 #End Region
 
 #Region "Data and helpers"
@@ -118,6 +180,81 @@ Public Class LottiTest
         Finito(r)
     End Sub
 
+    ''' <summary>A recipe entered on the recipes screen: header, then each ingredient (code,
+    ''' quantity per run) by its code and Enter; returns its ID.</summary>
+    Private Shared Function NuovaRicetta(descrizione As String, tipologia As String, prodotto As String, resaPerGiro As String, giri As String, ingredienti As String()) As Integer
+        Premi("btnRicette")
+        Dim elenco = Attendi(Of frmRicette)()
+        Dim r = Avvia(Sub() elenco.btnNuovo.PerformClick())
+        Dim f = Attendi(Of frmRicetta)()
+        UI(Sub()
+               f.txtRicetta.Text = descrizione
+               f.cmbTipologia.SelectedValue = tipologia
+               f.txtGestionale.Text = prodotto
+               Tasto(f.txtGestionale, Keys.Enter)
+               f.txtResaAttesa.Text = resaPerGiro
+               f.txtGiriStandard.Text = giri
+               f.txtDurataMesi.Text = "3"
+           End Sub)
+        For i = 0 To ingredienti.Length - 1 Step 2
+            Dim codice = ingredienti(i), qta = ingredienti(i + 1)
+            UI(Sub()
+                   f.txtGestionaleDettaglio.Text = codice
+                   Tasto(f.txtGestionaleDettaglio, Keys.Enter)
+                   f.txtQuantitaDettaglio.Text = qta
+               End Sub)
+            ' The first ingredient asks to save the new recipe first.
+            Clic(f.cmdAggiungiDettaglio)
+        Next
+        UI(Sub() f.cmdAnnulla.PerformClick())
+        Finito(r)
+        UI(Sub() elenco.Close())
+        Return CInt(Valore("SELECT MAX(ID) FROM Ricetta WHERE Descrizione = @p0 AND (SELECT COUNT(*) FROM RicettaDettaglio d WHERE d.IDRicetta = Ricetta.ID) = @p1", descrizione, ingredienti.Length \ 2))
+    End Function
+
+    ''' <summary>A semi-finished lot from the lot list's Nuovo: the recipe from the picker, then
+    ''' Conferma, which saves it and shows its ingredients; returns the screen, left open.</summary>
+    Private Shared Function NuovoLottoDaRicetta(ricetta As Integer) As frmAddLotto
+        Premi("btnLotti")
+        Dim lista = Attendi(Of frmLotti)()
+        modifica = Avvia(Sub() lista.btnNuovo.PerformClick())
+        Dim f = Attendi(Of frmAddLotto)()
+        Scegli(Of frmScegliRicetta)(f.cmdScegliRicetta, Function(s) s.grdRicetta, "ID", ricetta, Function(s) s.btnOK)
+        ' "Si vuole indicare i lotti di origine?" answered Yes.
+        Dim r = Avvia(Sub() f.btnConferma.PerformClick())
+        Assert.Contains("lotti di origine", Rispondi(DialogResult.Yes))
+        Finito(r)
+        Return f
+    End Function
+
+    ''' <summary>Links an origin lot to the lot of the screen as the user does: the ingredient's
+    ''' row, then a double click on the lot and its quantity (Nothing keeps the one proposed);
+    ''' returns the quantity proposed.</summary>
+    Private Shared Function Associa(f As Form, ingrediente As Integer, lotto As Integer, qta As String) As String
+        Dim trasformazioni = DirectCast(f.Controls.Find("grdTrasformazioni", True).Single(), Janus.Windows.GridEX.GridEX)
+        Dim lotti = DirectCast(f.Controls.Find("grdLotto", True).Single(), Janus.Windows.GridEX.GridEX)
+        UI(Sub()
+               VaiA(trasformazioni, "IDArticolo", ingrediente)
+               VaiA(lotti, "ID", lotto)
+           End Sub)
+        Dim r = Avvia(Sub() DoppioClic(lotti))
+        Dim proposta = Quantita(qta)
+        Finito(r)
+        Return proposta
+    End Function
+
+    ''' <summary>Answers the quantity dialog (Nothing keeps the quantity proposed); returns the
+    ''' quantity proposed.</summary>
+    Private Shared Function Quantita(qta As String) As String
+        Dim d = Attendi(Of frmNuovaQta)()
+        Return UI(Function()
+                      Dim proposta = d.txtQta.Text
+                      If qta IsNot Nothing Then d.txtQta.Text = qta
+                      d.btnOK.PerformClick()
+                      Return proposta
+                  End Function)
+    End Function
+
     ''' <summary>Opens the lot list, selects the lot and presses Modifica; returns the screen it
     ''' opens (a modal dialog, so the list waits for it).</summary>
     Private Shared Function ApriDaLista(Of T As Form)(idLotto As Integer) As T
@@ -161,12 +298,25 @@ Public Class LottiTest
         GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
     End Sub
 
-    ''' <summary>Makes current the grid row whose column holds the value.</summary>
-    Private Shared Sub VaiA(g As Janus.Windows.GridEX.GridEX, colonna As String, valore As Object)
+    ''' <summary>Makes current the grid row whose column holds the value; a row in a closed group
+    ''' is reached as the user does, opening the group with a click on its header.</summary>
+    Private Shared Sub VaiA(g As Janus.Windows.GridEX.GridEX, colonna As String, valore As Object, Optional aperto As Boolean = False)
+        Dim uguale = Function(riga As Janus.Windows.GridEX.GridEXRow) CStr(riga.Cells(colonna).Value) = CStr(valore)
         For i = 0 To g.RowCount - 1
             Dim riga = g.GetRow(i)
-            If riga.RowType = Janus.Windows.GridEX.RowType.Record AndAlso CStr(riga.Cells(colonna).Value) = CStr(valore) Then
+            If riga.RowType = Janus.Windows.GridEX.RowType.Record AndAlso uguale(riga) Then
                 g.Row = i
+                Return
+            End If
+        Next
+        For i = 0 To If(aperto, -1, g.RowCount - 1)
+            Dim riga = g.GetRow(i)
+            If riga.RowType = Janus.Windows.GridEX.RowType.GroupHeader AndAlso riga.GetChildRecords().Any(uguale) Then
+                g.Row = i
+                Dim campo = Function(nome As String) g.GetType().GetField(nome, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(g)
+                Dim indice = DirectCast(campo("display"), IList).IndexOf(riga)
+                GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(campo("_dgv"), {New DataGridViewCellEventArgs(0, indice)})
+                VaiA(g, colonna, valore, True)
                 Return
             End If
         Next
