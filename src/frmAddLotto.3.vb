@@ -440,7 +440,7 @@ Partial Public Class frmAddLotto
         If intCodiceArticolo <> 0 Then
             'articolo trovato
 
-            cmbArticolo.SelectedValue = intCodiceArticolo
+            cmbArticolo.SelectedValue = CInt(intCodiceArticolo)
             ' Once the article is found, the cursor moves to the quantity.
             txtQuantita.Focus()
         Else

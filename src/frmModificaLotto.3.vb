@@ -143,7 +143,7 @@ Partial Public Class frmModificaLotto
         frmMain.MDBConnection.Close()
 
         If lng <> 0 Then
-            cmbArticolo.SelectedValue = lng
+            cmbArticolo.SelectedValue = CInt(lng)
             txtQuantita.Focus()
         Else
             cmbArticolo.SelectedItem = -1
@@ -183,7 +183,7 @@ Partial Public Class frmModificaLotto
                 res2 = frmMain.cmdLeggiArticolo.ExecuteReader()
                 If res2.Read Then
                     txtGestionale.Text = CStr(res2("CodiceGestionale"))
-                    cmbArticolo.SelectedValue = CLng(res2("Codice"))
+                    cmbArticolo.SelectedValue = CInt(res2("Codice"))
                     ImpostaCodificaArticolo(txtGestionale.Text)
                     res2.Close()
                 End If
@@ -332,7 +332,7 @@ Partial Public Class frmModificaLotto
     Private Sub cmdScegliRicetta_Click(sender As System.Object, e As System.EventArgs) Handles cmdScegliRicetta.Click
         ' The prefix comes from the picker first. CaricaDescrizioneRicetta may then replace it
         ' according to the recipe type.
-        frmScegliRicetta.avvia(cmbArticolo.SelectedValue)
+        frmScegliRicetta.avvia(CStr(cmbStato.SelectedValue))
         txtIDRicetta.Text = frmScegliRicetta.CodiceRicetta
         txtPrefissoLotto.Text = frmScegliRicetta.PrefissoPerLotto
         CaricaDescrizioneRicetta()

@@ -131,6 +131,56 @@ Public Class LottiTest
         ChiudiLista()
     End Sub
 
+    <Fact>
+    Public Sub LottoSemilavoratoModificato()
+        Articolo(9401, "L-MP4A", "Mele lotti", "1", "11")
+        Articolo(9402, "L-MP4B", "Zucchero lotti", "1", "11")
+        Articolo(9403, "L-MP4C", "Cannella lotti", "1", "11")
+        Articolo(9404, "L-SL4", "Composta lotti", "1", "21")
+        Fornitore(9401, "40401", "Frutteto dei lotti")
+        Dim mele = NuovoLottoMP("L-MP4A", 9401, "ME1", "100", "DDT 2")
+        Dim zucchero = NuovoLottoMP("L-MP4B", 9401, "ZU1", "50", "DDT 2")
+        Dim cannella = NuovoLottoMP("L-MP4C", 9401, "CA1", "10", "DDT 2")
+        Dim ricetta = NuovaRicetta("Composta dei lotti", "2", "L-SL4", "10", "2", {"L-MP4A", "5", "L-MP4B", "2"})
+        Dim f = NuovoLottoDaRicetta(ricetta)
+        Dim id = CInt(UI(Function() f.txtIDLotto.Text))
+        Associa(f, 9401, mele, Nothing)
+        UI(Sub() f.Close())
+        ChiudiLista()
+
+        Dim m = ApriDaLista(Of frmModificaLotto)(id)
+        UI(Sub() Assert.Equal("Composta dei lotti", m.txtRicetta.Text))
+        ' The recipe can be chosen again from the picker, among those of the lot's type.
+        Scegli(Of frmScegliRicetta)(m.cmdScegliRicetta, Function(s) s.grdRicetta, "ID", ricetta, Function(s) s.btnOK)
+        Assert.Equal(4D, CDec(Associa(m, 9402, zucchero, Nothing)))
+        Assert.Equal(1, CInt(Valore("SELECT Stato FROM Lotto WHERE ID = @p0", id)))
+        UI(Sub() VaiA(m.grdTrasformazioni, "idLottoIn", zucchero))
+        Assert.Null(Clic(m.cmdEliminaAssociazione))
+        Assert.Equal(0, CInt(Valore("SELECT Stato FROM Lotto WHERE ID = @p0", id)))
+        Dim r = Avvia(Sub() m.btnAggiungiAltroIngrediente.PerformClick())
+        Dim sa = Attendi(Of frmScegliArticolo)()
+        UI(Sub()
+               VaiA(sa.grdArticolo, "Codice", 9403)
+               sa.btnOK.PerformClick()
+           End Sub)
+        Dim sl = Attendi(Of frmScegliLotto)()
+        UI(Sub()
+               VaiA(sl.grdLotto, "ID", cannella)
+               sl.btnOK.PerformClick()
+           End Sub)
+        Quantita("0,5")
+        Finito(r)
+        UI(Sub() VaiA(m.grdTrasformazioni, "idLottoIn", cannella))
+
+        ' A new quantity saved.
+        UI(Sub() m.txtQuantita.Text = "25")
+        Assert.Null(Clic(m.btnConferma))
+        Assert.Equal(25D, CDec(Valore("SELECT Qta FROM Lotto WHERE ID = @p0", id)))
+        Assert.Equal(9404, CInt(Valore("SELECT CodArt FROM Lotto WHERE ID = @p0", id)))
+        UI(Sub() m.Close())
+        ChiudiLista()
+    End Sub
+
 #End Region
 
 #Region "Data and helpers"

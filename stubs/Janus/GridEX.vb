@@ -19,6 +19,20 @@ Namespace Janus.Windows.GridEX
             sb.Value = Math.Max(sb.Minimum, Math.Min(i * RowTemplate.Height, sb.Maximum))
             GetType(ScrollBar).GetMethod("OnScroll", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(sb, {New ScrollEventArgs(ScrollEventType.ThumbPosition, sb.Value)})
         End Sub
+
+        ' Making the handle rebinds the rows, which moves the current cell away and back: not a
+        ' move of the user's, so the grid does not report it (Creating), only where it ends.
+        Friend Creating As Boolean
+        Friend Event Created As EventHandler
+        Protected Overrides Sub OnHandleCreated(e As EventArgs)
+            Creating = True
+            Try
+                MyBase.OnHandleCreated(e)
+            Finally
+                Creating = False
+            End Try
+            RaiseEvent Created(Me, EventArgs.Empty)
+        End Sub
     End Class
 
     Public Class GridEX
@@ -874,6 +888,9 @@ Namespace Janus.Windows.GridEX
                         Return
                     End If
                     If col.BoundMode = ColumnBoundMode.Bound AndAlso HasField(row.Item, col.DataMember) Then
+                        ' The value the cell holds written back (as VB does with a cell passed ByRef)
+                        ' changes nothing, a read-only column included.
+                        If Object.Equals(ReadField(row.Item, col.DataMember), value) Then Return
                         WriteField(row.Item, col.DataMember, value)
                     Else
                         row.Unbound(col.Key) = value
@@ -1058,7 +1075,11 @@ Namespace Janus.Windows.GridEX
         End Function
 
         Private Sub dgv_CurrentCellChanged(sender As Object, e As EventArgs) Handles dgv.CurrentCellChanged
-            If Not suppress Then CurrentMaybeChanged(True)
+            If Not suppress AndAlso Not dgv.Creating Then CurrentMaybeChanged(True)
+        End Sub
+
+        Private Sub dgv_Created(sender As Object, e As EventArgs) Handles dgv.Created
+            If Not suppress Then CurrentMaybeChanged(False)
         End Sub
 
         Private Sub dgv_ColumnHeaderMouseClick(sender As Object, e As DataGridViewCellMouseEventArgs) Handles dgv.ColumnHeaderMouseClick
