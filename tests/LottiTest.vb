@@ -1,0 +1,398 @@
+Imports System.Reflection
+Imports Zalsarex
+
+''' <summary>
+''' The lot screens: raw-material lots (btnMP), finished-product lots (btnPF), semi-finished lots
+''' made from a recipe (frmAddLotto, frmModificaLotto) and the lot list (btnLotti).
+''' </summary>
+Public Class LottiTest
+
+    ''' <summary>Each test starts from the main window alone: what an earlier failed test left
+    ''' open is closed, the innermost first.</summary>
+    Public Sub New()
+        UI(Sub()
+               For Each f In Application.OpenForms.Cast(Of Form)().Reverse().ToList()
+                   If f IsNot Main Then f.Close()
+               Next
+           End Sub)
+    End Sub
+
+#Region "Jobs"
+
+    <Fact>
+    Public Sub LottoDiMateriaPrimaNuovoEModificato()
+        Articolo(9101, "L-MP1", "Farina lotti", "1", "11")
+        Fornitore(9101, "40101", "Mulino dei lotti")
+        Dim id = NuovoLottoMP("L-MP1", 9101, "FA77", "120", "DDT 5")
+        Assert.Equal("FA77.1", Valore("SELECT Lotto FROM Lotto WHERE ID = @p0", id))
+        Assert.Equal(9101, CInt(Valore("SELECT IDFornitore FROM Lotto WHERE ID = @p0", id)))
+        Assert.Equal("40101", Valore("SELECT CodiceFornitore FROM Lotto WHERE ID = @p0", id))
+        Assert.Equal("DDT 5", Valore("SELECT RifDDT FROM Lotto WHERE ID = @p0", id))
+        Assert.Equal("1", Valore("SELECT TipoLavorazione FROM Lotto WHERE ID = @p0", id))
+
+        ' Edit: from the lot list, as the user does.
+        Dim f = ApriDaLista(Of frmAddLottoMP)(id)
+        UI(Sub()
+               Assert.Equal("FA77.1", f.txtLotto.Text)
+               f.txtQuantita.Text = "95,5"
+           End Sub)
+        Assert.Null(Clic(f.btnConferma))
+        Assert.Equal(95.5D, CDec(Valore("SELECT Qta FROM Lotto WHERE ID = @p0", id)))
+        Assert.Equal(9101, CInt(Valore("SELECT IDFornitore FROM Lotto WHERE ID = @p0", id)))
+        ChiudiLista()
+    End Sub
+
+    <Fact>
+    Public Sub LottoDiProdottoFinitoConLottoDiOrigine()
+        ' The origin lot is a lot of the same article (the screen keeps its article).
+        Articolo(9202, "L-PF2", "Formaggio lotti", "1", "31")
+        Fornitore(9201, "40201", "Caseificio dei lotti")
+        Dim origine = NuovoLottoMP("L-PF2", 9201, "LT5", "200", "DDT 9")
+        Premi("btnPF")
+        Dim f = Attendi(Of frmAddLottoPF)()
+        UI(Sub()
+               f.txtGestionale.Text = "L-PF2"
+               Tasto(f.txtGestionale, Keys.Enter)
+           End Sub)
+        Scegli(Of frmScegliLotto)(f.cmdScegliLottoOrigine, Function(s) s.grdLotto, "ID", origine, Function(s) s.btnOK)
+        UI(Sub()
+               Assert.Equal("LT5.1", f.txtLottoOrigine.Text)
+               f.txtLotto.Text = "PF-T2"
+               f.txtQuantita.Text = "40"
+           End Sub)
+        Assert.Null(Clic(f.btnConferma))
+        Dim id = CInt(Valore("SELECT ID FROM Lotto WHERE Lotto = 'PF-T2' AND CodArt = 9202"))
+        Assert.Equal("5", Valore("SELECT TipoLavorazione FROM Lotto WHERE ID = @p0", id))
+        Assert.Equal(40D, CDec(Valore("SELECT Qta FROM Lotto_Lotto WHERE IDLottoIN = @p0 AND IDLottoOut = @p1", origine, id)))
+        Assert.Equal(40.0, CDbl(Valore("SELECT Quantita FROM Movimenti WHERE IDLotto = @p0 AND Stato = 'C' AND NoteLotto = 'CPF'", id)))
+
+        ' Edit from the lot list: the new quantity goes to the lot, its link and its load movement.
+        Dim m = ApriDaLista(Of frmAddLottoPF)(id)
+        UI(Sub()
+               Assert.Equal("LT5.1", m.txtLottoOrigine.Text)
+               m.txtQuantita.Text = "35"
+           End Sub)
+        Assert.Null(Clic(m.btnConferma))
+        ChiudiLista()
+        Assert.Equal(35D, CDec(Valore("SELECT Qta FROM Lotto WHERE ID = @p0", id)))
+        Assert.Equal("35.0000", CStr(Valore("SELECT GROUP_CONCAT(Qta) FROM Lotto_Lotto WHERE IDLottoOut = @p0", id)))
+        Assert.Equal("35", CStr(Valore("SELECT GROUP_CONCAT(Quantita) FROM Movimenti WHERE IDLotto = @p0", id)))
+    End Sub
+
+    <Fact>
+    Public Sub LottoSemilavoratoDaRicettaConLottiDiOrigine()
+        Articolo(9301, "L-MP3A", "Pomodoro lotti", "1", "11")
+        Articolo(9302, "L-MP3B", "Sale lotti", "1", "11")
+        Articolo(9303, "L-MP3C", "Basilico lotti", "1", "11")
+        Articolo(9304, "L-SL3", "Sugo lotti", "1", "21")
+        Fornitore(9301, "40301", "Orto dei lotti")
+        Dim pomodoro = NuovoLottoMP("L-MP3A", 9301, "PO1", "100", "DDT 1")
+        Dim sale = NuovoLottoMP("L-MP3B", 9301, "SA1", "50", "DDT 1")
+        Dim basilico = NuovoLottoMP("L-MP3C", 9301, "BA1", "30", "DDT 1")
+        ' 2 runs of 10 kg; per run 5 kg of tomato and 2 kg of salt.
+        Dim ricetta = NuovaRicetta("Sugo dei lotti", "2", "L-SL3", "10", "2", {"L-MP3A", "5", "L-MP3B", "2"})
+
+        Dim f = NuovoLottoDaRicetta(ricetta)
+        Dim id = CInt(UI(Function() f.txtIDLotto.Text))
+        Assert.StartsWith("CO.", CStr(Valore("SELECT Lotto FROM Lotto WHERE ID = @p0", id)))
+        Assert.Equal(20D, CDec(Valore("SELECT Qta FROM Lotto WHERE ID = @p0", id)))
+        ' The first ingredient's group is current and its lots are listed.
+        Assert.Equal(pomodoro, CInt(UI(Function() f.grdLotto.GetValue("ID"))))
+        UI(Sub() VaiA(f.grdTrasformazioni, "IDArticolo", 9301))
+        Assert.Equal(10D, CDec(UI(Function() f.grdTrasformazioni.GetValue("QtaRichiesta"))))
+        Assert.Equal(10D, CDec(Associa(f, 9301, pomodoro, Nothing)))
+        Associa(f, 9302, sale, "4")
+        Assert.Equal(1, CInt(Valore("SELECT Stato FROM Lotto WHERE ID = @p0", id)))
+
+        ' The salt link removed: the lot is in preparation again.
+        UI(Sub() VaiA(f.grdTrasformazioni, "idLottoIn", sale))
+        Assert.Null(Clic(f.cmdEliminaAssociazione))
+        Assert.Equal(0, CInt(Valore("SELECT COUNT(*) FROM Lotto_Lotto WHERE IDLottoOut = @p0 AND IDLottoIN = @p1", id, sale)))
+        Assert.Equal(0, CInt(Valore("SELECT Stato FROM Lotto WHERE ID = @p0", id)))
+
+        ' Another ingredient, not in the recipe.
+        Dim r = Avvia(Sub() f.btnAggiungiAltroIngrediente.PerformClick())
+        Dim sa = Attendi(Of frmScegliArticolo)()
+        UI(Sub()
+               VaiA(sa.grdArticolo, "Codice", 9303)
+               sa.btnOK.PerformClick()
+           End Sub)
+        Dim sl = Attendi(Of frmScegliLotto)()
+        UI(Sub()
+               VaiA(sl.grdLotto, "ID", basilico)
+               sl.btnOK.PerformClick()
+           End Sub)
+        Quantita("1,5")
+        Finito(r)
+        Assert.Equal(1.5D, CDec(Valore("SELECT Qta FROM Lotto_Lotto WHERE IDLottoOut = @p0 AND IDLottoIN = @p1", id, basilico)))
+        UI(Sub() VaiA(f.grdTrasformazioni, "idLottoIn", basilico))
+        Assert.Equal(0D, CDec(UI(Function() f.grdTrasformazioni.GetValue("QtaRichiesta"))))
+        UI(Sub() f.Close())
+        ChiudiLista()
+    End Sub
+
+    <Fact>
+    Public Sub LottoSemilavoratoModificato()
+        Articolo(9401, "L-MP4A", "Mele lotti", "1", "11")
+        Articolo(9402, "L-MP4B", "Zucchero lotti", "1", "11")
+        Articolo(9403, "L-MP4C", "Cannella lotti", "1", "11")
+        Articolo(9404, "L-SL4", "Composta lotti", "1", "21")
+        Fornitore(9401, "40401", "Frutteto dei lotti")
+        Dim mele = NuovoLottoMP("L-MP4A", 9401, "ME1", "100", "DDT 2")
+        Dim zucchero = NuovoLottoMP("L-MP4B", 9401, "ZU1", "50", "DDT 2")
+        Dim cannella = NuovoLottoMP("L-MP4C", 9401, "CA1", "10", "DDT 2")
+        Dim ricetta = NuovaRicetta("Composta dei lotti", "2", "L-SL4", "10", "2", {"L-MP4A", "5", "L-MP4B", "2"})
+        Dim f = NuovoLottoDaRicetta(ricetta)
+        Dim id = CInt(UI(Function() f.txtIDLotto.Text))
+        Associa(f, 9401, mele, Nothing)
+        UI(Sub() f.Close())
+        ChiudiLista()
+
+        Dim m = ApriDaLista(Of frmModificaLotto)(id)
+        UI(Sub() Assert.Equal("Composta dei lotti", m.txtRicetta.Text))
+        ' The recipe can be chosen again from the picker, among those of the lot's type.
+        Scegli(Of frmScegliRicetta)(m.cmdScegliRicetta, Function(s) s.grdRicetta, "ID", ricetta, Function(s) s.btnOK)
+        Assert.Equal(4D, CDec(Associa(m, 9402, zucchero, Nothing)))
+        Assert.Equal(1, CInt(Valore("SELECT Stato FROM Lotto WHERE ID = @p0", id)))
+        UI(Sub() VaiA(m.grdTrasformazioni, "idLottoIn", zucchero))
+        Assert.Null(Clic(m.cmdEliminaAssociazione))
+        Assert.Equal(0, CInt(Valore("SELECT Stato FROM Lotto WHERE ID = @p0", id)))
+        Dim r = Avvia(Sub() m.btnAggiungiAltroIngrediente.PerformClick())
+        Dim sa = Attendi(Of frmScegliArticolo)()
+        UI(Sub()
+               VaiA(sa.grdArticolo, "Codice", 9403)
+               sa.btnOK.PerformClick()
+           End Sub)
+        Dim sl = Attendi(Of frmScegliLotto)()
+        UI(Sub()
+               VaiA(sl.grdLotto, "ID", cannella)
+               sl.btnOK.PerformClick()
+           End Sub)
+        Quantita("0,5")
+        Finito(r)
+        UI(Sub() VaiA(m.grdTrasformazioni, "idLottoIn", cannella))
+
+        ' A new quantity saved.
+        UI(Sub() m.txtQuantita.Text = "25")
+        Assert.Null(Clic(m.btnConferma))
+        Assert.Equal(25D, CDec(Valore("SELECT Qta FROM Lotto WHERE ID = @p0", id)))
+        Assert.Equal(9404, CInt(Valore("SELECT CodArt FROM Lotto WHERE ID = @p0", id)))
+        UI(Sub() m.Close())
+        ChiudiLista()
+    End Sub
+
+#End Region
+
+#Region "Data and helpers"
+
+    ''' <summary>An article row, as the articles screen stores it (Categoria is the first digit of
+    ''' SottoCategoria).</summary>
+    Private Shared Sub Articolo(codice As Integer, gestionale As String, descrizione As String, codifica As String, sottoCategoria As String)
+        Valore("INSERT INTO Articolo (Codice, CodiceGestionale, Descrizione, UnitaMisura, Codifica, Categoria, SottoCategoria, Prezzo) VALUES (@p0, @p1, @p2, 'KG', @p3, @p4, @p5, 1)",
+               codice, gestionale, descrizione, codifica, sottoCategoria.Substring(0, 1), sottoCategoria)
+    End Sub
+
+    Private Shared Sub Fornitore(codice As Integer, gestionale As String, ragioneSociale As String)
+        Valore("INSERT INTO Cliente (Codice, CodiceGestionale, RagioneSociale, Tipo) VALUES (@p0, @p1, @p2, 1)", codice, gestionale, ragioneSociale)
+    End Sub
+
+    ''' <summary>A raw-material lot entered on the btnMP screen: article by its code and Enter,
+    ''' supplier from the picker, the supplier's lot number, quantity, DDT and expiry; returns its ID.</summary>
+    Private Shared Function NuovoLottoMP(gestionale As String, fornitore As Integer, lottoFornitore As String, qta As String, ddt As String) As Integer
+        Premi("btnMP")
+        Dim f = Attendi(Of frmAddLottoMP)()
+        UI(Sub()
+               f.txtGestionale.Text = gestionale
+               Tasto(f.txtGestionale, Keys.Enter)
+           End Sub)
+        Scegli(Of frmScegliCliente)(f.cmdScegliFornitore, Function(s) s.grdCliente, "Codice", fornitore, Function(s) s.btnOK)
+        UI(Sub()
+               f.txtRifLottoFornitore.Text = lottoFornitore
+               f.txtQuantita.Text = qta
+               f.txtRifDDT.Text = ddt
+               f.dtaScadenza.Checked = True
+               f.dtaScadenza.Value = Today.AddMonths(6)
+           End Sub)
+        Assert.Null(Clic(f.btnConferma))
+        UI(Sub() f.Close())
+        Return CInt(Valore("SELECT MAX(ID) FROM Lotto WHERE CodArt = (SELECT Codice FROM Articolo WHERE CodiceGestionale = @p0)", gestionale))
+    End Function
+
+    ''' <summary>Presses a button that opens a picker, makes current the row whose column holds
+    ''' the value and confirms.</summary>
+    Private Shared Sub Scegli(Of T As Form)(pulsante As Control, griglia As Func(Of T, Janus.Windows.GridEX.GridEX), colonna As String, valore As Object, ok As Func(Of T, Control))
+        Dim r = Avvia(Sub() DirectCast(pulsante, Button).PerformClick())
+        Dim s = Attendi(Of T)()
+        UI(Sub()
+               VaiA(griglia(s), colonna, valore)
+               DirectCast(ok(s), Button).PerformClick()
+           End Sub)
+        Finito(r)
+    End Sub
+
+    ''' <summary>A recipe entered on the recipes screen: header, then each ingredient (code,
+    ''' quantity per run) by its code and Enter; returns its ID.</summary>
+    Private Shared Function NuovaRicetta(descrizione As String, tipologia As String, prodotto As String, resaPerGiro As String, giri As String, ingredienti As String()) As Integer
+        Premi("btnRicette")
+        Dim elenco = Attendi(Of frmRicette)()
+        Dim r = Avvia(Sub() elenco.btnNuovo.PerformClick())
+        Dim f = Attendi(Of frmRicetta)()
+        UI(Sub()
+               f.txtRicetta.Text = descrizione
+               f.cmbTipologia.SelectedValue = tipologia
+               f.txtGestionale.Text = prodotto
+               Tasto(f.txtGestionale, Keys.Enter)
+               f.txtResaAttesa.Text = resaPerGiro
+               f.txtGiriStandard.Text = giri
+               f.txtDurataMesi.Text = "3"
+           End Sub)
+        For i = 0 To ingredienti.Length - 1 Step 2
+            Dim codice = ingredienti(i), qta = ingredienti(i + 1)
+            UI(Sub()
+                   f.txtGestionaleDettaglio.Text = codice
+                   Tasto(f.txtGestionaleDettaglio, Keys.Enter)
+                   f.txtQuantitaDettaglio.Text = qta
+               End Sub)
+            ' The first ingredient asks to save the new recipe first.
+            Clic(f.cmdAggiungiDettaglio)
+        Next
+        UI(Sub() f.cmdAnnulla.PerformClick())
+        Finito(r)
+        UI(Sub() elenco.Close())
+        Return CInt(Valore("SELECT MAX(ID) FROM Ricetta WHERE Descrizione = @p0 AND (SELECT COUNT(*) FROM RicettaDettaglio d WHERE d.IDRicetta = Ricetta.ID) = @p1", descrizione, ingredienti.Length \ 2))
+    End Function
+
+    ''' <summary>A semi-finished lot from the lot list's Nuovo: the recipe from the picker, then
+    ''' Conferma, which saves it and shows its ingredients; returns the screen, left open.</summary>
+    Private Shared Function NuovoLottoDaRicetta(ricetta As Integer) As frmAddLotto
+        Premi("btnLotti")
+        Dim lista = Attendi(Of frmLotti)()
+        modifica = Avvia(Sub() lista.btnNuovo.PerformClick())
+        Dim f = Attendi(Of frmAddLotto)()
+        Scegli(Of frmScegliRicetta)(f.cmdScegliRicetta, Function(s) s.grdRicetta, "ID", ricetta, Function(s) s.btnOK)
+        ' "Si vuole indicare i lotti di origine?" answered Yes.
+        Dim r = Avvia(Sub() f.btnConferma.PerformClick())
+        Assert.Contains("lotti di origine", Rispondi(DialogResult.Yes))
+        Finito(r)
+        Return f
+    End Function
+
+    ''' <summary>Links an origin lot to the lot of the screen as the user does: the ingredient's
+    ''' row, then a double click on the lot and its quantity (Nothing keeps the one proposed);
+    ''' returns the quantity proposed.</summary>
+    Private Shared Function Associa(f As Form, ingrediente As Integer, lotto As Integer, qta As String) As String
+        Dim trasformazioni = DirectCast(f.Controls.Find("grdTrasformazioni", True).Single(), Janus.Windows.GridEX.GridEX)
+        Dim lotti = DirectCast(f.Controls.Find("grdLotto", True).Single(), Janus.Windows.GridEX.GridEX)
+        UI(Sub()
+               VaiA(trasformazioni, "IDArticolo", ingrediente)
+               VaiA(lotti, "ID", lotto)
+           End Sub)
+        Dim r = Avvia(Sub() DoppioClic(lotti))
+        Dim proposta = Quantita(qta)
+        Finito(r)
+        Return proposta
+    End Function
+
+    ''' <summary>Answers the quantity dialog (Nothing keeps the quantity proposed); returns the
+    ''' quantity proposed.</summary>
+    Private Shared Function Quantita(qta As String) As String
+        Dim d = Attendi(Of frmNuovaQta)()
+        Return UI(Function()
+                      Dim proposta = d.txtQta.Text
+                      If qta IsNot Nothing Then d.txtQta.Text = qta
+                      d.btnOK.PerformClick()
+                      Return proposta
+                  End Function)
+    End Function
+
+    ''' <summary>Opens the lot list, selects the lot and presses Modifica; returns the screen it
+    ''' opens (a modal dialog, so the list waits for it).</summary>
+    Private Shared Function ApriDaLista(Of T As Form)(idLotto As Integer) As T
+        Premi("btnLotti")
+        Dim lista = Attendi(Of frmLotti)()
+        UI(Sub() VaiA(lista.DataGridArticoli, "ID", idLotto))
+        modifica = Avvia(Sub() lista.btnModifica.PerformClick())
+        Return Attendi(Of T)(Function(x) x.Modal)
+    End Function
+
+    Private Shared modifica As IAsyncResult
+
+    ''' <summary>Waits for the Modifica started by ApriDaLista to return and closes the list.</summary>
+    Private Shared Sub ChiudiLista()
+        Finito(modifica)
+        UI(Sub() Global.Zalsarex.My.MyProject.Forms.frmLotti.Close())
+    End Sub
+
+    ''' <summary>Clicks a button and waits for what it runs; closes each message box it shows and
+    ''' returns their texts (Nothing when none).</summary>
+    Private Shared Function Clic(b As Control) As String
+        Dim r = Avvia(Sub() DirectCast(b, Button).PerformClick())
+        Dim testi As String = Nothing
+        Do Until r.IsCompleted
+            If MessaggioAperto() IsNot Nothing Then testi &= If(testi Is Nothing, "", "|") & ChiudiMessaggio()
+            Threading.Thread.Sleep(50)
+        Loop
+        Finito(r)
+        Return testi
+    End Function
+
+    ''' <summary>A key pressed in a control, as the keyboard raises it.</summary>
+    Private Shared Sub Tasto(c As Control, tasto As Keys)
+        Dim e As New KeyEventArgs(tasto)
+        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {e})
+        GetType(Control).GetMethod("OnKeyUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {e})
+    End Sub
+
+    ''' <summary>A double click on a control (a grid row: make it current first).</summary>
+    Private Shared Sub DoppioClic(c As Control)
+        GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>Makes current the grid row whose column holds the value; a row in a closed group
+    ''' is reached as the user does, opening the group with a click on its header.</summary>
+    Private Shared Sub VaiA(g As Janus.Windows.GridEX.GridEX, colonna As String, valore As Object, Optional aperto As Boolean = False)
+        Dim uguale = Function(riga As Janus.Windows.GridEX.GridEXRow) CStr(riga.Cells(colonna).Value) = CStr(valore)
+        For i = 0 To g.RowCount - 1
+            Dim riga = g.GetRow(i)
+            If riga.RowType = Janus.Windows.GridEX.RowType.Record AndAlso uguale(riga) Then
+                g.Row = i
+                Return
+            End If
+        Next
+        For i = 0 To If(aperto, -1, g.RowCount - 1)
+            Dim riga = g.GetRow(i)
+            If riga.RowType = Janus.Windows.GridEX.RowType.GroupHeader AndAlso riga.GetChildRecords().Any(uguale) Then
+                g.Row = i
+                Dim campo = Function(nome As String) g.GetType().GetField(nome, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(g)
+                Dim indice = DirectCast(campo("display"), IList).IndexOf(riga)
+                GetType(DataGridView).GetMethod("OnCellClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(campo("_dgv"), {New DataGridViewCellEventArgs(0, indice)})
+                VaiA(g, colonna, valore, True)
+                Return
+            End If
+        Next
+        Throw New InvalidOperationException("nessuna riga con " & colonna & " = " & CStr(valore))
+    End Sub
+
+    ''' <summary>Answers the open Yes/No message box; returns its text.</summary>
+    Private Shared Function Rispondi(risposta As DialogResult) As String
+        For i = 1 To 300
+            Dim testo = UI(Function()
+                               For Each f As Form In Application.OpenForms
+                                   If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible Then
+                                       Dim s = CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f))
+                                       f.DialogResult = risposta
+                                       f.Close()
+                                       Return s
+                                   End If
+                               Next
+                               Return Nothing
+                           End Function)
+            If testo IsNot Nothing Then Return testo
+            Threading.Thread.Sleep(100)
+        Next
+        Throw New TimeoutException("nessun messaggio")
+    End Function
+
+#End Region
+
+End Class
