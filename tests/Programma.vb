@@ -44,6 +44,9 @@ Public Module Programma
         If Not String.IsNullOrEmpty(porta) Then
             impostazioni("DBSTRConnection") = CStr(impostazioni("DBSTRConnection")).Replace("127.0.0.1,3307", "127.0.0.1," & porta)
         End If
+        ' ORDINIWEB_PORT, when set, is the port tests/run.sh started the web-orders stand-in on.
+        Dim portaWeb = Environment.GetEnvironmentVariable("ORDINIWEB_PORT")
+        If Not String.IsNullOrEmpty(portaWeb) Then impostazioni("WSPath") = CStr(impostazioni("WSPath")).Replace("127.0.0.1:8765/", "127.0.0.1:" & portaWeb & "/")
     End Sub
 
     Public Function UI(Of T)(f As Func(Of T)) As T

@@ -8,8 +8,10 @@ dotnet build tests/Zalsarex.Tests.vbproj -v q -nologo
 . scripts/display.sh
 export LANG=it_IT.UTF-8 LC_ALL=it_IT.UTF-8 MONO_IOMAP=all
 runner=$(ls -d ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48)
-# The web-orders stand-in on WSPath's port, serving run/ordiniweb.json (a test writes it); stopped at the end.
-python3 stubs/OrdiniWeb/ordiniweb.py 8765 run/ordiniweb.json & trap "kill $! 2>/dev/null || true" EXIT
+# The web-orders stand-in, serving run/ordiniweb.json (a test writes it), stopped at the end; on WSPath's
+# port 8765, or beside MARIADB_PORT's when that is set (tests/Programma.vb gives WSPath that port).
+export ORDINIWEB_PORT=${ORDINIWEB_PORT:-$(( ${MARIADB_PORT:-3307} + 5458 ))}
+python3 stubs/OrdiniWeb/ordiniweb.py $ORDINIWEB_PORT run/ordiniweb.json & trap "kill $! 2>/dev/null || true" EXIT
 # Each test class runs in a program of its own, on a new database of db/, as a user starts it.
 esito=0
 for f in tests/*Test.vb; do
