@@ -111,19 +111,7 @@ Public Class LottiTest
         Assert.Equal(0, CInt(Valore("SELECT Stato FROM Lotto WHERE ID = @p0", id)))
 
         ' Another ingredient, not in the recipe.
-        Dim r = Avvia(Sub() f.btnAggiungiAltroIngrediente.PerformClick())
-        Dim sa = Attendi(Of frmScegliArticolo)()
-        UI(Sub()
-               VaiA(sa.grdArticolo, "Codice", 9303)
-               sa.btnOK.PerformClick()
-           End Sub)
-        Dim sl = Attendi(Of frmScegliLotto)()
-        UI(Sub()
-               VaiA(sl.grdLotto, "ID", basilico)
-               sl.btnOK.PerformClick()
-           End Sub)
-        Quantita("1,5")
-        Finito(r)
+        AltroIngrediente(f.btnAggiungiAltroIngrediente, 9303, basilico, "1,5")
         Assert.Equal(1.5D, CDec(Valore("SELECT Qta FROM Lotto_Lotto WHERE IDLottoOut = @p0 AND IDLottoIN = @p1", id, basilico)))
         UI(Sub() VaiA(f.grdTrasformazioni, "idLottoIn", basilico))
         Assert.Equal(0D, CDec(UI(Function() f.grdTrasformazioni.GetValue("QtaRichiesta"))))
@@ -157,19 +145,7 @@ Public Class LottiTest
         UI(Sub() VaiA(m.grdTrasformazioni, "idLottoIn", zucchero))
         Assert.Null(Clic(m.cmdEliminaAssociazione))
         Assert.Equal(0, CInt(Valore("SELECT Stato FROM Lotto WHERE ID = @p0", id)))
-        Dim r = Avvia(Sub() m.btnAggiungiAltroIngrediente.PerformClick())
-        Dim sa = Attendi(Of frmScegliArticolo)()
-        UI(Sub()
-               VaiA(sa.grdArticolo, "Codice", 9403)
-               sa.btnOK.PerformClick()
-           End Sub)
-        Dim sl = Attendi(Of frmScegliLotto)()
-        UI(Sub()
-               VaiA(sl.grdLotto, "ID", cannella)
-               sl.btnOK.PerformClick()
-           End Sub)
-        Quantita("0,5")
-        Finito(r)
+        AltroIngrediente(m.btnAggiungiAltroIngrediente, 9403, cannella, "0,5")
         UI(Sub() VaiA(m.grdTrasformazioni, "idLottoIn", cannella))
 
         ' A new quantity saved.
@@ -179,6 +155,61 @@ Public Class LottiTest
         Assert.Equal(9404, CInt(Valore("SELECT CodArt FROM Lotto WHERE ID = @p0", id)))
         UI(Sub() m.Close())
         ChiudiLista()
+    End Sub
+
+    <Fact>
+    Public Sub ElencoDeiLottiFiltriLegamiEdEsportazione()
+        Articolo(9501, "L-MP5", "Olio lotti", "1", "11")
+        Articolo(9502, "L-SL5", "Pesto lotti", "1", "21")
+        Fornitore(9501, "40501", "Frantoio dei lotti")
+        Dim olio = NuovoLottoMP("L-MP5", 9501, "OL1", "3", "DDT 3")
+        Dim chiuso = NuovoLottoMP("L-MP5", 9501, "OL0", "5", "DDT 1")
+        Dim m = ApriDaLista(Of frmAddLottoMP)(chiuso)
+        UI(Sub() m.chkLottoEsaurito.Checked = True)
+        Assert.Null(Clic(m.btnConferma))
+        ChiudiLista()
+        Dim ricetta = NuovaRicetta("Pesto dei lotti", "2", "L-SL5", "10", "1", {"L-MP5", "3"})
+        Dim f = NuovoLottoDaRicetta(ricetta)
+        Dim pesto = CInt(UI(Function() f.txtIDLotto.Text))
+        Associa(f, 9501, olio, Nothing)
+        UI(Sub() f.Close())
+        ChiudiLista()
+
+        Premi("btnLotti")
+        Dim l = Attendi(Of frmLotti)()
+        Dim g = l.DataGridArticoli
+        ' Lots not marked used up (the box starts checked).
+        Assert.DoesNotContain(chiuso, Righe(g))
+        Assert.Contains(olio, Righe(g))
+        Assert.Contains(pesto, Righe(g))
+        UI(Sub() l.chkLottiNonEsauriti.Checked = False)
+        Assert.Contains(chiuso, Righe(g))
+        ' A double click on a type shows that type only.
+        UI(Sub() DoppioClic(l.chkSemilavorati))
+        Assert.Contains(pesto, Righe(g))
+        Assert.DoesNotContain(olio, Righe(g))
+        UI(Sub() DoppioClic(l.chkMateriePrime))
+        Assert.Contains(olio, Righe(g))
+        Assert.DoesNotContain(pesto, Righe(g))
+
+        ' The tabs under the list: the lots that went into the current one and those made from it.
+        Dim schede = DirectCast(g.GetType().GetField("childGrids", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(g), List(Of Janus.Windows.GridEX.GridEX))
+        Dim codicePesto = CStr(Valore("SELECT Lotto FROM Lotto WHERE ID = @p0", pesto))
+        UI(Sub() VaiA(g, "ID", olio))
+        Assert.Equal(codicePesto, UI(Function() CStr(schede(1).GetRow(0).Cells("LottoOut").Value)))
+        UI(Sub() l.chkSemilavorati.Checked = True)
+        UI(Sub() VaiA(g, "ID", pesto))
+        Assert.Equal("OL1.1", UI(Function() CStr(schede(0).GetRow(0).Cells("LottoIn").Value)))
+
+        Dim file = IO.Path.Combine(IO.Path.GetTempPath(), "LottiTest-" & Guid.NewGuid().ToString("N") & ".xls")
+        Dim r = Avvia(Sub() l.btnEsporta.PerformClick())
+        ScegliFile(file)
+        Finito(r)
+        Dim testo = IO.File.ReadAllText(file)
+        Assert.Contains("OL1.1", testo)
+        Assert.Contains(codicePesto, testo)
+        IO.File.Delete(file)
+        UI(Sub() l.Close())
     End Sub
 
 #End Region
@@ -222,11 +253,9 @@ Public Class LottiTest
     ''' the value and confirms.</summary>
     Private Shared Sub Scegli(Of T As Form)(pulsante As Control, griglia As Func(Of T, Janus.Windows.GridEX.GridEX), colonna As String, valore As Object, ok As Func(Of T, Control))
         Dim r = Avvia(Sub() DirectCast(pulsante, Button).PerformClick())
-        Dim s = Attendi(Of T)()
-        UI(Sub()
-               VaiA(griglia(s), colonna, valore)
-               DirectCast(ok(s), Button).PerformClick()
-           End Sub)
+        Dim s = Dialogo(Of T)()
+        UI(Sub() VaiA(griglia(s), colonna, valore))
+        Conferma(s, ok(s))
         Finito(r)
     End Sub
 
@@ -236,7 +265,7 @@ Public Class LottiTest
         Premi("btnRicette")
         Dim elenco = Attendi(Of frmRicette)()
         Dim r = Avvia(Sub() elenco.btnNuovo.PerformClick())
-        Dim f = Attendi(Of frmRicetta)()
+        Dim f = Dialogo(Of frmRicetta)()
         UI(Sub()
                f.txtRicetta.Text = descrizione
                f.cmbTipologia.SelectedValue = tipologia
@@ -256,7 +285,7 @@ Public Class LottiTest
             ' The first ingredient asks to save the new recipe first.
             Clic(f.cmdAggiungiDettaglio)
         Next
-        UI(Sub() f.cmdAnnulla.PerformClick())
+        Conferma(f, f.cmdAnnulla)
         Finito(r)
         UI(Sub() elenco.Close())
         Return CInt(Valore("SELECT MAX(ID) FROM Ricetta WHERE Descrizione = @p0 AND (SELECT COUNT(*) FROM RicettaDettaglio d WHERE d.IDRicetta = Ricetta.ID) = @p1", descrizione, ingredienti.Length \ 2))
@@ -268,7 +297,7 @@ Public Class LottiTest
         Premi("btnLotti")
         Dim lista = Attendi(Of frmLotti)()
         modifica = Avvia(Sub() lista.btnNuovo.PerformClick())
-        Dim f = Attendi(Of frmAddLotto)()
+        Dim f = Dialogo(Of frmAddLotto)()
         Scegli(Of frmScegliRicetta)(f.cmdScegliRicetta, Function(s) s.grdRicetta, "ID", ricetta, Function(s) s.btnOK)
         ' "Si vuole indicare i lotti di origine?" answered Yes.
         Dim r = Avvia(Sub() f.btnConferma.PerformClick())
@@ -296,14 +325,69 @@ Public Class LottiTest
     ''' <summary>Answers the quantity dialog (Nothing keeps the quantity proposed); returns the
     ''' quantity proposed.</summary>
     Private Shared Function Quantita(qta As String) As String
-        Dim d = Attendi(Of frmNuovaQta)()
-        Return UI(Function()
-                      Dim proposta = d.txtQta.Text
-                      If qta IsNot Nothing Then d.txtQta.Text = qta
-                      d.btnOK.PerformClick()
-                      Return proposta
-                  End Function)
+        Dim d = Dialogo(Of frmNuovaQta)()
+        Dim proposta = UI(Function() d.txtQta.Text)
+        If qta IsNot Nothing Then UI(Sub() d.txtQta.Text = qta)
+        Conferma(d, d.btnOK)
+        Return proposta
     End Function
+
+    ''' <summary>The IDs of the lots a grid lists.</summary>
+    Private Shared Function Righe(g As Janus.Windows.GridEX.GridEX) As List(Of Integer)
+        Return UI(Function() g.GetRows().Select(Function(r) CInt(r.Cells("ID").Value)).ToList())
+    End Function
+
+    ''' <summary>In the open file dialog (Mono's), types the file's path as its name and presses Save.</summary>
+    Private Shared Sub ScegliFile(percorso As String)
+        Dim visto = False
+        For i = 1 To 300
+            Dim aperto = UI(Function()
+                                Dim dialogo = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.GetType().Name = "DialogForm" AndAlso x.Visible)
+                                If dialogo Is Nothing Then Return False
+                                Const privato = BindingFlags.NonPublic Or BindingFlags.Instance
+                                Dim scelta = dialogo.GetType().GetField("owner", privato).GetValue(dialogo)
+                                DirectCast(GetType(FileDialog).GetField("fileNameComboBox", privato).GetValue(scelta), ComboBox).Text = percorso
+                                DirectCast(GetType(FileDialog).GetField("openSaveButton", privato).GetValue(scelta), Button).PerformClick()
+                                Return True
+                            End Function)
+            If visto AndAlso Not aperto Then Return
+            visto = visto Or aperto
+            Threading.Thread.Sleep(If(aperto, 500, 100))
+        Next
+        Throw New TimeoutException("nessuna finestra di scelta del file")
+    End Sub
+
+    ''' <summary>Waits for a modal dialog to be open.</summary>
+    Private Shared Function Dialogo(Of T As Form)() As T
+        Return Attendi(Of T)(Function(x) x.Modal)
+    End Function
+
+    ''' <summary>Presses a button that closes a dialog until it has closed: a press that comes while
+    ''' the dialog is still being shown (before its modal loop runs) is lost under Mono.</summary>
+    Private Shared Sub Conferma(f As Form, b As Control)
+        For i = 1 To 30
+            UI(Sub() DirectCast(b, Button).PerformClick())
+            For j = 1 To 10
+                If Not UI(Function() f.Visible) Then Return
+                Threading.Thread.Sleep(100)
+            Next
+        Next
+        Throw New TimeoutException("la finestra non si chiude: " & f.Name)
+    End Sub
+
+    ''' <summary>"Aggiungi altro ingrediente": the article from its picker, then its lot and the
+    ''' quantity.</summary>
+    Private Shared Sub AltroIngrediente(pulsante As Control, articolo As Integer, lotto As Integer, qta As String)
+        Dim r = Avvia(Sub() DirectCast(pulsante, Button).PerformClick())
+        Dim sa = Dialogo(Of frmScegliArticolo)()
+        UI(Sub() VaiA(sa.grdArticolo, "Codice", articolo))
+        Conferma(sa, sa.btnOK)
+        Dim sl = Dialogo(Of frmScegliLotto)()
+        UI(Sub() VaiA(sl.grdLotto, "ID", lotto))
+        Conferma(sl, sl.btnOK)
+        Quantita(qta)
+        Finito(r)
+    End Sub
 
     ''' <summary>Opens the lot list, selects the lot and presses Modifica; returns the screen it
     ''' opens (a modal dialog, so the list waits for it).</summary>
@@ -312,7 +396,7 @@ Public Class LottiTest
         Dim lista = Attendi(Of frmLotti)()
         UI(Sub() VaiA(lista.DataGridArticoli, "ID", idLotto))
         modifica = Avvia(Sub() lista.btnModifica.PerformClick())
-        Return Attendi(Of T)(Function(x) x.Modal)
+        Return Dialogo(Of T)()
     End Function
 
     Private Shared modifica As IAsyncResult
@@ -343,9 +427,15 @@ Public Class LottiTest
         GetType(Control).GetMethod("OnKeyUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {e})
     End Sub
 
-    ''' <summary>A double click on a control (a grid row: make it current first).</summary>
+    ''' <summary>A double click on a control (a grid row: make it current first). Mono's check
+    ''' boxes raise theirs from HaveDoubleClick, as a real double click does.</summary>
     Private Shared Sub DoppioClic(c As Control)
-        GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+        Dim propria = c.GetType().GetMethod("HaveDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance)
+        If propria IsNot Nothing Then
+            propria.Invoke(c, Nothing)
+        Else
+            GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+        End If
     End Sub
 
     ''' <summary>Makes current the grid row whose column holds the value; a row in a closed group
