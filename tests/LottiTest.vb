@@ -212,6 +212,40 @@ Public Class LottiTest
         UI(Sub() l.Close())
     End Sub
 
+    <Fact>
+    Public Sub CancellaLottoConISuoiLegami()
+        Articolo(9601, "L-MP6", "Farro lotti", "1", "11")
+        Articolo(9602, "L-SL6", "Zuppa lotti", "1", "21")
+        Fornitore(9601, "40601", "Campi dei lotti")
+        Dim farro = NuovoLottoMP("L-MP6", 9601, "FR1", "40", "DDT 6")
+        Dim ricetta = NuovaRicetta("Zuppa dei lotti", "2", "L-SL6", "10", "1", {"L-MP6", "4"})
+        Dim f = NuovoLottoDaRicetta(ricetta)
+        Dim zuppa = CInt(UI(Function() f.txtIDLotto.Text))
+        Associa(f, 9601, farro, Nothing)
+        UI(Sub() f.Close())
+        ChiudiLista()
+        Assert.Equal(1, CInt(Valore("SELECT Stato FROM Lotto WHERE ID = @p0", zuppa)))
+
+        Premi("btnLotti")
+        Dim l = Attendi(Of frmLotti)()
+        UI(Sub() VaiA(l.DataGridArticoli, "ID", farro))
+        ' Answered No: nothing changes.
+        Dim r = Avvia(Sub() l.btnCancella.PerformClick())
+        Assert.Contains("collegato a 0 lotti di origine e a 1 lotti di destinazione", Rispondi(DialogResult.No))
+        Finito(r)
+        Assert.Equal(1, CInt(Valore("SELECT COUNT(*) FROM Lotto WHERE ID = @p0", farro)))
+        ' Answered Yes: the lot and its link go, and the soup made from it is no longer complete.
+        r = Avvia(Sub() l.btnCancella.PerformClick())
+        Assert.Contains("FR1.1", Rispondi(DialogResult.Yes))
+        Finito(r)
+        Assert.Equal(0, CInt(Valore("SELECT COUNT(*) FROM Lotto WHERE ID = @p0", farro)))
+        Assert.Equal(0, CInt(Valore("SELECT COUNT(*) FROM Lotto_Lotto WHERE IDLottoIN = @p0", farro)))
+        Assert.Equal(0, CInt(Valore("SELECT Stato FROM Lotto WHERE ID = @p0", zuppa)))
+        Assert.DoesNotContain(farro, Righe(l.DataGridArticoli))
+        Assert.Contains(zuppa, Righe(l.DataGridArticoli))
+        UI(Sub() l.Close())
+    End Sub
+
 #End Region
 
 #Region "Data and helpers"
