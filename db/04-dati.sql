@@ -24,6 +24,8 @@ INSERT INTO Desvar (Chiave, Codice, Descrizione, Sequenza, UserIns, DataIns, Not
 ('TPR', '2', 'Cottura', 1, 'setup', NOW(), ''),
 ('TPR', '3', 'Surgelazione', 2, 'setup', NOW(), ''),
 ('TPR', '4', 'Confezionamento', 3, 'setup', NOW(), ''),
+-- 5: the next lot of one made from an ingredient is a finished-product lot (frmMain.creaNuovoLotto).
+('TPR', '5', 'Prodotto finito', 4, 'setup', NOW(), ''),
 -- CAT, article category (frmMain.TipoArticoli).
 ('CAT', '1', 'Materie prime', 1, 'setup', NOW(), ''),
 ('CAT', '2', 'Semilavorati', 2, 'setup', NOW(), ''),

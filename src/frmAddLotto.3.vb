@@ -145,7 +145,7 @@ Partial Public Class frmAddLotto
             Try
 
                 frmMain.cmdAggiornaLottiSuccessivi.Parameters("@IdPadre").Value = CInt(txtIDLotto.Text)
-                frmMain.cmdAggiornaLottiSuccessivi.Parameters("@Qta").Value = CInt(txtQuantita.Text)
+                frmMain.cmdAggiornaLottiSuccessivi.Parameters("@Qta").Value = CDec(txtQuantita.Text)
                 frmMain.cmdAggiornaLottiSuccessivi.ExecuteNonQuery()
 
 

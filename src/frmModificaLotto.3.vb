@@ -91,7 +91,7 @@ Partial Public Class frmModificaLotto
                 ' Child batches are updated after the batch itself, on the same open connection. A
                 ' failure here is reported but does not undo the batch update.
                 frmMain.cmdAggiornaLottiSuccessivi.Parameters("@IdPadre").Value = CInt(txtIDLotto.Text)
-                frmMain.cmdAggiornaLottiSuccessivi.Parameters("@Qta").Value = CInt(txtQuantita.Text)
+                frmMain.cmdAggiornaLottiSuccessivi.Parameters("@Qta").Value = CDec(txtQuantita.Text)
                 frmMain.cmdAggiornaLottiSuccessivi.ExecuteNonQuery()
             Catch ex As Exception
                 MsgBox("ATTENZIONE! Errore nell'aggiornamento dei lotti successivi!" + vbNewLine + ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Errore")

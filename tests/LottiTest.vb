@@ -248,6 +248,107 @@ Public Class LottiTest
 
 #End Region
 
+#Region "Rules"
+
+    <Fact>
+    Public Sub CodiceDelLottoDiMateriaPrima()
+        Articolo(9701, "L-MP7", "Riso lotti", "2", "11")
+        Articolo(9702, "L-MP7B", "Mais lotti", "2", "11")
+        Fornitore(9701, "40701", "Risaia dei lotti")
+        Dim codice = Function(id As Integer) CStr(Valore("SELECT Lotto FROM Lotto WHERE ID = @p0", id))
+        ' Without the supplier's lot number: the article's coding (2, letters) and the DDT date.
+        Assert.Equal("EO05", codice(NuovoLottoMP("L-MP7", 9701, "", "10", "DDT 7", New Date(2021, 3, 5))))
+        ' With it: that number and the next ".n" free for the article.
+        Assert.Equal("RS9.1", codice(NuovoLottoMP("L-MP7", 9701, "RS9", "10", "DDT 7")))
+        Assert.Equal("RS9.2", codice(NuovoLottoMP("L-MP7", 9701, "RS9", "10", "DDT 8")))
+        Assert.Equal("RS9.1", codice(NuovoLottoMP("L-MP7B", 9701, "RS9", "10", "DDT 8")))
+    End Sub
+
+    <Fact>
+    Public Sub StatoDelLottoDalleQuantitaDellaRicetta()
+        Articolo(9801, "L-MP8", "Ceci lotti", "1", "11")
+        Articolo(9802, "L-SL8", "Hummus lotti", "1", "21")
+        Fornitore(9801, "40801", "Legumi dei lotti")
+        Dim ceci = NuovoLottoMP("L-MP8", 9801, "CE1", "50", "DDT 8")
+        ' 3 runs of 10: 4 x 3 = 12 of chickpeas needed.
+        Dim f = NuovoLottoDaRicetta(NuovaRicetta("Hummus dei lotti", "2", "L-SL8", "10", "3", {"L-MP8", "4"}))
+        Dim id = CInt(UI(Function() f.txtIDLotto.Text))
+        Associa(f, 9801, ceci, "7")
+        Assert.Equal(0, CInt(Valore("SELECT Stato FROM Lotto WHERE ID = @p0", id)))
+        ' The same lot again: its quantity is added to the link, and 5 more was proposed.
+        Assert.Equal(5D, CDec(Associa(f, 9801, ceci, Nothing)))
+        Assert.Equal(12D, CDec(Valore("SELECT Qta FROM Lotto_Lotto WHERE IDLottoOut = @p0", id)))
+        Assert.Equal(1, CInt(Valore("SELECT Stato FROM Lotto WHERE ID = @p0", id)))
+        UI(Sub() f.Close())
+        ChiudiLista()
+    End Sub
+
+    <Fact>
+    Public Sub QuantitaRiportataAlLottoDiCaricoDelProdottoFinito()
+        ' Subcategory 31: a lot of the article also loads a finished-product lot of it.
+        Articolo(9901, "L-MP9", "Cacao lotti", "1", "11")
+        Articolo(9902, "L-SL9", "Crema lotti", "1", "31")
+        Dim f = NuovoLottoDaRicetta(NuovaRicetta("Crema dei lotti", "2", "L-SL9", "10", "2", {"L-MP9", "1"}))
+        Dim id = CInt(UI(Function() f.txtIDLotto.Text))
+        Dim carico = CInt(Valore("SELECT IDLottoOut FROM Lotto_Lotto WHERE IDLottoIN = @p0", id))
+        Assert.Equal("5", Valore("SELECT TipoLavorazione FROM Lotto WHERE ID = @p0", carico))
+        Assert.Equal(20D, CDec(Valore("SELECT Qta FROM Lotto WHERE ID = @p0", carico)))
+        UI(Sub() f.txtQuantita.Text = "22,5")
+        Assert.Null(Clic(f.btnConferma))
+        Assert.Equal(22.5D, CDec(Valore("SELECT Qta FROM Lotto WHERE ID = @p0", carico)))
+        Assert.Equal(22.5D, CDec(Valore("SELECT Qta FROM Lotto_Lotto WHERE IDLottoOut = @p0", carico)))
+        Assert.Equal(22.5, CDbl(Valore("SELECT Quantita FROM Movimenti WHERE IDLotto = @p0 AND NoteLotto = 'CPF'", carico)))
+        UI(Sub() f.Close())
+        ChiudiLista()
+    End Sub
+
+    <Fact>
+    Public Sub LottiSuccessiviDaUnLotto()
+        Articolo(9951, "L-MP10", "Pasta lotti", "1", "11")
+        Articolo(9952, "L-SL10", "Lasagna cotta lotti", "1", "21")
+        Articolo(9953, "L-SL10S", "Lasagna surgelata lotti", "1", "21")
+        Articolo(9954, "L-SL10C", "Lasagna confezionata lotti", "1", "21")
+        Articolo(9955, "L-PF10", "Lasagna finita lotti", "1", "31")
+        Fornitore(9951, "40951", "Pastificio dei lotti")
+        Dim pasta = NuovoLottoMP("L-MP10", 9951, "PA1", "100", "DDT 10")
+        Dim f = NuovoLottoDaRicetta(NuovaRicetta("Lasagna dei lotti", "2", "L-SL10", "10", "2", {"L-MP10", "3"}))
+        Dim cotta = CInt(UI(Function() f.txtIDLotto.Text))
+        Associa(f, 9951, pasta, Nothing)
+        UI(Sub() f.Close())
+        ChiudiLista()
+        ' The cooked lasagna goes into a freezing recipe (3) and a packing one (4); the frozen one
+        ' only into a finished product (5).
+        Dim surgelazione = NuovaRicetta("Surgelazione dei lotti", "3", "L-SL10S", "20", "1", {"L-SL10", "20"})
+        NuovaRicetta("Confezione dei lotti", "4", "L-SL10C", "20", "1", {"L-SL10", "20"})
+        NuovaRicetta("Lasagna finita dei lotti", "5", "L-PF10", "20", "1", {"L-SL10S", "20"})
+
+        ' From the lot's screen: the type asked, then the new lot made from the whole lot left.
+        Dim m = ApriDaLista(Of frmModificaLotto)(cotta)
+        Dim r = Avvia(Sub() m.btnCreaLottoSuccessivo.PerformClick())
+        Dim tipo = Dialogo(Of frmScegliTipoRicetta)()
+        Assert.False(UI(Function() tipo.btnCottura.Enabled))
+        Conferma(tipo, tipo.btnSurgelazione)
+        Dim s = Dialogo(Of frmAddLotto)()
+        Dim surgelato = CInt(UI(Function() s.txtIDLotto.Text))
+        Assert.Equal("SU." & CStr(Valore("SELECT Lotto FROM Lotto WHERE ID = @p0", cotta)).Substring(3), Valore("SELECT Lotto FROM Lotto WHERE ID = @p0", surgelato))
+        Assert.Equal(surgelazione, CInt(Valore("SELECT IDRicetta FROM Lotto WHERE ID = @p0", surgelato)))
+        Assert.Equal(20D, CDec(Valore("SELECT Qta FROM Lotto_Lotto WHERE IDLottoIN = @p0 AND IDLottoOut = @p1", cotta, surgelato)))
+
+        ' And from that one, the finished-product lot: its screen opens filled in, to confirm.
+        Dim r2 = Avvia(Sub() s.btnCreaLottoSuccessivo.PerformClick())
+        Dim pf = Dialogo(Of frmAddLottoPF)()
+        UI(Sub() Assert.Equal(surgelato.ToString(), pf.txtIDLottoOrigine.Text))
+        Conferma(pf, pf.btnConferma)
+        Finito(r2)
+        Finito(r)
+        ChiudiLista()
+        Dim prodotto = CInt(Valore("SELECT IDLottoOut FROM Lotto_Lotto WHERE IDLottoIN = @p0", surgelato))
+        Assert.Equal(9955, CInt(Valore("SELECT CodArt FROM Lotto WHERE ID = @p0", prodotto)))
+        Assert.Equal("5", Valore("SELECT TipoLavorazione FROM Lotto WHERE ID = @p0", prodotto))
+    End Sub
+
+#End Region
+
 #Region "Data and helpers"
 
     ''' <summary>An article row, as the articles screen stores it (Categoria is the first digit of
@@ -263,10 +364,11 @@ Public Class LottiTest
 
     ''' <summary>A raw-material lot entered on the btnMP screen: article by its code and Enter,
     ''' supplier from the picker, the supplier's lot number, quantity, DDT and expiry; returns its ID.</summary>
-    Private Shared Function NuovoLottoMP(gestionale As String, fornitore As Integer, lottoFornitore As String, qta As String, ddt As String) As Integer
+    Private Shared Function NuovoLottoMP(gestionale As String, fornitore As Integer, lottoFornitore As String, qta As String, ddt As String, Optional dataDDT As Date = Nothing) As Integer
         Premi("btnMP")
         Dim f = Attendi(Of frmAddLottoMP)()
         UI(Sub()
+               If dataDDT <> Nothing Then f.dtaRifDataDDT.Value = dataDDT
                f.txtGestionale.Text = gestionale
                Tasto(f.txtGestionale, Keys.Enter)
            End Sub)
