@@ -21,11 +21,11 @@ Public Class LottiTest
 
     <Fact>
     Public Sub LottoDiMateriaPrimaNuovoEModificato()
-        Articolo(9101, "L-MP1", "Farina lotti", "1", "11")
-        Fornitore(9101, "40101", "Mulino dei lotti")
-        Dim id = NuovoLottoMP("L-MP1", 9101, "FA77", "120", "DDT 5")
+        Articolo(16101, "L-MP1", "Farina lotti", "1", "11")
+        Fornitore(16101, "40101", "Mulino dei lotti")
+        Dim id = NuovoLottoMP("L-MP1", 16101, "FA77", "120", "DDT 5")
         Assert.Equal("FA77.1", Valore("SELECT Lotto FROM Lotto WHERE ID = @p0", id))
-        Assert.Equal(9101, CInt(Valore("SELECT IDFornitore FROM Lotto WHERE ID = @p0", id)))
+        Assert.Equal(16101, CInt(Valore("SELECT IDFornitore FROM Lotto WHERE ID = @p0", id)))
         Assert.Equal("40101", Valore("SELECT CodiceFornitore FROM Lotto WHERE ID = @p0", id))
         Assert.Equal("DDT 5", Valore("SELECT RifDDT FROM Lotto WHERE ID = @p0", id))
         Assert.Equal("1", Valore("SELECT TipoLavorazione FROM Lotto WHERE ID = @p0", id))
@@ -38,16 +38,16 @@ Public Class LottiTest
            End Sub)
         Assert.Null(Clic(f.btnConferma))
         Assert.Equal(95.5D, CDec(Valore("SELECT Qta FROM Lotto WHERE ID = @p0", id)))
-        Assert.Equal(9101, CInt(Valore("SELECT IDFornitore FROM Lotto WHERE ID = @p0", id)))
+        Assert.Equal(16101, CInt(Valore("SELECT IDFornitore FROM Lotto WHERE ID = @p0", id)))
         ChiudiLista()
     End Sub
 
     <Fact>
     Public Sub LottoDiProdottoFinitoConLottoDiOrigine()
         ' The origin lot is a lot of the same article (the screen keeps its article).
-        Articolo(9202, "L-PF2", "Formaggio lotti", "1", "31")
-        Fornitore(9201, "40201", "Caseificio dei lotti")
-        Dim origine = NuovoLottoMP("L-PF2", 9201, "LT5", "200", "DDT 9")
+        Articolo(16202, "L-PF2", "Formaggio lotti", "1", "31")
+        Fornitore(16201, "40201", "Caseificio dei lotti")
+        Dim origine = NuovoLottoMP("L-PF2", 16201, "LT5", "200", "DDT 9")
         Premi("btnPF")
         Dim f = Attendi(Of frmAddLottoPF)()
         UI(Sub()
@@ -61,7 +61,7 @@ Public Class LottiTest
                f.txtQuantita.Text = "40"
            End Sub)
         Assert.Null(Clic(f.btnConferma))
-        Dim id = CInt(Valore("SELECT ID FROM Lotto WHERE Lotto = 'PF-T2' AND CodArt = 9202"))
+        Dim id = CInt(Valore("SELECT ID FROM Lotto WHERE Lotto = 'PF-T2' AND CodArt = 16202"))
         Assert.Equal("5", Valore("SELECT TipoLavorazione FROM Lotto WHERE ID = @p0", id))
         Assert.Equal(40D, CDec(Valore("SELECT Qta FROM Lotto_Lotto WHERE IDLottoIN = @p0 AND IDLottoOut = @p1", origine, id)))
         Assert.Equal(40.0, CDbl(Valore("SELECT Quantita FROM Movimenti WHERE IDLotto = @p0 AND Stato = 'C' AND NoteLotto = 'CPF'", id)))
@@ -81,14 +81,14 @@ Public Class LottiTest
 
     <Fact>
     Public Sub LottoSemilavoratoDaRicettaConLottiDiOrigine()
-        Articolo(9301, "L-MP3A", "Pomodoro lotti", "1", "11")
-        Articolo(9302, "L-MP3B", "Sale lotti", "1", "11")
-        Articolo(9303, "L-MP3C", "Basilico lotti", "1", "11")
-        Articolo(9304, "L-SL3", "Sugo lotti", "1", "21")
-        Fornitore(9301, "40301", "Orto dei lotti")
-        Dim pomodoro = NuovoLottoMP("L-MP3A", 9301, "PO1", "100", "DDT 1")
-        Dim sale = NuovoLottoMP("L-MP3B", 9301, "SA1", "50", "DDT 1")
-        Dim basilico = NuovoLottoMP("L-MP3C", 9301, "BA1", "30", "DDT 1")
+        Articolo(16301, "L-MP3A", "Pomodoro lotti", "1", "11")
+        Articolo(16302, "L-MP3B", "Sale lotti", "1", "11")
+        Articolo(16303, "L-MP3C", "Basilico lotti", "1", "11")
+        Articolo(16304, "L-SL3", "Sugo lotti", "1", "21")
+        Fornitore(16301, "40301", "Orto dei lotti")
+        Dim pomodoro = NuovoLottoMP("L-MP3A", 16301, "PO1", "100", "DDT 1")
+        Dim sale = NuovoLottoMP("L-MP3B", 16301, "SA1", "50", "DDT 1")
+        Dim basilico = NuovoLottoMP("L-MP3C", 16301, "BA1", "30", "DDT 1")
         ' 2 runs of 10 kg; per run 5 kg of tomato and 2 kg of salt.
         Dim ricetta = NuovaRicetta("Sugo dei lotti", "2", "L-SL3", "10", "2", {"L-MP3A", "5", "L-MP3B", "2"})
 
@@ -98,10 +98,10 @@ Public Class LottiTest
         Assert.Equal(20D, CDec(Valore("SELECT Qta FROM Lotto WHERE ID = @p0", id)))
         ' The first ingredient's group is current and its lots are listed.
         Assert.Equal(pomodoro, CInt(UI(Function() f.grdLotto.GetValue("ID"))))
-        UI(Sub() VaiA(f.grdTrasformazioni, "IDArticolo", 9301))
+        UI(Sub() VaiA(f.grdTrasformazioni, "IDArticolo", 16301))
         Assert.Equal(10D, CDec(UI(Function() f.grdTrasformazioni.GetValue("QtaRichiesta"))))
-        Assert.Equal(10D, CDec(Associa(f, 9301, pomodoro, Nothing)))
-        Associa(f, 9302, sale, "4")
+        Assert.Equal(10D, CDec(Associa(f, 16301, pomodoro, Nothing)))
+        Associa(f, 16302, sale, "4")
         Assert.Equal(1, CInt(Valore("SELECT Stato FROM Lotto WHERE ID = @p0", id)))
 
         ' The salt link removed: the lot is in preparation again.
@@ -111,7 +111,7 @@ Public Class LottiTest
         Assert.Equal(0, CInt(Valore("SELECT Stato FROM Lotto WHERE ID = @p0", id)))
 
         ' Another ingredient, not in the recipe.
-        AltroIngrediente(f.btnAggiungiAltroIngrediente, 9303, basilico, "1,5")
+        AltroIngrediente(f.btnAggiungiAltroIngrediente, 16303, basilico, "1,5")
         Assert.Equal(1.5D, CDec(Valore("SELECT Qta FROM Lotto_Lotto WHERE IDLottoOut = @p0 AND IDLottoIN = @p1", id, basilico)))
         UI(Sub() VaiA(f.grdTrasformazioni, "idLottoIn", basilico))
         Assert.Equal(0D, CDec(UI(Function() f.grdTrasformazioni.GetValue("QtaRichiesta"))))
@@ -121,18 +121,18 @@ Public Class LottiTest
 
     <Fact>
     Public Sub LottoSemilavoratoModificato()
-        Articolo(9401, "L-MP4A", "Mele lotti", "1", "11")
-        Articolo(9402, "L-MP4B", "Zucchero lotti", "1", "11")
-        Articolo(9403, "L-MP4C", "Cannella lotti", "1", "11")
-        Articolo(9404, "L-SL4", "Composta lotti", "1", "21")
-        Fornitore(9401, "40401", "Frutteto dei lotti")
-        Dim mele = NuovoLottoMP("L-MP4A", 9401, "ME1", "100", "DDT 2")
-        Dim zucchero = NuovoLottoMP("L-MP4B", 9401, "ZU1", "50", "DDT 2")
-        Dim cannella = NuovoLottoMP("L-MP4C", 9401, "CA1", "10", "DDT 2")
+        Articolo(16401, "L-MP4A", "Mele lotti", "1", "11")
+        Articolo(16402, "L-MP4B", "Zucchero lotti", "1", "11")
+        Articolo(16403, "L-MP4C", "Cannella lotti", "1", "11")
+        Articolo(16404, "L-SL4", "Composta lotti", "1", "21")
+        Fornitore(16401, "40401", "Frutteto dei lotti")
+        Dim mele = NuovoLottoMP("L-MP4A", 16401, "ME1", "100", "DDT 2")
+        Dim zucchero = NuovoLottoMP("L-MP4B", 16401, "ZU1", "50", "DDT 2")
+        Dim cannella = NuovoLottoMP("L-MP4C", 16401, "CA1", "10", "DDT 2")
         Dim ricetta = NuovaRicetta("Composta dei lotti", "2", "L-SL4", "10", "2", {"L-MP4A", "5", "L-MP4B", "2"})
         Dim f = NuovoLottoDaRicetta(ricetta)
         Dim id = CInt(UI(Function() f.txtIDLotto.Text))
-        Associa(f, 9401, mele, Nothing)
+        Associa(f, 16401, mele, Nothing)
         UI(Sub() f.Close())
         ChiudiLista()
 
@@ -140,30 +140,30 @@ Public Class LottiTest
         UI(Sub() Assert.Equal("Composta dei lotti", m.txtRicetta.Text))
         ' The recipe can be chosen again from the picker, among those of the lot's type.
         Scegli(Of frmScegliRicetta)(m.cmdScegliRicetta, Function(s) s.grdRicetta, "ID", ricetta, Function(s) s.btnOK)
-        Assert.Equal(4D, CDec(Associa(m, 9402, zucchero, Nothing)))
+        Assert.Equal(4D, CDec(Associa(m, 16402, zucchero, Nothing)))
         Assert.Equal(1, CInt(Valore("SELECT Stato FROM Lotto WHERE ID = @p0", id)))
         UI(Sub() VaiA(m.grdTrasformazioni, "idLottoIn", zucchero))
         Assert.Null(Clic(m.cmdEliminaAssociazione))
         Assert.Equal(0, CInt(Valore("SELECT Stato FROM Lotto WHERE ID = @p0", id)))
-        AltroIngrediente(m.btnAggiungiAltroIngrediente, 9403, cannella, "0,5")
+        AltroIngrediente(m.btnAggiungiAltroIngrediente, 16403, cannella, "0,5")
         UI(Sub() VaiA(m.grdTrasformazioni, "idLottoIn", cannella))
 
         ' A new quantity saved.
         UI(Sub() m.txtQuantita.Text = "25")
         Assert.Null(Clic(m.btnConferma))
         Assert.Equal(25D, CDec(Valore("SELECT Qta FROM Lotto WHERE ID = @p0", id)))
-        Assert.Equal(9404, CInt(Valore("SELECT CodArt FROM Lotto WHERE ID = @p0", id)))
+        Assert.Equal(16404, CInt(Valore("SELECT CodArt FROM Lotto WHERE ID = @p0", id)))
         UI(Sub() m.Close())
         ChiudiLista()
     End Sub
 
     <Fact>
     Public Sub ElencoDeiLottiFiltriLegamiEdEsportazione()
-        Articolo(9501, "L-MP5", "Olio lotti", "1", "11")
-        Articolo(9502, "L-SL5", "Pesto lotti", "1", "21")
-        Fornitore(9501, "40501", "Frantoio dei lotti")
-        Dim olio = NuovoLottoMP("L-MP5", 9501, "OL1", "3", "DDT 3")
-        Dim chiuso = NuovoLottoMP("L-MP5", 9501, "OL0", "5", "DDT 1")
+        Articolo(16501, "L-MP5", "Olio lotti", "1", "11")
+        Articolo(16502, "L-SL5", "Pesto lotti", "1", "21")
+        Fornitore(16501, "40501", "Frantoio dei lotti")
+        Dim olio = NuovoLottoMP("L-MP5", 16501, "OL1", "3", "DDT 3")
+        Dim chiuso = NuovoLottoMP("L-MP5", 16501, "OL0", "5", "DDT 1")
         Dim m = ApriDaLista(Of frmAddLottoMP)(chiuso)
         UI(Sub() m.chkLottoEsaurito.Checked = True)
         Assert.Null(Clic(m.btnConferma))
@@ -171,7 +171,7 @@ Public Class LottiTest
         Dim ricetta = NuovaRicetta("Pesto dei lotti", "2", "L-SL5", "10", "1", {"L-MP5", "3"})
         Dim f = NuovoLottoDaRicetta(ricetta)
         Dim pesto = CInt(UI(Function() f.txtIDLotto.Text))
-        Associa(f, 9501, olio, Nothing)
+        Associa(f, 16501, olio, Nothing)
         UI(Sub() f.Close())
         ChiudiLista()
 
@@ -214,14 +214,14 @@ Public Class LottiTest
 
     <Fact>
     Public Sub CancellaLottoConISuoiLegami()
-        Articolo(9601, "L-MP6", "Farro lotti", "1", "11")
-        Articolo(9602, "L-SL6", "Zuppa lotti", "1", "21")
-        Fornitore(9601, "40601", "Campi dei lotti")
-        Dim farro = NuovoLottoMP("L-MP6", 9601, "FR1", "40", "DDT 6")
+        Articolo(16601, "L-MP6", "Farro lotti", "1", "11")
+        Articolo(16602, "L-SL6", "Zuppa lotti", "1", "21")
+        Fornitore(16601, "40601", "Campi dei lotti")
+        Dim farro = NuovoLottoMP("L-MP6", 16601, "FR1", "40", "DDT 6")
         Dim ricetta = NuovaRicetta("Zuppa dei lotti", "2", "L-SL6", "10", "1", {"L-MP6", "4"})
         Dim f = NuovoLottoDaRicetta(ricetta)
         Dim zuppa = CInt(UI(Function() f.txtIDLotto.Text))
-        Associa(f, 9601, farro, Nothing)
+        Associa(f, 16601, farro, Nothing)
         UI(Sub() f.Close())
         ChiudiLista()
         Assert.Equal(1, CInt(Valore("SELECT Stato FROM Lotto WHERE ID = @p0", zuppa)))
@@ -252,31 +252,31 @@ Public Class LottiTest
 
     <Fact>
     Public Sub CodiceDelLottoDiMateriaPrima()
-        Articolo(9701, "L-MP7", "Riso lotti", "2", "11")
-        Articolo(9702, "L-MP7B", "Mais lotti", "2", "11")
-        Fornitore(9701, "40701", "Risaia dei lotti")
+        Articolo(16701, "L-MP7", "Riso lotti", "2", "11")
+        Articolo(16702, "L-MP7B", "Mais lotti", "2", "11")
+        Fornitore(16701, "40701", "Risaia dei lotti")
         Dim codice = Function(id As Integer) CStr(Valore("SELECT Lotto FROM Lotto WHERE ID = @p0", id))
         ' Without the supplier's lot number: the article's coding (2, letters) and the DDT date.
-        Assert.Equal("EO05", codice(NuovoLottoMP("L-MP7", 9701, "", "10", "DDT 7", New Date(2021, 3, 5))))
+        Assert.Equal("EO05", codice(NuovoLottoMP("L-MP7", 16701, "", "10", "DDT 7", New Date(2021, 3, 5))))
         ' With it: that number and the next ".n" free for the article.
-        Assert.Equal("RS9.1", codice(NuovoLottoMP("L-MP7", 9701, "RS9", "10", "DDT 7")))
-        Assert.Equal("RS9.2", codice(NuovoLottoMP("L-MP7", 9701, "RS9", "10", "DDT 8")))
-        Assert.Equal("RS9.1", codice(NuovoLottoMP("L-MP7B", 9701, "RS9", "10", "DDT 8")))
+        Assert.Equal("RS9.1", codice(NuovoLottoMP("L-MP7", 16701, "RS9", "10", "DDT 7")))
+        Assert.Equal("RS9.2", codice(NuovoLottoMP("L-MP7", 16701, "RS9", "10", "DDT 8")))
+        Assert.Equal("RS9.1", codice(NuovoLottoMP("L-MP7B", 16701, "RS9", "10", "DDT 8")))
     End Sub
 
     <Fact>
     Public Sub StatoDelLottoDalleQuantitaDellaRicetta()
-        Articolo(9801, "L-MP8", "Ceci lotti", "1", "11")
-        Articolo(9802, "L-SL8", "Hummus lotti", "1", "21")
-        Fornitore(9801, "40801", "Legumi dei lotti")
-        Dim ceci = NuovoLottoMP("L-MP8", 9801, "CE1", "50", "DDT 8")
+        Articolo(16801, "L-MP8", "Ceci lotti", "1", "11")
+        Articolo(16802, "L-SL8", "Hummus lotti", "1", "21")
+        Fornitore(16801, "40801", "Legumi dei lotti")
+        Dim ceci = NuovoLottoMP("L-MP8", 16801, "CE1", "50", "DDT 8")
         ' 3 runs of 10: 4 x 3 = 12 of chickpeas needed.
         Dim f = NuovoLottoDaRicetta(NuovaRicetta("Hummus dei lotti", "2", "L-SL8", "10", "3", {"L-MP8", "4"}))
         Dim id = CInt(UI(Function() f.txtIDLotto.Text))
-        Associa(f, 9801, ceci, "7")
+        Associa(f, 16801, ceci, "7")
         Assert.Equal(0, CInt(Valore("SELECT Stato FROM Lotto WHERE ID = @p0", id)))
         ' The same lot again: its quantity is added to the link, and 5 more was proposed.
-        Assert.Equal(5D, CDec(Associa(f, 9801, ceci, Nothing)))
+        Assert.Equal(5D, CDec(Associa(f, 16801, ceci, Nothing)))
         Assert.Equal(12D, CDec(Valore("SELECT Qta FROM Lotto_Lotto WHERE IDLottoOut = @p0", id)))
         Assert.Equal(1, CInt(Valore("SELECT Stato FROM Lotto WHERE ID = @p0", id)))
         UI(Sub() f.Close())
@@ -286,8 +286,8 @@ Public Class LottiTest
     <Fact>
     Public Sub QuantitaRiportataAlLottoDiCaricoDelProdottoFinito()
         ' Subcategory 31: a lot of the article also loads a finished-product lot of it.
-        Articolo(9901, "L-MP9", "Cacao lotti", "1", "11")
-        Articolo(9902, "L-SL9", "Crema lotti", "1", "31")
+        Articolo(16901, "L-MP9", "Cacao lotti", "1", "11")
+        Articolo(16902, "L-SL9", "Crema lotti", "1", "31")
         Dim f = NuovoLottoDaRicetta(NuovaRicetta("Crema dei lotti", "2", "L-SL9", "10", "2", {"L-MP9", "1"}))
         Dim id = CInt(UI(Function() f.txtIDLotto.Text))
         Dim carico = CInt(Valore("SELECT IDLottoOut FROM Lotto_Lotto WHERE IDLottoIN = @p0", id))
@@ -304,16 +304,16 @@ Public Class LottiTest
 
     <Fact>
     Public Sub LottiSuccessiviDaUnLotto()
-        Articolo(9951, "L-MP10", "Pasta lotti", "1", "11")
-        Articolo(9952, "L-SL10", "Lasagna cotta lotti", "1", "21")
-        Articolo(9953, "L-SL10S", "Lasagna surgelata lotti", "1", "21")
-        Articolo(9954, "L-SL10C", "Lasagna confezionata lotti", "1", "21")
-        Articolo(9955, "L-PF10", "Lasagna finita lotti", "1", "31")
-        Fornitore(9951, "40951", "Pastificio dei lotti")
-        Dim pasta = NuovoLottoMP("L-MP10", 9951, "PA1", "100", "DDT 10")
+        Articolo(16951, "L-MP10", "Pasta lotti", "1", "11")
+        Articolo(16952, "L-SL10", "Lasagna cotta lotti", "1", "21")
+        Articolo(16953, "L-SL10S", "Lasagna surgelata lotti", "1", "21")
+        Articolo(16954, "L-SL10C", "Lasagna confezionata lotti", "1", "21")
+        Articolo(16955, "L-PF10", "Lasagna finita lotti", "1", "31")
+        Fornitore(16951, "40951", "Pastificio dei lotti")
+        Dim pasta = NuovoLottoMP("L-MP10", 16951, "PA1", "100", "DDT 10")
         Dim f = NuovoLottoDaRicetta(NuovaRicetta("Lasagna dei lotti", "2", "L-SL10", "10", "2", {"L-MP10", "3"}))
         Dim cotta = CInt(UI(Function() f.txtIDLotto.Text))
-        Associa(f, 9951, pasta, Nothing)
+        Associa(f, 16951, pasta, Nothing)
         UI(Sub() f.Close())
         ChiudiLista()
         ' The cooked lasagna goes into a freezing recipe (3) and a packing one (4); the frozen one
@@ -343,7 +343,7 @@ Public Class LottiTest
         Finito(r)
         ChiudiLista()
         Dim prodotto = CInt(Valore("SELECT IDLottoOut FROM Lotto_Lotto WHERE IDLottoIN = @p0", surgelato))
-        Assert.Equal(9955, CInt(Valore("SELECT CodArt FROM Lotto WHERE ID = @p0", prodotto)))
+        Assert.Equal(16955, CInt(Valore("SELECT CodArt FROM Lotto WHERE ID = @p0", prodotto)))
         Assert.Equal("5", Valore("SELECT TipoLavorazione FROM Lotto WHERE ID = @p0", prodotto))
     End Sub
 
