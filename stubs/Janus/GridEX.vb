@@ -19,7 +19,11 @@ Namespace Janus.Windows.GridEX
             sb.Value = Math.Max(sb.Minimum, Math.Min(i * RowTemplate.Height, sb.Maximum))
             GetType(ScrollBar).GetMethod("OnScroll", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(sb, {New ScrollEventArgs(ScrollEventType.ThumbPosition, sb.Value)})
         End Sub
-
+        ' Mono makes the form's BindingContext at its first use (e.g. when another grid of the form is
+        ' bound) and then rebinds this grid, which has no DataSource, moving its current cell to the
+        ' first row: the grid's current row would change (and SelectionChanged be raised) by itself.
+        Protected Overrides Sub OnBindingContextChanged(e As EventArgs)
+        End Sub
         ' Making the handle rebinds the rows, which moves the current cell away and back: not a
         ' move of the user's, so the grid does not report it (Creating), only where it ends.
         Friend Creating As Boolean
@@ -458,6 +462,8 @@ Namespace Janus.Windows.GridEX
             If r IsNot Nothing Then
                 Dim c = r.Table.Columns(name)
                 If value Is Nothing OrElse (TypeOf value Is String AndAlso CStr(value) = "" AndAlso c.DataType IsNot GetType(String)) Then value = DBNull.Value
+                ' Writing back the value the record holds (a cell passed ByRef) leaves the record alone.
+                If Object.Equals(r(c), value) Then Return
                 r(c) = value
                 Return
             End If
