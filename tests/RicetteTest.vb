@@ -25,12 +25,46 @@ Public Class RicetteTest
                f.cmbCodifica.SelectedValue = codifica
                f.cmbCategoria.SelectedValue = categoria
                f.cmbSottoCategoria.SelectedValue = sottoCategoria
-               f.btnConferma.PerformClick()
            End Sub)
+        Clic(f.btnConferma)
         Finito(r)
-        UI(Sub() Global.Zalsarex.My.MyProject.Forms.frmArticoli.Close())
+        Chiudi(UI(Function() Global.Zalsarex.My.MyProject.Forms.frmArticoli))
         Return CInt(Valore("SELECT Codice FROM Articolo WHERE CodiceGestionale=@p0", codice))
     End Function
+
+    ''' <summary>
+    ''' Makes a control's window the active one, as a click on it does: under a window manager Mono
+    ''' closes a form only while no other modal dialog is the active window.
+    ''' </summary>
+    Friend Shared Sub Attiva(c As Control)
+        For i = 1 To 60
+            If UI(Function()
+                      Dim a = Form.ActiveForm
+                      Return a Is Nothing OrElse a Is c.FindForm() OrElse Not a.Modal
+                  End Function) Then Return
+            UI(Sub() c.FindForm().Activate())
+            Thread.Sleep(50)
+        Next
+    End Sub
+
+    ''' <summary>Clicks a button of a window that is open and active.</summary>
+    Friend Shared Sub Clic(b As Button)
+        Attiva(b)
+        UI(Sub() b.PerformClick())
+    End Sub
+
+    ''' <summary>Closes a window with its close box, and waits until it is gone.</summary>
+    Friend Shared Sub Chiudi(f As Form)
+        For i = 1 To 5
+            Attiva(f)
+            UI(Sub() f.Close())
+            For j = 1 To 20
+                If UI(Function() f.IsDisposed OrElse Not f.Visible) Then Return
+                Thread.Sleep(50)
+            Next
+        Next
+        Throw New InvalidOperationException("finestra non chiusa: " & f.Name)
+    End Sub
 
     ''' <summary>Waits for a message box and answers it with the given button; returns its text.</summary>
     Friend Shared Function Rispondi(risposta As DialogResult) As String
@@ -108,7 +142,7 @@ Public Class RicetteTest
             AggiungiIngrediente(ric, CStr(ingredienti(i)), CInt(ingredienti(i + 1)), CStr(ingredienti(i + 2)))
         Next
         Dim id = UI(Function() CInt(ric.txtID.Text))
-        UI(Sub() ric.cmdAnnulla.PerformClick())
+        Clic(ric.cmdAnnulla)
         Finito(r)
         Return id
     End Function
@@ -132,7 +166,7 @@ Public Class RicetteTest
         ScegliRiga(f.grdRicetta, "ID", seconda)
         ingredienti = UI(Function() f.grdDettaglio.GetRows().Select(Function(x) CStr(x.Cells("CodiceGestionale").Value) & "=" & CDec(x.Cells("Quantita").Value).ToString("0.##")).ToList())
         Assert.Equal({"RL-SALE=0,2"}, ingredienti)
-        UI(Sub() f.Close())
+        Chiudi(f)
     End Sub
 
     ''' <summary>Opens the recipe with this ID from the list with Modifica; the dialog stays open (modal).</summary>
@@ -175,7 +209,7 @@ Public Class RicetteTest
                      CStr(Valore("SELECT CONCAT_WS('|', Descrizione, Tipologia, IDArticoloProdotto, GiriStandard, ResaAttesa, DurataMesi, EtichettaTipo, Stato, Evento1, Evento4) FROM Ricetta WHERE ID = @p0", id)))
         ' Changed: Modifica loads the ingredient into the fields, Aggiungi saves it again.
         ScegliRiga(ric.grdDettaglio, "CodiceGestionale", "RN-POM")
-        UI(Sub() ric.cmbModificaDettaglio.PerformClick())
+        Clic(ric.cmbModificaDettaglio)
         Assert.Equal("RN-POM", UI(Function() ric.txtGestionaleDettaglio.Text))
         UI(Sub() ric.txtQuantitaDettaglio.Text = "3,5")
         AggiungiIngrediente(ric, "RN-POM", pomodoro, "3,5")
@@ -186,7 +220,7 @@ Public Class RicetteTest
         Finito(e)
         Assert.Equal("RN-POM=3.5", Ingredienti(id))
         Assert.Equal(1, UI(Function() ric.grdDettaglio.GetRows().Length))
-        UI(Sub() ric.cmdAnnulla.PerformClick())
+        Clic(ric.cmdAnnulla)
         Finito(r)
     End Sub
 
@@ -210,7 +244,7 @@ Public Class RicetteTest
         Assert.Equal(CStr(vecchia), UI(Function() ric.txtID.Text))
         ' What is added after the save still goes to this recipe.
         AggiungiIngrediente(ric, "RM-OLIO", olio, "0,3")
-        UI(Sub() ric.cmdAnnulla.PerformClick())
+        Clic(ric.cmdAnnulla)
         Finito(r)
         Assert.Equal("RM prima cambiata|18", CStr(Valore("SELECT CONCAT_WS('|', Descrizione, DurataMesi) FROM Ricetta WHERE ID = @p0", vecchia)))
         Assert.Equal("RM-OLIO=0.3 RM-POM=2", Ingredienti(vecchia))
@@ -231,7 +265,7 @@ Public Class RicetteTest
         Assert.Contains("DEPRECARE", Rispondi(If(deprecare, DialogResult.Yes, DialogResult.No)))
         Finito(d)
         Dim nuova = UI(Function() CInt(ric.txtID.Text))
-        UI(Sub() ric.cmdAnnulla.PerformClick())
+        Clic(ric.cmdAnnulla)
         Finito(r)
         Assert.NotEqual(vecchia, nuova)
         Assert.Equal("RD originale " & suffisso & "|ATT", CStr(Valore("SELECT CONCAT_WS('|', Descrizione, Stato) FROM Ricetta WHERE ID = @p0", nuova)))
@@ -261,7 +295,7 @@ Public Class RicetteTest
         Assert.Equal(0L, CLng(Valore("SELECT COUNT(*) FROM Ricetta WHERE ID = @p0", id)))
         Assert.Equal(0L, CLng(Valore("SELECT COUNT(*) FROM RicettaDettaglio WHERE IDRicetta = @p0", id)))
         Assert.DoesNotContain(UI(Function() f.grdRicetta.GetRows()), Function(x) CInt(x.Cells("ID").Value) = id)
-        UI(Sub() f.Close())
+        Chiudi(f)
     End Sub
 
     <Fact>
@@ -291,7 +325,7 @@ Public Class RicetteTest
         Assert.Contains("salvare la ricetta", Rispondi(DialogResult.No))
         Finito(a)
         Assert.Equal("", UI(Function() ric.txtID.Text))
-        UI(Sub() ric.cmdAnnulla.PerformClick())
+        Clic(ric.cmdAnnulla)
         Finito(r)
         Assert.Equal(0L, CLng(Valore("SELECT COUNT(*) FROM Ricetta WHERE Descrizione = 'RR regole'")))
     End Sub
@@ -306,12 +340,12 @@ Public Class RicetteTest
             Dim c = Avvia(Sub() ric.cmdCercaArticoloDettaglio.PerformClick())
             Dim art = Attendi(Of frmScegliArticolo)()
             ScegliRiga(art.grdArticolo, "Codice", caso.Item1)
-            UI(Sub() art.btnOK.PerformClick())
+            Clic(art.btnOK)
             Assert.Contains(caso.Item2, ChiudiMessaggio())
             Finito(c)
             Assert.Equal("", UI(Function() ric.txtGestionaleDettaglio.Text))
         Next
-        UI(Sub() ric.cmdAnnulla.PerformClick())
+        Clic(ric.cmdAnnulla)
         Finito(r)
         Assert.Equal("RI-POM=2", Ingredienti(id))
     End Sub

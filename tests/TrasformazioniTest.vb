@@ -40,10 +40,10 @@ Public Class TrasformazioniTest
                f.txtCodiceGestionale.Text = codice
                f.txtRagioneSociale.Text = nome
                f.chkFornitore.Checked = True
-               f.btnConferma.PerformClick()
            End Sub)
+        RicetteTest.Clic(f.btnConferma)
         Finito(r)
-        UI(Sub() Global.Zalsarex.My.MyProject.Forms.frmClienti.Close())
+        RicetteTest.Chiudi(UI(Function() Global.Zalsarex.My.MyProject.Forms.frmClienti))
         Return CInt(Valore("SELECT Codice FROM Cliente WHERE CodiceGestionale = @p0", codice))
     End Function
 
@@ -63,8 +63,8 @@ Public Class TrasformazioniTest
                f.txtRifLottoFornitore.Text = lottoFornitore
                f.chkLottoEsaurito.Checked = esaurito
                f.btnConferma.PerformClick()
-               f.Close()
            End Sub)
+        RicetteTest.Chiudi(f)
         Return CInt(Valore("SELECT ID FROM Lotto WHERE RifLottoFornitore = @p0 AND CodArt = @p1", lottoFornitore, articolo))
     End Function
 
@@ -81,7 +81,7 @@ Public Class TrasformazioniTest
         Dim s = Avvia(Sub() f.cmdScegliRicetta.PerformClick())
         Dim scelta = Attendi(Of frmScegliRicetta)()
         RicetteTest.ScegliRiga(scelta.grdRicetta, "ID", ricetta)
-        UI(Sub() scelta.btnOK.PerformClick())
+        RicetteTest.Clic(scelta.btnOK)
         Finito(s)
         If codice IsNot Nothing Then UI(Sub() f.txtLotto.Text = codice)
         s = Avvia(Sub() f.btnConferma.PerformClick())
@@ -96,16 +96,16 @@ Public Class TrasformazioniTest
             Dim q = Attendi(Of frmNuovaQta)()
             UI(Sub()
                    q.txtQta.Text = quantita
-                   q.btnOK.PerformClick()
                End Sub)
+            RicetteTest.Clic(q.btnOK)
             ' A lot coded CO./SU./CF. offers its code to the new lot: keep the new lot's own.
             If Not d.AsyncWaitHandle.WaitOne(1500) AndAlso MessaggioAperto() IsNot Nothing Then RicetteTest.Rispondi(DialogResult.No)
             Finito(d)
         Next
         Dim id = UI(Function() CInt(f.txtIDLotto.Text))
-        UI(Sub() f.btnAnnulla.PerformClick())
+        RicetteTest.Clic(f.btnAnnulla)
         Finito(r)
-        UI(Sub() lotti.Close())
+        RicetteTest.Chiudi(lotti)
         Return id
     End Function
 
@@ -121,16 +121,16 @@ Public Class TrasformazioniTest
         Dim s = Avvia(Sub() f.cmdCercaLotto.PerformClick())
         Dim scelta = Attendi(Of frmScegliLotto)()
         RicetteTest.ScegliRiga(scelta.grdLotto, "ID", lotto)
-        UI(Sub() scelta.btnOK.PerformClick())
+        RicetteTest.Clic(scelta.btnOK)
         Finito(s)
         Dim codice = UI(Function() CInt(f.txtCodiceDocumento.Text))
         UI(Sub()
                f.txtQuantita.Text = quantita
                f.btnAggiungi.PerformClick()
-               f.btnConferma.PerformClick()
            End Sub)
+        RicetteTest.Clic(f.btnConferma)
         Finito(r)
-        UI(Sub() documenti.Close())
+        RicetteTest.Chiudi(documenti)
         Return codice
     End Function
 
@@ -155,12 +155,12 @@ Public Class TrasformazioniTest
         Dim r = Avvia(Sub() f.cmdScegliArticoloLottoOrigine.PerformClick())
         Dim art = Attendi(Of frmScegliArticolo)()
         RicetteTest.ScegliRiga(art.grdArticolo, "Codice", articolo)
-        UI(Sub() art.btnOK.PerformClick())
+        RicetteTest.Clic(art.btnOK)
         Finito(r)
         r = Avvia(Sub() f.cmdScegliLottoOrigine.PerformClick())
         Dim scelta = Attendi(Of frmScegliLotto)()
         RicetteTest.ScegliRiga(scelta.grdLotto, "ID", lotto)
-        UI(Sub() scelta.btnOK.PerformClick())
+        RicetteTest.Clic(scelta.btnOK)
         Finito(r)
     End Sub
 
@@ -194,14 +194,14 @@ Public Class TrasformazioniTest
         UI(Sub() f.dlgCartella.SelectedPath = cartella)
         Dim e = Avvia(Sub() f.btnEsporta.PerformClick())
         Dim dialogo = Attendi(Of Form)(Function(x) x.Text = "Browse For Folder")
-        UI(Sub() dialogo.Controls.OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick())
+        RicetteTest.Clic(UI(Function() dialogo.Controls.OfType(Of Button)().First(Function(b) b.Text = "OK")))
         Finito(e)
         Assert.Equal({"Documenti_per_lotto_", "Lotti_per_lotto_", "Padri_per_lotto_"}.Select(Function(n) n & CodiceLotto(l(2)) & ".xls"),
                      IO.Directory.GetFiles(cartella).Select(Function(x) IO.Path.GetFileName(x)).OrderBy(Function(x) x))
         Dim padri = IO.File.ReadAllText(IO.Path.Combine(cartella, "Padri_per_lotto_" & CodiceLotto(l(2)) & ".xls"))
         Assert.Contains("STA.1", padri)
         IO.Directory.Delete(cartella, True)
-        UI(Sub() f.Close())
+        RicetteTest.Chiudi(f)
     End Sub
 
     ''' <summary>Opens frmTrasformazioniLotti as the code does: the bar's (hidden) item btnTrasformazioni, its ItemClick handler.</summary>
@@ -242,7 +242,7 @@ Public Class TrasformazioniTest
         RicetteTest.ScegliRiga(g, "Lotto", CodiceLotto(l(1)))
         Assert.Equal("TRA.1:TR-MP:Farina TR:10", Colonna(Figlia(g, "LottiInIngresso"), "LottoIn", "CodGestIn", "DescArtIn", "Qta"))
         Assert.Equal(CodiceLotto(l(2)) & ":TR-SL:20", Colonna(Figlia(g, "LottoInUscita"), "LottoOut", "CodGestOut", "Qta"))
-        UI(Sub() f.btnAnnulla.PerformClick())
+        RicetteTest.Clic(f.btnAnnulla)
     End Sub
 
     <Fact>
@@ -264,11 +264,11 @@ Public Class TrasformazioniTest
                m.btnConferma.PerformClick()
            End Sub)
         Assert.Null(MessaggioAperto())
-        UI(Sub() m.btnAnnulla.PerformClick())
+        RicetteTest.Clic(m.btnAnnulla)
         Finito(r)
         Assert.Equal("-1|" & l(4), CStr(Valore("SELECT CONCAT_WS('|', LavConclusa, CodArt) FROM Lotto WHERE ID = @p0", l(1))))
         Assert.DoesNotContain(CStr(l(1)), Colonna(f.DataGridArticoli, "ID").Split(" "c))
-        UI(Sub() f.Close())
+        RicetteTest.Chiudi(f)
     End Sub
 
     <Fact>
@@ -283,7 +283,7 @@ Public Class TrasformazioniTest
         Assert.Equal("", Colonna(f.DataGridArticoli, "ID"))
         Finito(Avvia(Sub() f.btnModifica.PerformClick()))
         Assert.True(UI(Function() f.Visible AndAlso Not Application.OpenForms.OfType(Of frmModificaLotto)().Any()))
-        UI(Sub() f.Close())
+        RicetteTest.Chiudi(f)
     End Sub
 
     <Fact>
@@ -297,16 +297,16 @@ Public Class TrasformazioniTest
         Dim r = Avvia(Sub() s.cmdScegliArticoloLottoOrigine.PerformClick())
         Dim art = Attendi(Of frmScegliArticolo)()
         RicetteTest.ScegliRiga(art.grdArticolo, "Codice", l(3))
-        UI(Sub() art.btnOK.PerformClick())
+        RicetteTest.Clic(art.btnOK)
         Finito(r)
         r = Avvia(Sub() s.cmdScegliLottoOrigine.PerformClick())
         Dim scelta = Attendi(Of frmScegliLotto)()
         Assert.Equal(l(0) & " " & esaurito, Colonna(scelta.grdLotto, "ID"))
         RicetteTest.ScegliRiga(scelta.grdLotto, "ID", esaurito)
-        UI(Sub() scelta.btnOK.PerformClick())
+        RicetteTest.Clic(scelta.btnOK)
         Finito(r)
         Assert.Equal(esaurito & ":SCB.1:True", UI(Function() s.txtIDLottoOrigine.Text & ":" & s.txtLottoOrigine.Text & ":" & s.chkEsaurito.Checked))
-        UI(Sub() s.Close())
+        RicetteTest.Chiudi(s)
         ' Another ingredient of a lot being modified: used-up lots are left out.
         Premi("btnLottiInLavorazione")
         Dim lav = Attendi(Of frmLottiInLavorazione)()
@@ -316,20 +316,20 @@ Public Class TrasformazioniTest
         r = Avvia(Sub() modifica.btnAggiungiAltroIngrediente.PerformClick())
         art = Attendi(Of frmScegliArticolo)()
         RicetteTest.ScegliRiga(art.grdArticolo, "Codice", l(3))
-        UI(Sub() art.btnOK.PerformClick())
+        RicetteTest.Clic(art.btnOK)
         scelta = Attendi(Of frmScegliLotto)()
         Assert.Equal(CStr(l(0)), Colonna(scelta.grdLotto, "ID"))
         RicetteTest.ScegliRiga(scelta.grdLotto, "ID", l(0))
-        UI(Sub() scelta.btnOK.PerformClick())
+        RicetteTest.Clic(scelta.btnOK)
         Dim q = Attendi(Of frmNuovaQta)()
         UI(Sub()
                q.txtQta.Text = "1"
-               q.btnOK.PerformClick()
            End Sub)
+        RicetteTest.Clic(q.btnOK)
         Finito(r)
-        UI(Sub() modifica.btnAnnulla.PerformClick())
+        RicetteTest.Clic(modifica.btnAnnulla)
         Finito(m)
-        UI(Sub() lav.Close())
+        RicetteTest.Chiudi(lav)
         Assert.Equal(11D, CDec(Valore("SELECT Qta FROM Lotto_Lotto WHERE IDLottoIN = @p0 AND IDLottoOut = @p1", l(0), l(1))))
         ' A document's lot: only lots with stock movements (the finished-product lot's load).
         Premi("btnDocumenti")
@@ -343,12 +343,12 @@ Public Class TrasformazioniTest
         Assert.DoesNotContain(CStr(l(0)), conMovimenti)
         Assert.DoesNotContain(CStr(l(1)), conMovimenti)
         RicetteTest.ScegliRiga(scelta.grdLotto, "ID", l(2))
-        UI(Sub() scelta.btnOK.PerformClick())
+        RicetteTest.Clic(scelta.btnOK)
         Finito(c)
         Assert.Equal(CodiceLotto(l(2)) & ":" & l(2) & ":SC-SL", UI(Function() doc.txtLotto.Text & ":" & doc.txtIDLotto.Text & ":" & doc.txtCodiceGenerale.Text))
-        UI(Sub() doc.btnAnnulla.PerformClick())
+        RicetteTest.Clic(doc.btnAnnulla)
         Finito(r)
-        UI(Sub() documenti.Close())
+        RicetteTest.Chiudi(documenti)
     End Sub
 
     <Fact>
@@ -360,11 +360,11 @@ Public Class TrasformazioniTest
         Assert.Equal(CStr(l(0)), UI(Function() s.txtIDLottoOrigine.Text))
         Dim r = Avvia(Sub() s.cmdScegliLottoOrigine.PerformClick())
         Dim scelta = Attendi(Of frmScegliLotto)()
-        UI(Sub() scelta.Close())
+        RicetteTest.Chiudi(scelta)
         Finito(r)
         Assert.Null(MessaggioAperto())
         Assert.Equal("||", UI(Function() s.txtIDLottoOrigine.Text & "|" & s.txtLottoOrigine.Text & "|" & s.txtQtaResidua.Text))
-        UI(Sub() s.Close())
+        RicetteTest.Chiudi(s)
     End Sub
 
     <Fact>
@@ -386,6 +386,6 @@ Public Class TrasformazioniTest
         Assert.Equal("RO1:10 RO2:5 " & CodiceLotto(terzo) & ":5", Colonna(s.grdLottiAssociati, "Lotto", "QtaUtilizzata"))
         ScegliLottoSituazione(s, pr, terzo)
         Assert.Equal("ROA.1:15 RO1:3 RO2:2", Colonna(s.grdLottiPadre, "Lotto", "QtaUtilizzata"))
-        UI(Sub() s.Close())
+        RicetteTest.Chiudi(s)
     End Sub
 End Class
