@@ -69,7 +69,7 @@ Public Class frmRicette
             grdRicetta.RootTable.Columns("Categoria").CompareTarget = ColumnCompareTarget.Value
 
             grdRicetta.RootTable.Columns("Stato").FilterEditType = FilterEditType.DropDownList
-            grdRicetta.RootTable.Columns("UltimaModifica").FormatString = "dd/MM/yyyy hh:mm"
+            grdRicetta.RootTable.Columns("UltimaModifica").FormatString = "dd/MM/yyyy HH:mm"
 
             grdRicetta.AutoSizeColumns()
 
