@@ -19,16 +19,23 @@ Namespace Janus.Windows.GridEX
             sb.Value = Math.Max(sb.Minimum, Math.Min(i * RowTemplate.Height, sb.Maximum))
             GetType(ScrollBar).GetMethod("OnScroll", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(sb, {New ScrollEventArgs(ScrollEventType.ThumbPosition, sb.Value)})
         End Sub
-        ' Under Mono the grid drops its current cell while it rebinds on handle creation (a form shown
-        ' after its grid was filled); for the user the current row has not changed.
-        Friend Rebinding As Boolean
+        ' Mono makes the form's BindingContext at its first use (e.g. when another grid of the form is
+        ' bound) and then rebinds this grid, which has no DataSource, moving its current cell to the
+        ' first row: the grid's current row would change (and SelectionChanged be raised) by itself.
+        Protected Overrides Sub OnBindingContextChanged(e As EventArgs)
+        End Sub
+        ' Making the handle rebinds the rows, which moves the current cell away and back: not a
+        ' move of the user's, so the grid does not report it (Creating), only where it ends.
+        Friend Creating As Boolean
+        Friend Event Created As EventHandler
         Protected Overrides Sub OnHandleCreated(e As EventArgs)
-            Rebinding = True
+            Creating = True
             Try
                 MyBase.OnHandleCreated(e)
             Finally
-                Rebinding = False
+                Creating = False
             End Try
+            RaiseEvent Created(Me, EventArgs.Empty)
         End Sub
     End Class
 
@@ -887,6 +894,9 @@ Namespace Janus.Windows.GridEX
                         Return
                     End If
                     If col.BoundMode = ColumnBoundMode.Bound AndAlso HasField(row.Item, col.DataMember) Then
+                        ' The value the cell holds written back (as VB does with a cell passed ByRef)
+                        ' changes nothing, a read-only column included.
+                        If Object.Equals(ReadField(row.Item, col.DataMember), value) Then Return
                         WriteField(row.Item, col.DataMember, value)
                     Else
                         row.Unbound(col.Key) = value
@@ -1071,7 +1081,11 @@ Namespace Janus.Windows.GridEX
         End Function
 
         Private Sub dgv_CurrentCellChanged(sender As Object, e As EventArgs) Handles dgv.CurrentCellChanged
-            If Not suppress AndAlso Not dgv.Rebinding Then CurrentMaybeChanged(True)
+            If Not suppress AndAlso Not dgv.Creating Then CurrentMaybeChanged(True)
+        End Sub
+
+        Private Sub dgv_Created(sender As Object, e As EventArgs) Handles dgv.Created
+            If Not suppress Then CurrentMaybeChanged(False)
         End Sub
 
         Private Sub dgv_ColumnHeaderMouseClick(sender As Object, e As DataGridViewCellMouseEventArgs) Handles dgv.ColumnHeaderMouseClick
