@@ -191,6 +191,31 @@ Public Class MagazzinoTest
             Chiudi(f)
         End Try
     End Sub
+
+    ''' <summary>
+    ''' The ledger's prints, Stampa "MV1" and "MV2" (frmMovimenti's handlers for them are joined to no
+    ''' control, so they are opened as those handlers do): each viewer shows the rows of Movimenti_View.
+    ''' </summary>
+    <Fact>
+    Public Sub StampeDelRegistro()
+        Dim art = RigaArticolo("MG-P")
+        RigaMovimento(art, 4, "C", Today)
+        RigaDocumento("BL", art, 1)
+        For Each tipo In {"MV1", "MV2"}
+            UI(Sub()
+                   Global.Zalsarex.My.MyProject.Forms.Stampa = Nothing
+                   Global.Zalsarex.My.MyProject.Forms.Stampa.avvia(Nothing, tipo)
+               End Sub)
+            Dim s = Attendi(Of Stampa)(Function(x) x.TipoDocumento = tipo)
+            Try
+                Assert.Equal({"MG-P|1|S|BL", "MG-P|4|C|"}, UI(Function() s.CrystalReportViewer1.Controls.OfType(Of DataGridView)().First().Rows.Cast(Of DataGridViewRow)().
+                    Where(Function(x) CStr(x.Cells("CodiceGestionale").Value) = "MG-P").
+                    Select(Function(x) String.Join("|", {"CodiceGestionale", "Quantita", "Stato", "TipoDocumento"}.Select(Function(c) Convert.ToString(x.Cells(c).Value)))).OrderBy(Function(x) x).ToArray()))
+            Finally
+                Chiudi(s)
+            End Try
+        Next
+    End Sub
 #End Region
 
 #Region "Helpers"
