@@ -412,26 +412,6 @@ Public Class ArticoliTest
            End Sub)
     End Sub
 
-    ''' <summary>Answers the open message box with the given button and returns its text.</summary>
-    Private Shared Function Rispondi(risposta As DialogResult) As String
-        For i = 1 To 300
-            Dim testo = UI(Function()
-                               For Each m As Form In Application.OpenForms
-                                   If m.GetType().Name = "MessageBoxForm" AndAlso m.Visible Then
-                                       Dim s = CStr(m.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(m))
-                                       m.DialogResult = risposta
-                                       m.Close()
-                                       Return s
-                                   End If
-                               Next
-                               Return Nothing
-                           End Function)
-            If testo IsNot Nothing Then Return testo
-            Threading.Thread.Sleep(100)
-        Next
-        Throw New TimeoutException("nessun messaggio")
-    End Function
-
     ''' <summary>The article codes of the records a grid shows.</summary>
     Private Shared Function Codici(g As GridEX) As Integer()
         Return UI(Function() g.GetRows().Select(Function(x) CInt(x.Cells("Codice").Value)).ToArray())

@@ -67,23 +67,6 @@ Public Class DocumentiTest
         UI(Sub() riga.CheckState = RowCheckState.Checked)
     End Sub
 
-    ''' <summary>Answers the open message box (Yes, No, OK) and returns its text.</summary>
-    Private Shared Function Rispondi(risposta As DialogResult) As String
-        For i = 1 To 300
-            Dim testo = UI(Function()
-                               Dim f = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.GetType().Name = "MessageBoxForm" AndAlso x.Visible)
-                               If f Is Nothing Then Return Nothing
-                               Dim s = CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f))
-                               f.DialogResult = risposta
-                               f.Close()
-                               Return s
-                           End Function)
-            If testo IsNot Nothing Then Return testo
-            Threading.Thread.Sleep(100)
-        Next
-        Throw New TimeoutException("nessun messaggio")
-    End Function
-
     ''' <summary>Types into the open InputBox and presses OK.</summary>
     Private Shared Sub RispondiInputBox(testo As String)
         Dim f = Attendi(Of Form)(Function(x) x.GetType() Is GetType(Form) AndAlso x.Controls.OfType(Of TextBox)().Any())

@@ -391,22 +391,6 @@ Public Class ListiniTest
         Finito(r)
     End Sub
 
-    ''' <summary>Answers the open message box with the given button and returns its text.</summary>
-    Private Function Rispondi(risposta As DialogResult) As String
-        For i = 1 To 300
-            Dim testo = UI(Function()
-                               Dim f = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.GetType().Name = "MessageBoxForm" AndAlso x.Visible)
-                               If f Is Nothing Then Return Nothing
-                               Dim s = CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f))
-                               f.DialogResult = risposta
-                               Return s
-                           End Function)
-            If testo IsNot Nothing Then Return testo
-            Threading.Thread.Sleep(100)
-        Next
-        Throw New TimeoutException("nessun messaggio")
-    End Function
-
 #End Region
 
 End Class

@@ -599,26 +599,6 @@ Public Class LottiTest
         Throw New InvalidOperationException("nessuna riga con " & colonna & " = " & CStr(valore))
     End Sub
 
-    ''' <summary>Answers the open Yes/No message box; returns its text.</summary>
-    Private Shared Function Rispondi(risposta As DialogResult) As String
-        For i = 1 To 300
-            Dim testo = UI(Function()
-                               For Each f As Form In Application.OpenForms
-                                   If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible Then
-                                       Dim s = CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f))
-                                       f.DialogResult = risposta
-                                       f.Close()
-                                       Return s
-                                   End If
-                               Next
-                               Return Nothing
-                           End Function)
-            If testo IsNot Nothing Then Return testo
-            Threading.Thread.Sleep(100)
-        Next
-        Throw New TimeoutException("nessun messaggio")
-    End Function
-
 #End Region
 
 End Class

@@ -336,23 +336,6 @@ Public Class MagazzinoTest
         Throw New TimeoutException("nessuna finestra di scelta del file")
     End Sub
 
-    ''' <summary>Answers the open message box with the given button and returns its text.</summary>
-    Private Function Rispondi(risposta As DialogResult) As String
-        For i = 1 To 300
-            Dim testo = UI(Function()
-                               Dim m = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.GetType().Name = "MessageBoxForm" AndAlso x.Visible)
-                               If m Is Nothing Then Return Nothing
-                               Dim s = CStr(m.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(m))
-                               m.DialogResult = risposta
-                               m.Close()
-                               Return s
-                           End Function)
-            If testo IsNot Nothing Then Return testo
-            Threading.Thread.Sleep(100)
-        Next
-        Throw New TimeoutException("nessun messaggio")
-    End Function
-
     ''' <summary>A finished product (category 3), as the Articoli screen makes it.</summary>
     Private Function RigaArticolo(gestionale As String) As Integer
         Dim codice = UI(Function() CInt(Main.assegnaProgressivo("CodiceArticolo")))

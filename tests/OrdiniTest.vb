@@ -81,25 +81,6 @@ Public Class OrdiniTest
         GetType(Control).GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {New KeyPressEventArgs(tasto)})
     End Sub
 
-    ''' <summary>Answers the open message box with the button given and returns its text.</summary>
-    Private Shared Function Rispondi(risposta As DialogResult) As String
-        For i = 1 To 300
-            Dim testo = UI(Function()
-                               For Each f As Form In Application.OpenForms
-                                   If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible Then
-                                       Dim s = CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f))
-                                       f.DialogResult = risposta
-                                       Return s
-                                   End If
-                               Next
-                               Return Nothing
-                           End Function)
-            If testo IsNot Nothing Then Return testo
-            Thread.Sleep(100)
-        Next
-        Throw New TimeoutException("nessun messaggio")
-    End Function
-
     ''' <summary>The rows of a grid of the program, as the values of one column.</summary>
     Private Shared Function Colonna(g As DataGridView, nome As String) As List(Of String)
         Return UI(Function() g.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) Convert.ToString(r.Cells(nome).Value)).ToList())

@@ -285,21 +285,5 @@ Public Class PickingTest
            End Sub)
     End Sub
 
-    ''' <summary>Answers the open message box with the given button and returns its text.</summary>
-    Private Function Rispondi(risposta As DialogResult) As String
-        For i = 1 To 300
-            Dim testo = UI(Function()
-                               Dim m = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.GetType().Name = "MessageBoxForm" AndAlso x.Visible)
-                               If m Is Nothing Then Return Nothing
-                               Dim s = CStr(m.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(m))
-                               m.DialogResult = risposta
-                               m.Close()
-                               Return s
-                           End Function)
-            If testo IsNot Nothing Then Return testo
-            Threading.Thread.Sleep(100)
-        Next
-        Throw New TimeoutException("nessun messaggio")
-    End Function
 #End Region
 End Class

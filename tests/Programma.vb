@@ -99,15 +99,20 @@ Public Module Programma
                   End Function)
     End Function
 
-    ''' <summary>Waits for a message box (Mono's MessageBoxForm), closes it and returns its text.</summary>
+    ''' <summary>Waits for a message box (Mono's MessageBoxForm), closes it with OK and returns its text.</summary>
     Public Function ChiudiMessaggio() As String
+        Return Rispondi(DialogResult.OK)
+    End Function
+
+    ''' <summary>Waits for a message box, answers it with the button given (Yes, No, OK) and returns its text.</summary>
+    Public Function Rispondi(risposta As DialogResult) As String
         For i = 1 To 300
             Dim testo = UI(Function()
                                For Each f As Form In Application.OpenForms
                                    If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible Then
                                        Dim campo = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                                        Dim s = If(campo IsNot Nothing, CStr(campo.GetValue(f)), f.Text)
-                                       f.DialogResult = DialogResult.OK
+                                       f.DialogResult = risposta
                                        f.Close()
                                        Return s
                                    End If

@@ -66,26 +66,6 @@ Public Class RicetteTest
         Throw New InvalidOperationException("finestra non chiusa: " & f.Name)
     End Sub
 
-    ''' <summary>Waits for a message box and answers it with the given button; returns its text.</summary>
-    Friend Shared Function Rispondi(risposta As DialogResult) As String
-        For i = 1 To 300
-            Dim testo = UI(Function()
-                               For Each f As Form In Application.OpenForms
-                                   If f.GetType().Name = "MessageBoxForm" AndAlso f.Visible Then
-                                       Dim campo = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-                                       Dim s = CStr(campo.GetValue(f))
-                                       f.DialogResult = risposta
-                                       Return s
-                                   End If
-                               Next
-                               Return Nothing
-                           End Function)
-            If testo IsNot Nothing Then Return testo
-            Thread.Sleep(100)
-        Next
-        Throw New TimeoutException("nessun messaggio")
-    End Function
-
     ''' <summary>Makes the record whose column has this value current, as a click on it does.</summary>
     Friend Shared Sub ScegliRiga(g As Janus.Windows.GridEX.GridEX, colonna As String, valore As Object)
         UI(Sub()

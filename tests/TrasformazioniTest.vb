@@ -85,7 +85,7 @@ Public Class TrasformazioniTest
         Finito(s)
         If codice IsNot Nothing Then UI(Sub() f.txtLotto.Text = codice)
         s = Avvia(Sub() f.btnConferma.PerformClick())
-        Assert.Contains("lotti di origine", RicetteTest.Rispondi(DialogResult.Yes))
+        Assert.Contains("lotti di origine", Rispondi(DialogResult.Yes))
         Finito(s)
         For i = 0 To origini.Length - 1 Step 3
             Dim articolo = CInt(origini(i)), lotto = CInt(origini(i + 1)), quantita = CStr(origini(i + 2))
@@ -99,7 +99,7 @@ Public Class TrasformazioniTest
                End Sub)
             RicetteTest.Clic(q.btnOK)
             ' A lot coded CO./SU./CF. offers its code to the new lot: keep the new lot's own.
-            If Not d.AsyncWaitHandle.WaitOne(1500) AndAlso MessaggioAperto() IsNot Nothing Then RicetteTest.Rispondi(DialogResult.No)
+            If Not d.AsyncWaitHandle.WaitOne(1500) AndAlso MessaggioAperto() IsNot Nothing Then Rispondi(DialogResult.No)
             Finito(d)
         Next
         Dim id = UI(Function() CInt(f.txtIDLotto.Text))
