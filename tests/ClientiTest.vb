@@ -364,24 +364,6 @@ Public Class ClientiTest
         Return d
     End Function
 
-    ''' <summary>In the open file dialog (Mono's), types the file's path as its name and presses Open.</summary>
-    Private Sub ScegliFile(percorso As String)
-        For i = 1 To 300
-            Dim fatto = UI(Function()
-                               Dim dialogo = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.GetType().Name = "DialogForm" AndAlso x.Visible)
-                               If dialogo Is Nothing Then Return False
-                               Const privato = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
-                               Dim scelta = dialogo.GetType().GetField("owner", privato).GetValue(dialogo)
-                               DirectCast(GetType(FileDialog).GetField("fileNameComboBox", privato).GetValue(scelta), ComboBox).Text = percorso
-                               DirectCast(GetType(FileDialog).GetField("openSaveButton", privato).GetValue(scelta), Button).PerformClick()
-                               Return True
-                           End Function)
-            If fatto Then Return
-            Threading.Thread.Sleep(100)
-        Next
-        Throw New TimeoutException("nessuna finestra di scelta del file")
-    End Sub
-
     Private Function Tutti(c As Control) As IEnumerable(Of Control)
         Return c.Controls.Cast(Of Control)().SelectMany(Function(x) {x}.Concat(Tutti(x)))
     End Function

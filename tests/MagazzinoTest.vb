@@ -279,16 +279,6 @@ Public Class MagazzinoTest
            End Sub)
     End Sub
 
-    Private Sub Seleziona(g As Janus.Windows.GridEX.GridEX, colonna As String, valore As Object)
-        UI(Sub()
-               Dim righe = g.GetRows()
-               For i = 0 To righe.Length - 1
-                   If CStr(righe(i).Cells(colonna).Value) = CStr(valore) Then g.Row = i : Return
-               Next
-               Throw New InvalidOperationException("riga non trovata: " & CStr(valore))
-           End Sub)
-    End Sub
-
     ''' <summary>The text shown in a column of the record whose column chiave holds valore.</summary>
     Private Function TestoCella(g As Janus.Windows.GridEX.GridEX, chiave As String, valore As String, colonna As String) As String
         Seleziona(g, chiave, valore)
@@ -316,24 +306,6 @@ Public Class MagazzinoTest
                t.Text = testo
                GetType(Control).GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(t, {New KeyPressEventArgs(ChrW(13))})
            End Sub)
-    End Sub
-
-    ''' <summary>In the open save dialog (Mono's), types the file's path as its name and presses Save.</summary>
-    Private Sub ScegliFile(percorso As String)
-        For i = 1 To 300
-            Dim fatto = UI(Function()
-                               Dim dialogo = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.GetType().Name = "DialogForm" AndAlso x.Visible)
-                               If dialogo Is Nothing Then Return False
-                               Const privato = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
-                               Dim scelta = dialogo.GetType().GetField("owner", privato).GetValue(dialogo)
-                               DirectCast(GetType(FileDialog).GetField("fileNameComboBox", privato).GetValue(scelta), ComboBox).Text = percorso
-                               DirectCast(GetType(FileDialog).GetField("openSaveButton", privato).GetValue(scelta), Button).PerformClick()
-                               Return True
-                           End Function)
-            If fatto Then Return
-            Threading.Thread.Sleep(100)
-        Next
-        Throw New TimeoutException("nessuna finestra di scelta del file")
     End Sub
 
     ''' <summary>A finished product (category 3), as the Articoli screen makes it.</summary>

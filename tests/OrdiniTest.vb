@@ -1,4 +1,4 @@
-Imports System.Drawing
+﻿Imports System.Drawing
 Imports System.Reflection
 Imports System.Threading
 Imports Zalsarex
@@ -48,16 +48,6 @@ Public Class OrdiniTest
                     Return False
                 End Function)
     End Sub
-
-    ''' <summary>
-    ''' Waits for a modal dialog and lets its modal loop start (under a window manager the dialog is
-    ''' visible while it is still being mapped, and a button pressed then would not close it).
-    ''' </summary>
-    Private Shared Function Dialogo(Of T As Form)() As T
-        Dim f = Attendi(Of T)()
-        Thread.Sleep(500)
-        Return f
-    End Function
 
     ''' <summary>Waits until the condition, checked on the UI thread, holds (e.g. a grid is filled).</summary>
     Private Shared Sub Aspetta(cond As Func(Of Boolean))
@@ -113,12 +103,12 @@ Public Class OrdiniTest
         Premi("btnOrdini")
         Dim elenco = Attendi(Of frmOrdini)()
         Dim nuovo = Avvia(Sub() elenco.btnNuovo.PerformClick())
-        Dim o = Dialogo(Of frmOrdine)()
+        Dim o = Attendi(Of frmOrdine)()
         Dim codice = UI(Function() CInt(o.txtCodiceOrdine.Text))
 
         ' The customer from frmClienti in pick mode.
         Dim scelta = Avvia(Sub() o.btnSceltaCliente.PerformClick())
-        Dim clienti = Dialogo(Of frmClienti)()
+        Dim clienti = Attendi(Of frmClienti)()
         UI(Sub()
                Dim g = clienti.DataGridCliente
                g.Row = Array.FindIndex(g.GetRows(), Function(r) CInt(r.Cells("Codice").Value) = 9201)
@@ -133,7 +123,7 @@ Public Class OrdiniTest
                Tasto(o.txtCodiceGenerale, ChrW(13))
            End Sub)
         Dim confezioni = Avvia(Sub() o.Button1.PerformClick())
-        Dim qta = Dialogo(Of frmQtaUnitaMisura2)()
+        Dim qta = Attendi(Of frmQtaUnitaMisura2)()
         UI(Sub()
                qta.txtQuantita.Text = "24"
                qta.btnConferma.PerformClick()
@@ -153,7 +143,7 @@ Public Class OrdiniTest
 
         ' From the article picker, the first article again: its quantity is added.
         Dim cerca = Avvia(Sub() o.cmdCercaArticolo.PerformClick())
-        Dim art = Dialogo(Of frmScegliArticolo)()
+        Dim art = Attendi(Of frmScegliArticolo)()
         UI(Sub()
                Dim g = art.grdArticolo
                g.Row = Array.FindIndex(g.GetRows(), Function(r) CStr(r.Cells("CodiceGestionale").Value) = "NU-A")
@@ -190,7 +180,7 @@ Public Class OrdiniTest
         Premi("btnOrdini")
         Dim elenco = Attendi(Of frmOrdini)()
         Dim nuovo = Avvia(Sub() elenco.btnNuovo.PerformClick())
-        Dim o = Dialogo(Of frmOrdine)()
+        Dim o = Attendi(Of frmOrdine)()
         Dim codice = UI(Function() CInt(o.txtCodiceOrdine.Text))
         UI(Sub() o.cmbCodiceCliente.SelectedValue = 9211)
         Dim sconosciuto = Avvia(Sub()
@@ -224,7 +214,7 @@ Public Class OrdiniTest
         Ordine(9301, 9301, {9301, 10, 0, 2D}, {9302, 5, 0, 3D})
         Dim f = ApriOrdine(9301)
         Dim modifica = Avvia(Sub() f.btnModifica.PerformClick())
-        Dim o = Dialogo(Of frmOrdine)()
+        Dim o = Attendi(Of frmOrdine)()
         Attiva(o)
         Aspetta(Function() o.DataGridArticoliOrdinati.RowCount = 2)
         UI(Sub()
@@ -301,21 +291,21 @@ Public Class OrdiniTest
         Ordine(9601, 9601, {9601, 10, 4, 2D}, {9602, 5, 5, 3D}, {9603, 8, 0, 4D})
         Dim f = ApriOrdine(9601)
         Dim crea = Avvia(Sub() f.btnCreaDocumento.PerformClick())
-        Dim c = Dialogo(Of frmCreaDocumentoDaOrdine)()
+        Dim c = Attendi(Of frmCreaDocumentoDaOrdine)()
         Dim g = c.DataGridMovimentiOrdine
         Assert.Equal({"DO-A 6", "DO-B 0", "DO-C 8"}, UI(Function() g.Rows.Cast(Of DataGridViewRow)().Select(Function(r) r.Cells("CodiceGestionale").Value & " " & r.Cells("Quantita").Value).OrderBy(Function(x) x).ToList()))
         Dim cambia = Avvia(Sub()
                                g.CurrentCell = g.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells("CodiceGestionale").Value) = "DO-C").Cells("Quantita")
                                GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(g, {EventArgs.Empty})
                            End Sub)
-        Dim n = Dialogo(Of frmNuovaQta)()
+        Dim n = Attendi(Of frmNuovaQta)()
         UI(Sub()
                n.txtQta.Text = "3"
                n.btnOK.PerformClick()
            End Sub)
         Finito(cambia)
         Dim conferma = Avvia(Sub() c.btnConferma.PerformClick())
-        Dim d = Dialogo(Of frmDocumento)()
+        Dim d = Attendi(Of frmDocumento)()
         Dim documento = UI(Function() CInt(d.txtCodiceDocumento.Text))
         Assert.Equal(9601, CInt(Valore("SELECT CodiceHeaderOrdine FROM HeaderDocumento WHERE Codice = @p0 AND TipoDocumento = 'BL' AND CodiceCliente = 9601", documento)))
         Dim righe = Colonna(d.DataGridArticoliOrdinati, "CodiceGestionale")
@@ -367,7 +357,7 @@ Public Class OrdiniTest
                                Dim colonna = griglia.Columns.Cast(Of DataGridViewColumn)().First(Function(c) c.HeaderText = "Cliente").Index
                                GetType(DataGridView).GetMethod("OnCellContentClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(griglia, {New DataGridViewCellEventArgs(colonna, griglia.CurrentCell.RowIndex)})
                            End Sub)
-        Dim clienti = Dialogo(Of frmClienti)()
+        Dim clienti = Attendi(Of frmClienti)()
         UI(Sub()
                Dim g = clienti.DataGridCliente
                g.Row = Array.FindIndex(g.GetRows(), Function(r) CInt(r.Cells("Codice").Value) = cliente)
@@ -387,7 +377,7 @@ Public Class OrdiniTest
         OrdiniWeb(New Object() {"9701", "web9701", New Object() {"WE-A", 2}, New Object() {"WE-B", 1}}, New Object() {"9702", "web9702", New Object() {"WE-A", 1}})
         Dim f As frmOrdini = Nothing
         Dim importa = ImportaOrdini(f)
-        Dim w = Dialogo(Of frmConfermaOrdiniWeb)()
+        Dim w = Attendi(Of frmConfermaOrdiniWeb)()
         Assert.Equal("Bar Web", RigaWeb(w, "9701").Cells("ClienteDaID").Value)
         Assert.Equal(Janus.Windows.GridEX.RowCheckState.Checked, RigaWeb(w, "9701").CheckState)
         Assert.Equal(Janus.Windows.GridEX.RowCheckState.Unchecked, RigaWeb(w, "9702").CheckState)
@@ -420,7 +410,7 @@ Public Class OrdiniTest
         OrdiniWeb(New Object() {"9711", "web9711", New Object() {"WL-A", 1}}, New Object() {"9712", "web9711", New Object() {"WL-A", 2}})
         Dim f As frmOrdini = Nothing
         Dim importa = ImportaOrdini(f)
-        Dim w = Dialogo(Of frmConfermaOrdiniWeb)()
+        Dim w = Attendi(Of frmConfermaOrdiniWeb)()
         ScegliClienteWeb(w, "9711", 9711)
         ScegliClienteWeb(w, "9712", 9712)
         Assert.Equal("Bar Legato", RigaWeb(w, "9711").Cells("ClienteDaID").Value)
@@ -432,7 +422,7 @@ Public Class OrdiniTest
 
         OrdiniWeb(New Object() {"9713", "web9711", New Object() {"WL-A", 3}})
         importa = ImportaOrdini(f)
-        w = Dialogo(Of frmConfermaOrdiniWeb)()
+        w = Attendi(Of frmConfermaOrdiniWeb)()
         Assert.Equal("Bar Legato", RigaWeb(w, "9713").Cells("ClienteDaID").Value)
         ScegliClienteWeb(w, "9713", 9712)
         UI(Sub()
@@ -453,7 +443,7 @@ Public Class OrdiniTest
         OrdiniWeb(New Object() {"9721", "web9721", New Object() {"WN-A", 1}, New Object() {"WN-ZZ", 2}})
         Dim f As frmOrdini = Nothing
         Dim importa = ImportaOrdini(f)
-        Dim w = Dialogo(Of frmConfermaOrdiniWeb)()
+        Dim w = Attendi(Of frmConfermaOrdiniWeb)()
         UI(Sub() w.OK_Button.PerformClick())
         Dim messaggio = ChiudiMessaggio()
         Assert.Contains("articoli non presenti in anagrafica", messaggio)

@@ -275,15 +275,5 @@ Public Class PickingTest
         Valore("INSERT INTO Lotto (Lotto, CodArt, DataIns, DataProd, DataScad, Qta, FlagEsaurito) VALUES (@p0, @p1, NOW(), NOW(), NOW() + INTERVAL 30 DAY, 10, 0)", lotto, articolo)
     End Sub
 
-    Private Sub Seleziona(g As Janus.Windows.GridEX.GridEX, colonna As String, valore As Object)
-        UI(Sub()
-               Dim righe = g.GetRows()
-               For i = 0 To righe.Length - 1
-                   If CStr(righe(i).Cells(colonna).Value) = CStr(valore) Then g.Row = i : Return
-               Next
-               Throw New InvalidOperationException("riga non trovata: " & CStr(valore))
-           End Sub)
-    End Sub
-
 #End Region
 End Class

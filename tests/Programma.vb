@@ -80,11 +80,16 @@ Public Module Programma
         Main.EndInvoke(r)
     End Sub
 
-    ''' <summary>Waits for an open, visible form that fits, and returns it.</summary>
+    ''' <summary>
+    ''' Waits for an open, visible form that fits, and returns it. A dialog is returned once its modal
+    ''' loop has had time to start: under a window manager it is visible while it is still being
+    ''' mapped, and a button pressed then would not close it.
+    ''' </summary>
     Public Function Attendi(Of T As Form)(Optional cond As Func(Of T, Boolean) = Nothing) As T
         For i = 1 To 300
             Dim trovato = UI(Function() Application.OpenForms.OfType(Of T)().FirstOrDefault(
                 Function(x) x.Visible AndAlso (cond Is Nothing OrElse cond(x))))
+            If trovato IsNot Nothing AndAlso UI(Function() trovato.Modal) Then Thread.Sleep(500)
             If trovato IsNot Nothing Then Return trovato
             Thread.Sleep(100)
         Next
@@ -124,6 +129,35 @@ Public Module Programma
         Next
         Throw New TimeoutException("nessun messaggio")
     End Function
+
+    ''' <summary>In the open file dialog (Mono's), types the file's path as its name and presses Open or Save.</summary>
+    Public Sub ScegliFile(percorso As String)
+        For i = 1 To 300
+            Dim fatto = UI(Function()
+                               Dim dialogo = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.GetType().Name = "DialogForm" AndAlso x.Visible)
+                               If dialogo Is Nothing Then Return False
+                               Const privato = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+                               Dim scelta = dialogo.GetType().GetField("owner", privato).GetValue(dialogo)
+                               DirectCast(GetType(FileDialog).GetField("fileNameComboBox", privato).GetValue(scelta), ComboBox).Text = percorso
+                               DirectCast(GetType(FileDialog).GetField("openSaveButton", privato).GetValue(scelta), Button).PerformClick()
+                               Return True
+                           End Function)
+            If fatto Then Return
+            Threading.Thread.Sleep(100)
+        Next
+        Throw New TimeoutException("nessuna finestra di scelta del file")
+    End Sub
+
+    ''' <summary>Makes the record whose column has this value current, as a click on it does.</summary>
+    Public Sub Seleziona(g As Janus.Windows.GridEX.GridEX, colonna As String, valore As Object)
+        UI(Sub()
+               Dim righe = g.GetRows()
+               For i = 0 To righe.Length - 1
+                   If CStr(righe(i).Cells(colonna).Value) = CStr(valore) Then g.Row = i : Return
+               Next
+               Throw New InvalidOperationException("riga non trovata: " & CStr(valore))
+           End Sub)
+    End Sub
 
     ''' <summary>Runs a SQL text on the program's own connection and returns the first value.</summary>
     Public Function Valore(sql As String, ParamArray parametri() As Object) As Object
