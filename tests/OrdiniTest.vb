@@ -1,4 +1,4 @@
-﻿Imports System.Drawing
+Imports System.Drawing
 Imports System.Reflection
 Imports System.Threading
 Imports Zalsarex
