@@ -68,7 +68,7 @@ Public Class frmConfermaOrdiniWeb
         Dim frmChild As Form
         For Each frmChild In frmMain.MdiChildren
             If frmChild.Name = "frmClienti" Then
-                frmChild.Close()
+                frmChild.Dispose()
             End If
         Next
         Dim Codice As String = frmClienti.avvia(True, True)

@@ -279,7 +279,7 @@ Partial Public Class frmDocumento
         Dim frmC As System.Windows.Forms.Form
         For Each frmC In frmMain.MdiChildren
             If frmC.Name = "frmClienti" Then
-                frmC.Close()
+                frmC.Dispose()
             End If
         Next
         strRitorno = frmClienti.avvia(True, True)

@@ -743,7 +743,7 @@ Public Class frmOrdine
         Dim ch As Form
         For Each ch In frmMain.MdiChildren
             If ch.Name = "frmClienti" Then
-                ch.Close()
+                ch.Dispose()
             End If
         Next
         ' CHIAMO IL FORM

@@ -523,7 +523,7 @@ Public Class frmRilevaPicking
 		'il form Clienti va chiuso solo se è aperto.
 		For Each frm As Form In frmMain.MdiChildren
 			If frm.Name = "frmClienti" Then
-				frm.Close()
+				frm.Dispose()
 			End If
 		Next
 		'---------------------------------------------------

@@ -219,6 +219,22 @@ Public Class ClientiTest
             Clic(f.btnConferma)
             Finito(r)
             Assert.Equal(CStr(cliente), scelto)
+
+            ' With the customers screen open, from a new order's button "...".
+            ApriClienti()
+            Premi("btnOrdini")
+            Dim ordini = Attendi(Of frmOrdini)()
+            Dim nuovo = Avvia(Sub() ordini.btnNuovo.PerformClick())
+            Dim o = Attendi(Of frmOrdine)()
+            Dim s = Avvia(Sub() o.btnSceltaCliente.PerformClick())
+            Dim p = Attendi(Of frmClienti)(Function(x) x.Modal)
+            Seleziona(p.DataGridCliente, cliente)
+            Clic(p.btnConferma)
+            Finito(s)
+            Assert.Equal(cliente, UI(Function() CInt(o.cmbCodiceCliente.SelectedValue)))
+            UI(Sub() o.Close())
+            Finito(nuovo)
+            UI(Sub() ordini.Close())
         Finally
             Chiudi(Nothing)
         End Try
