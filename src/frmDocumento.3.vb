@@ -94,8 +94,8 @@ Partial Public Class frmDocumento
     ''' <remarks></remarks>
     Private Sub Salva()
 
-        ' se è un nuovo documento
-        If Modifica = False Then
+        ' se è un nuovo documento, non ancora creato da una riga (altrimenti la testata si aggiorna come per un documento esistente)
+        If Modifica = False And DocumentoCreato = False Then
 
             If cmbCodiceCliente.SelectedValue = Nothing And rdbBolla.Checked Or cmbCodiceCliente.SelectedValue = Nothing And rdbReso.Checked Then
                 MsgBox("selezionare un cliente")
@@ -105,7 +105,6 @@ Partial Public Class frmDocumento
             'Se sono qui e il documento non è stato ancora creato, lo creo
             If DocumentoCreato = False Then
                 ' A new document is created and printed only here, when no row has created it yet.
-                ' If adding a row already created it, no print happens on save.
                 aggiungiDocumento()
                 StampaDaInterfaccia()
             End If

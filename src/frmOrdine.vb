@@ -398,12 +398,10 @@ Public Class frmOrdine
             MsgBox("selezionare un cliente")
             Exit Sub
         End If
-        ' For a new order, the header fields are written only by aggiungiOrdine. Once OrdineCreato
-        ' is true, this branch writes nothing more to the header.
-        If Modifica = False Then
-            If OrdineCreato = False Then
-                aggiungiOrdine()
-            End If
+        ' A new order whose header no line has created yet is written by aggiungiOrdine; once the
+        ' header exists, it is updated with the values on screen, as for an existing order.
+        If Modifica = False And OrdineCreato = False Then
+            aggiungiOrdine()
             frmOrdini.aggiornaDatagrid()
             Me.Close()
         Else

@@ -192,13 +192,16 @@ Public Class DocumentiTest
         Seleziona(articoli.grdArticolo, 9201)
         UI(Sub() articoli.btnOK.PerformClick())
         Finito(sceltaArticolo)
+        ' Carrier and packaging given after the first line, which created the header.
         UI(Sub()
                d.txtQuantita.Text = "2"
                d.btnAggiungi.PerformClick()
+               d.cmbVettore.SelectedValue = "1"
+               d.cmbImballo.SelectedValue = "CRT"
                d.btnConferma.PerformClick()
            End Sub)
 
-        Assert.Equal("BL 9202 F922 BB 5", Valore("SELECT CONCAT_WS(' ', TipoDocumento, CodiceCliente, IDFiliale, IDPagamento, Colli) FROM HeaderDocumento WHERE Codice = @p0", codice))
+        Assert.Equal("BL 9202 F922 BB 5 1 CRT", Valore("SELECT CONCAT_WS(' ', TipoDocumento, CodiceCliente, IDFiliale, IDPagamento, Colli, IDVettore, IDImballo) FROM HeaderDocumento WHERE Codice = @p0", codice))
         Assert.Equal("9201 8 12.5000 L9201|9202 24 3.2000 |9201 2 12.5000 ",
                      Valore("SELECT GROUP_CONCAT(CONCAT_WS(' ', CodiceArticolo, Quantita, Prezzo, COALESCE(Lotto, '')) ORDER BY Codice SEPARATOR '|') FROM MovimentoDocumento WHERE CodiceHeaderDocumento = @p0", codice))
         Assert.Equal("F922", Valore("SELECT FilialeDefault FROM Cliente WHERE Codice = 9202"))

@@ -164,6 +164,8 @@ Public Class OrdiniTest
         Finito(nuovo)
 
         Assert.Equal(9201, CInt(Valore("SELECT CodiceCliente FROM HeaderOrdine WHERE Codice = @p0", codice)))
+        ' The volumes, computed after the first line created the header, are written on Conferma.
+        Assert.Equal("3.0000 0.7500", Valore("SELECT CONCAT_WS(' ', VolumeNonS, VolumeSurg) FROM HeaderOrdine WHERE Codice = @p0", codice))
         Assert.Equal(6.0, CDbl(Valore("SELECT Quantita FROM MovimentoOrdine WHERE CodiceHeaderOrdine = @p0 AND CodiceArticolo = 9201", codice)))
         Assert.Equal(4.5D, CDec(Valore("SELECT Prezzo FROM MovimentoOrdine WHERE CodiceHeaderOrdine = @p0 AND CodiceArticolo = 9201", codice)))
         Assert.Equal(3.0, CDbl(Valore("SELECT Quantita FROM MovimentoOrdine WHERE CodiceHeaderOrdine = @p0 AND CodiceArticolo = 9202", codice)))
