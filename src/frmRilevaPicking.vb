@@ -18,10 +18,13 @@ Public Class frmRilevaPicking
 
 		dgvPicking.DataSource = tbl
 		' The selection handler exits when there is no current row, so with no groups left the
-		' detail grid is cleared here instead.
+		' detail grid, the selected group's keys and its totals are cleared here instead.
 		If dgvPicking.RowCount = 0 Then
 			dgvNuovoDocumento.DataSource = Nothing
 			dgvNuovoDocumento.Refresh()
+			IDCliente = Nothing
+			IDTermninale = Nothing
+			lblQta.Text = ""
 		End If
 		frmMain.MDBConnection.Close()
 		blnCaricamentoInCorso = False

@@ -91,6 +91,8 @@ Public Class PickingTest
     <Fact>
     Public Sub EliminaSessione()
         RigaArticolo("PK-D1", "8009000000042", 1D)
+        ' Only this test's sessions, so that deleting them leaves the list empty.
+        Valore("DELETE FROM Picking")
         Sessione("D1", "141-BL", "8009000000042", 4, "")
         Sessione("D1", "142-BL", "8009000000042", 4, "")
         Dim p = ApriPicking()
@@ -107,6 +109,17 @@ Public Class PickingTest
             Assert.Equal(0L, RighePicking("D1", "141-BL"))
             Assert.Equal(1L, RighePicking("D1", "142-BL"))
             Assert.DoesNotContain("141-BL", UI(Function() p.dgvPicking.Rows.Cast(Of DataGridViewRow)().Select(Function(x) CStr(x.Cells("Chiave").Value)).ToList()))
+            ' The last session deleted: nothing stays selected, and no document is made from it.
+            ScegliSessione(p, "D1", "142-BL")
+            r = Avvia(Sub() p.btnElimina.PerformClick())
+            Rispondi(DialogResult.Yes)
+            Finito(r)
+            Assert.Equal(0, UI(Function() p.dgvPicking.Rows.Count))
+            Dim documenti = CLng(Valore("SELECT COUNT(*) FROM HeaderDocumento"))
+            r = Avvia(Sub() p.btnCreaDocumento.PerformClick())
+            Assert.Equal("Non è selezionato nessun gruppo di movimenti!", Rispondi(DialogResult.OK))
+            Finito(r)
+            Assert.Equal(documenti, CLng(Valore("SELECT COUNT(*) FROM HeaderDocumento")))
         Finally
             Chiudi(p)
         End Try
