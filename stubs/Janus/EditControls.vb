@@ -47,6 +47,19 @@ Namespace Janus.Windows.EditControls
                 TextAlign = ToContent(value)
             End Set
         End Property
+
+        ' The second click of a double click raises DoubleClick (Mono's CheckBox does, on its
+        ' WM_LBUTTONDBLCLK) and, as in Janus, neither clicks nor toggles the box again.
+        Private _doppio As Boolean
+        Protected Overrides Sub OnMouseUp(e As MouseEventArgs)
+            _doppio = e.Clicks > 1
+            MyBase.OnMouseUp(e)
+            _doppio = False
+        End Sub
+
+        Protected Overrides Sub OnClick(e As EventArgs)
+            If Not _doppio Then MyBase.OnClick(e)
+        End Sub
     End Class
 
     Public Class UIRadioButton
