@@ -184,11 +184,18 @@ Public Class LottiTest
         Assert.Contains(pesto, Righe(g))
         UI(Sub() l.chkLottiNonEsauriti.Checked = False)
         Assert.Contains(chiuso, Righe(g))
-        ' A double click on a type shows that type only.
+        ' A double click on a type leaves that type alone checked and shows that type only.
+        Dim tipi = Function() UI(Function() If(l.chkMateriePrime.Checked, "M", "-") & If(l.chkSemilavorati.Checked, "S", "-") & If(l.chkProdottiFiniti.Checked, "P", "-"))
         UI(Sub() DoppioClic(l.chkSemilavorati))
+        Assert.Equal("-S-", tipi())
         Assert.Contains(pesto, Righe(g))
         Assert.DoesNotContain(olio, Righe(g))
+        UI(Sub() DoppioClic(l.chkProdottiFiniti))
+        Assert.Equal("--P", tipi())
+        Assert.DoesNotContain(pesto, Righe(g))
+        Assert.DoesNotContain(olio, Righe(g))
         UI(Sub() DoppioClic(l.chkMateriePrime))
+        Assert.Equal("M--", tipi())
         Assert.Contains(olio, Righe(g))
         Assert.DoesNotContain(pesto, Righe(g))
 
@@ -563,12 +570,17 @@ Public Class LottiTest
         GetType(Control).GetMethod("OnKeyUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {e})
     End Sub
 
-    ''' <summary>A double click on a control (a grid row: make it current first). Mono's check
-    ''' boxes raise theirs from HaveDoubleClick, as a real double click does.</summary>
+    ''' <summary>A double click on a control (a grid row: make it current first). A check box gets
+    ''' the mouse's messages as Mono's X11 driver hands them to it: a click, then a second press
+    ''' that comes as WM_LBUTTONDBLCLK, and its release.</summary>
     Private Shared Sub DoppioClic(c As Control)
-        Dim propria = c.GetType().GetMethod("HaveDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance)
-        If propria IsNot Nothing Then
-            propria.Invoke(c, Nothing)
+        If TypeOf c Is CheckBox Then
+            Dim centro = New IntPtr((c.Height \ 2) << 16 Or (c.Width \ 2))
+            ' WM_LBUTTONDOWN, WM_LBUTTONUP, WM_LBUTTONDBLCLK, WM_LBUTTONUP; MK_LBUTTON while it is down.
+            For Each msg In {&H201, &H202, &H203, &H202}
+                Dim m = Message.Create(c.Handle, msg, New IntPtr(If(msg = &H202, 0, 1)), centro)
+                GetType(Control).GetMethod("WndProc", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {m})
+            Next
         Else
             GetType(Control).GetMethod("OnDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
         End If
