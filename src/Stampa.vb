@@ -29,7 +29,8 @@ Public Class Stampa
     Public Sub avvia(ByVal Codice As Long, ByVal Tipo As String)
         TipoDocumento = Tipo
         CodiceHeader = Codice
-        Me.Show()
+        ' Started from a modal screen (frmDocumento), the viewer is owned by it, so it shows in front of it.
+        Me.Show(Application.OpenForms.OfType(Of Form)().LastOrDefault(Function(f) f.Modal))
     End Sub
     ''' <summary>
     ''' Stampa lo scontrino direttamente ( senza pulsante conferma ). In caso di problemi restituisce false

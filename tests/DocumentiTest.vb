@@ -270,6 +270,15 @@ Public Class DocumentiTest
             UI(Sub() s.btnChiudi.PerformClick())
             Assert.True(Chiuso(Of Stampa)())
         Next
+        ' From the open document, a modal screen, the viewer is owned by it, so it shows in front of it.
+        Dim d = Modifica(f, 9501)
+        UI(Sub() d.Button1.PerformClick())
+        Dim v = Attendi(Of Stampa)()
+        Assert.Same(d, UI(Function() v.Owner))
+        Assert.Equal("BL 9501", UI(Function() RigheStampate(v).Rows(0).Cells("TipoDocumento").Value & " " & RigheStampate(v).Rows(0).Cells("Codice").Value))
+        UI(Sub() v.btnChiudi.PerformClick())
+        Assert.True(Chiuso(Of Stampa)())
+        UI(Sub() d.btnAnnulla.PerformClick())
     End Sub
 
     <Fact>
