@@ -30,7 +30,8 @@ Public Class Stampa
         TipoDocumento = Tipo
         CodiceHeader = Codice
         ' Started from a modal screen (frmDocumento), the viewer is owned by it, so it shows in front of it.
-        Me.Show(Application.OpenForms.OfType(Of Form)().LastOrDefault(Function(f) f.Modal))
+        Me.Owner = Application.OpenForms.OfType(Of Form)().LastOrDefault(Function(f) f.Modal)
+        Me.Show()
     End Sub
     ''' <summary>
     ''' Stampa lo scontrino direttamente ( senza pulsante conferma ). In caso di problemi restituisce false
