@@ -94,7 +94,8 @@ Partial Public Class frmDocumento
     ''' <remarks></remarks>
     Private Sub Salva()
 
-        ' se è un nuovo documento, non ancora creato da una riga (altrimenti la testata si aggiorna come per un documento esistente)
+        ' se è un nuovo documento, non ancora creato da una riga (altrimenti la testata si
+        ' aggiorna come per un documento esistente)
         If Modifica = False And DocumentoCreato = False Then
 
             If cmbCodiceCliente.SelectedValue = Nothing And rdbBolla.Checked Or cmbCodiceCliente.SelectedValue = Nothing And rdbReso.Checked Then
