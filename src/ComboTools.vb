@@ -52,7 +52,7 @@ Module ComboTools
           bFoundCompleteMatch = True
           'display partial match
         ElseIf strCurrentText.Length() = 1 Or strCurrentText.Length() = 0 Then
-          cbo.SelectedIndex = 0
+          If cbo.Items.Count > 0 Then cbo.SelectedIndex = 0
           cbo.SelectionStart = 0
           cbo.SelectionLength = Len(cbo.Text)
           bFoundCompleteMatch = True
