@@ -25,6 +25,7 @@ Module CommonZalsarex
       Dim dbQta As Decimal
       Dim dbQtaUM2 As Decimal
       frmMain.MDBConnection.Open()
+      Try
       For Each k As Integer In lst
         cod = CStr(k)
         frmMain.cmdGetTipoDocumento.Parameters("@Codice").Value = cod
@@ -117,7 +118,7 @@ Module CommonZalsarex
 
         If My.Settings.EsportaAGestionale Then
           Try
-            Shell(My.Settings.EsecuzioneImportGestionale.Replace("?", strTesto), AppWinStyle.NormalFocus, False)
+            Shell(My.Settings.EsecuzioneImportGestionale.Replace("?", strNomeFile & ".txt"), AppWinStyle.NormalFocus, False)
           Catch ex As Exception
             MessageBox.Show(ex.Message.ToString())
           End Try
@@ -125,7 +126,12 @@ Module CommonZalsarex
         If lst.Count > 1 Then Threading.Thread.Sleep(2000)
         strResult &= vbCrLf & strNomeFile
       Next
-      frmMain.MDBConnection.Close()
+      Finally
+        If row2 IsNot Nothing AndAlso Not row2.IsClosed Then row2.Close()
+        If row IsNot Nothing AndAlso Not row.IsClosed Then row.Close()
+        If sql IsNot Nothing Then frmMain.cmdRigheDocumentiDaEsportare.CommandText = sql
+        frmMain.MDBConnection.Close()
+      End Try
       MsgBox("Documento/i esportato/i con successo!" & strResult, MsgBoxStyle.Information)
     End If
   End Sub
@@ -135,6 +141,7 @@ Module CommonZalsarex
       'SI LEGGE, DAL DATABASE ERWIN VIA ODBC, L'ORDINE CON L'IDENTIFICATIVO DI INTERESSE
       Dim strCS As String = CFGManager.ConnectionStringErwin
       Dim conn As New OdbcConnection(strCS)
+      Try
       conn.Open()
       Dim CMD As OdbcCommand = conn.CreateCommand()
       CMD.CommandText = CFGManager.QueryControlloOrdine
@@ -147,6 +154,9 @@ Module CommonZalsarex
       Else
         Return True
       End If
+      Finally
+        conn.Close()
+      End Try
     Else
       Return True
     End If

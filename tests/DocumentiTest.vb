@@ -330,7 +330,7 @@ Public Class DocumentiTest
 
     ''' <summary>
     ''' Export of a ticked delivery note: the fixed-width file and its .smf in PathExportBolle, the
-    ''' lines marked as transferred, the import command handed the text.
+    ''' lines marked as transferred, the import command handed the file.
     ''' </summary>
     <Fact>
     Public Sub EsportaAlGestionale()
@@ -361,6 +361,7 @@ Public Class DocumentiTest
             Threading.Thread.Sleep(100)
         Next
         Assert.Contains(testo.TrimEnd(), IO.File.ReadAllText(registro))
+        Assert.Contains("--- file " & file & ".txt", IO.File.ReadAllText(registro))
     End Sub
 
     <Fact>

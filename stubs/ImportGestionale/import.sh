@@ -1,7 +1,7 @@
 #!/bin/sh
 # Stand-in for the management-software import that Zalsarex runs by Shell with
 # My.Settings.EsecuzioneImportGestionale (CommonZalsarex.vb, after exporting documents), where
-# "?" in the setting is replaced by the exported text, e.g. the setting
+# "?" in the setting is replaced by the exported file's path, e.g. the setting
 #   /path/to/stubs/ImportGestionale/import.sh ?
 # It records what it was handed: appends the time, its arguments (one per line) and the content
 # of every argument that names an existing file to import.log in $IMPORT_GESTIONALE_LOG_DIR,
