@@ -39,6 +39,7 @@ Public Class Stampa
     Public Function stampaScontrinoDirettamente(ByVal Cod As Long) As Boolean
         ' Kept outside the Try so the catch block can log the path even when Load fails.
         Dim RutaReportDestinazione As String = ""
+        Dim ConnGiaAperta As Boolean = (frmMain.MDBConnection.State <> ConnectionState.Closed)
         Try
             myReport = New ReportDocument
             ' PathProgramma overrides the install folder only when it is not empty. The preview in
@@ -75,6 +76,9 @@ Public Class Stampa
             End If
             Return True
         Catch ex As Exception
+            If Not ConnGiaAperta AndAlso frmMain.MDBConnection.State <> ConnectionState.Closed Then
+                frmMain.MDBConnection.Close()
+            End If
             ' The layout path is logged so a missing layout file can be told apart from a data
             ' error. The original exception travels as InnerException.
             frmMain.logger.Error("Errore nella generazione della stampa automatica." & vbNewLine & "Report Caricato:'" & RutaReportDestinazione & "'" & vbNewLine & ex.Message, ex)
@@ -90,6 +94,7 @@ Public Class Stampa
     ''' </summary>
     Private Sub Stampa_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim RutaReportDestinazione As String
+        Dim ConnGiaAperta As Boolean = (frmMain.MDBConnection.State <> ConnectionState.Closed)
         ' Per gestione attributi stampante :http://support.microsoft.com/kb/954768/it
         NumeroStampe = 1
         Try
@@ -261,6 +266,12 @@ Public Class Stampa
             CrystalReportViewer1.ReportSource = myReport ' report
             CrystalReportViewer1.RefreshReport()
         Catch ex As Exception
+            If TipoDocumento = "LSOR" Then
+                frmMain.cmdReportOrdine.CommandText = frmMain.cmdReportOrdine.CommandText.Replace("ORDER BY Articolo.Peso DESC, Articolo.CodiceGestionale", "ORDER BY Articolo.CodiceGestionale")
+            End If
+            If Not ConnGiaAperta AndAlso frmMain.MDBConnection.State <> ConnectionState.Closed Then
+                frmMain.MDBConnection.Close()
+            End If
             MsgBox("Errore nella generazione della stampa. E' consigliabile riprovare l'operazione o verificare i log di stampa." & vbNewLine & ex.Message, MsgBoxStyle.Exclamation, "Errore")
             frmMain.logger.Error("Errore nella generazione della stamp" & vbNewLine & ex.Message, ex)
         End Try
@@ -285,15 +296,18 @@ Public Class Stampa
         '**************************************
         ' Se il documento ha dei parametri per la gestione delle Attrezzature
         '**************************************
-        frmMain.cmdLeggiDDTAttrezzatureDocumento.Parameters("@Codice").Value = Codice
-        VarScalare = frmMain.cmdLeggiDDTAttrezzatureDocumento.ExecuteScalar
-        If VarScalare IsNot DBNull.Value Then
-            Rit = True
-        End If
-        '**************************************
-        If ChiudiCon = True Then
-            frmMain.MDBConnection.Close()
-        End If
+        Try
+            frmMain.cmdLeggiDDTAttrezzatureDocumento.Parameters("@Codice").Value = Codice
+            VarScalare = frmMain.cmdLeggiDDTAttrezzatureDocumento.ExecuteScalar
+            If VarScalare IsNot DBNull.Value Then
+                Rit = True
+            End If
+            '**************************************
+        Finally
+            If ChiudiCon = True Then
+                frmMain.MDBConnection.Close()
+            End If
+        End Try
         Return Rit
     End Function
     Private Sub Bolla1_InitReport(ByVal sender As System.Object, ByVal e As System.EventArgs)
