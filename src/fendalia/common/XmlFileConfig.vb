@@ -45,6 +45,9 @@ Namespace fendalia.common
       If _xNode Is Nothing Then
 
         _xNode = _Doc.SelectSingleNode("configuration/appSettings")
+        If _xNode Is Nothing Then
+          _xNode = _Doc.SelectSingleNode("configuration").AppendChild(_Doc.CreateElement("appSettings"))
+        End If
 
         Dim _xNodeNew As XmlNode = _Doc.CreateNode(XmlNodeType.Element, "add", "")
         Dim _xAttrKey As XmlAttribute = _Doc.CreateAttribute("key")
@@ -82,6 +85,16 @@ Namespace fendalia.common
                             ByVal StrKey As String, _
                             ByVal StrValue As String)
       Dim _xNode As XmlNode = _Doc.SelectSingleNode("configuration/" & StrNode & "/add[@key='" & StrKey & "']")
+      If _xNode Is Nothing Then
+        Dim _xSection As XmlNode = _Doc.SelectSingleNode("configuration/" & StrNode)
+        If _xSection Is Nothing Then
+          _xSection = _Doc.SelectSingleNode("configuration").AppendChild(_Doc.CreateElement(StrNode))
+        End If
+        Dim _xNew As XmlElement = _Doc.CreateElement("add")
+        _xNew.SetAttribute("key", StrKey)
+        _xNew.SetAttribute("value", StrValue)
+        _xNode = _xSection.AppendChild(_xNew)
+      End If
       _xNode.Attributes("value").Value = StrValue
       _Doc.Save(_StrFile)
     End Sub
