@@ -118,10 +118,6 @@ Public Class frmAddArticolo
 
         frmMain.cmdInserisciArticoli.Parameters("@Export").Value = cmbStatoExport.SelectedValue
 
-        ' CDec throws on empty or non-numeric text. pulisciCampi puts 0 here so the default
-        ' converts.
-        frmMain.cmdInserisciArticoli.Parameters("@Volume").Value = CDec(txtVolume.Text)
-
         If chkUsaListinoAggiuntivo.Checked Then
             frmMain.cmdInserisciArticoli.Parameters("@UsaListinoAutomatico").Value = 1
         Else
@@ -131,10 +127,21 @@ Public Class frmAddArticolo
 
         ' Eseguo comando
 
+        Dim trans As System.Data.IDbTransaction = Nothing
+
         Try
 
+            ' CDec throws on empty or non-numeric text. pulisciCampi puts 0 here so the default
+            ' converts.
+            frmMain.cmdInserisciArticoli.Parameters("@Volume").Value = CDec(txtVolume.Text)
+
+            trans = frmMain.MDBConnection.BeginTransaction()
+            frmMain.cmdInserisciArticoli.Transaction = trans
+            frmMain.cmdCreaListinoBase.Transaction = trans
+            frmMain.cmdSistemaListinoBase.Transaction = trans
+
             ' The article row is inserted first, then both price-list commands run with the same
-            ' code. A failure in either later command still leaves the rows already written.
+            ' code. A failure in any command rolls back the rows already written.
             frmMain.cmdInserisciArticoli.ExecuteNonQuery()
 
             frmMain.cmdCreaListinoBase.Parameters("@Codice").Value = txtCodice.Text
@@ -143,7 +150,11 @@ Public Class frmAddArticolo
             frmMain.cmdSistemaListinoBase.Parameters("@CodiceArticolo").Value = txtCodice.Text
             frmMain.cmdSistemaListinoBase.ExecuteNonQuery()
 
+            trans.Commit()
+
         Catch ex As Exception
+
+            If trans IsNot Nothing Then trans.Rollback()
 
             ' On failure the form stays open with the user's entries, so they can be corrected and
             ' confirmed again. The connection is closed here because the Close after the Try is
@@ -151,6 +162,12 @@ Public Class frmAddArticolo
             MsgBox("Modifica i campi: alcuni non sono corretti: " + ex.Message)
             frmMain.MDBConnection.Close()
             Exit Sub
+
+        Finally
+
+            frmMain.cmdInserisciArticoli.Transaction = Nothing
+            frmMain.cmdCreaListinoBase.Transaction = Nothing
+            frmMain.cmdSistemaListinoBase.Transaction = Nothing
 
         End Try
 
