@@ -9,7 +9,7 @@ Public Class frmAddCliente
         txtCodice.Text = NuovoCodice
 
         frmMain.MDBConnection.Open()
-
+        Try
 
         '##########################################LISTINO##############################
         Dim da As New SqlClient.SqlDataAdapter(frmMain.cmdLeggiNomeListini)
@@ -29,7 +29,9 @@ Public Class frmAddCliente
         cmbClienteDi.ValueMember = "Codice"
 
         '##########################################FINE##############################
-        frmMain.MDBConnection.Close()
+        Finally
+            frmMain.MDBConnection.Close()
+        End Try
 
         ' Binding a DataSource selects the first row, so the fields are cleared afterwards to
         ' leave no price list or parent customer preselected.
@@ -123,9 +125,9 @@ Public Class frmAddCliente
                 frmClienti.aggiornaDatagrid()
                 Me.Close()
             Else
-                frmMain.logger.Error("Tentativo di creare un cliente con ragione sociale vuota")
-                MsgBox("Errore: Tentativo di creare un cliente con ragione sociale vuota", MsgBoxStyle.Critical)
-                txtRagioneSociale.Focus()
+                frmMain.logger.Error("Tentativo di creare un cliente con codice gestionale vuoto")
+                MsgBox("Errore: Tentativo di creare un cliente con codice gestionale vuoto", MsgBoxStyle.Critical)
+                txtCodiceGestionale.Focus()
             End If
         Catch ex As Exception
             frmMain.logger.Error("Errore nella creazione del cliente", ex)

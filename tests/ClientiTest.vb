@@ -272,7 +272,7 @@ Public Class ClientiTest
                               d.txtRagioneSociale.Text = "Senza Codice"
                               d.btnConferma.PerformClick()
                           End Sub)
-            Assert.Equal("Errore: Tentativo di creare un cliente con ragione sociale vuota", ChiudiMessaggio())
+            Assert.Equal("Errore: Tentativo di creare un cliente con codice gestionale vuoto", ChiudiMessaggio())
             Finito(c)
             Assert.True(UI(Function() d.Visible))
             Assert.Equal(prima, CLng(Valore("SELECT COUNT(*) FROM Cliente")))
