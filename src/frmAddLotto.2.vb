@@ -32,6 +32,7 @@ Partial Public Class frmAddLotto
         ' The connection is opened explicitly, so Fill leaves it open and this method closes it
         ' itself at the end.
         frmMain.MDBConnection.Open()
+        Try
         Dim daCaricaArticoli As New SqlClient.SqlDataAdapter(frmMain.cmdCaricaComboArticoli)
         Dim dtCaricaArticoli As New DataTable
         daCaricaArticoli.Fill(dtCaricaArticoli)
@@ -46,7 +47,9 @@ Partial Public Class frmAddLotto
         ' until the user picks one.
         cmbArticolo.SelectedIndex = -1
 
-        frmMain.MDBConnection.Close()
+        Finally
+            frmMain.MDBConnection.Close()
+        End Try
     End Sub
 
 End Class
