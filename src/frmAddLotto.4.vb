@@ -22,6 +22,7 @@ Partial Public Class frmAddLotto
 
 
         If grdTrasformazioni.CurrentRow Is Nothing OrElse grdTrasformazioni.CurrentRow Is Nothing Then
+            decGiacenzaLotto = frmMain.GiacenzaLottoAttuale(intLottoIn)
             decAssociando = objFrmNuovaQta.avvia(0)
         Else
             decGiacenzaPadre = grdTrasformazioni.GetValue("QtaRichiesta") - grdTrasformazioni.GetValue("Qta")
@@ -57,7 +58,7 @@ Partial Public Class frmAddLotto
                 CaricaGriglia()
 
 
-                ' When there is no current row, decGiacenzaLotto stays 0, so any positive quantity
+                ' decGiacenzaLotto holds the source lot's stock, so only a quantity above it
                 ' reaches this check. A failure here is only reported, and the link already saved
                 ' stays.
                 If decGiacenzaLotto < decAssociando Then
@@ -380,8 +381,9 @@ Partial Public Class frmAddLotto
     End Sub
     Private Sub CaricaArticoloECodiceLotto(ByVal lngIDArticolo As Long, ByVal blnimponiCodiceLotto As Boolean)
         txtCodifica.Text = ""
-        Dim lstrMyReader As sqlclient.sqlDataReader
+        Dim lstrMyReader As sqlclient.sqlDataReader = Nothing
         frmMain.MDBConnection.Open()
+        Try
         frmMain.cmdLeggiArticolo.Parameters("@Codice").Value = lngIDArticolo
         lstrMyReader = frmMain.cmdLeggiArticolo.ExecuteReader
         If lstrMyReader.Read Then
@@ -400,13 +402,17 @@ Partial Public Class frmAddLotto
             ' only when asked and only when the article is found.
             If blnimponiCodiceLotto Then Me.txtLotto.Text = frmMain.getCodiceLotto(txtCodifica.Text, dtaProduzione.Value, Me.txtPrefissoLotto.Text)
         End If
-        frmMain.MDBConnection.Close()
+        Finally
+            If lstrMyReader IsNot Nothing Then lstrMyReader.Close()
+            frmMain.MDBConnection.Close()
+        End Try
     End Sub
 
     Private Sub CaricaArticoloECodiceLotto(ByVal strCodiceGeastionale As String, ByVal blnImponiCodiceLotto As Boolean)
         txtCodifica.Text = ""
-        Dim lstrMyReader As sqlclient.sqlDataReader
+        Dim lstrMyReader As sqlclient.sqlDataReader = Nothing
         frmMain.MDBConnection.Open()
+        Try
         frmMain.cmdLeggiArticoloDaCodGestionale.Parameters("@CodiceGestionale").Value = strCodiceGeastionale
         lstrMyReader = frmMain.cmdLeggiArticoloDaCodGestionale.ExecuteReader
         If lstrMyReader.Read Then
@@ -418,7 +424,10 @@ Partial Public Class frmAddLotto
             End If
             If blnImponiCodiceLotto Then Me.txtLotto.Text = frmMain.getCodiceLotto(txtCodifica.Text, Me.dtaProduzione.Value, Me.txtPrefissoLotto.Text)
         End If
-        frmMain.MDBConnection.Close()
+        Finally
+            If lstrMyReader IsNot Nothing Then lstrMyReader.Close()
+            frmMain.MDBConnection.Close()
+        End Try
     End Sub
 
     Sub New()
@@ -532,11 +541,11 @@ Partial Public Class frmAddLotto
         ' handled once.
         If blnValoriModificatiCambiata Then
             blnValoriModificatiCambiata = False
-            If Me.txtMesiScadenza.Text = "" Then
+            If Me.txtMesiScadenza.Text <> "" AndAlso blnInAvvio Then
 
                 Me.dtaScadenza.Value = Me.dtaProduzione.Value.AddMonths(CInt(txtMesiScadenza.Text))
             Else
-                If blnInAvvio = False Then
+                If blnInAvvio = False AndAlso Me.txtMesiScadenza.Text <> "" Then
                     If MsgBox("Si vuole aggiornare la data di scadenza?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, "Aggiorna Scadenza") = MsgBoxResult.Yes Then
                         Me.dtaScadenza.Value = Me.dtaProduzione.Value.AddMonths(CInt(txtMesiScadenza.Text))
                     End If
