@@ -137,7 +137,7 @@ Partial Public Class frmAddLotto
         ElseIf grdTrasformazioni.CurrentRow.RowType = Janus.Windows.GridEX.RowType.GroupHeader Then
             ' A root row takes the article from its first child record, while a detail row uses
             ' its own. A null IDArticolo clears the lot grid.
-            If grdTrasformazioni.GetValue("IDArticolo") IsNot DBNull.Value Then
+            If grdTrasformazioni.GetValue("IDArticolo") IsNot DBNull.Value AndAlso grdTrasformazioni.CurrentRow.GetChildRecords.Any() Then
 
                 IDArticoloProdotto = grdTrasformazioni.CurrentRow.GetChildRecords.First.Cells("IdArticolo").Value
                 strProdotto = grdTrasformazioni.CurrentRow.GetChildRecords.First.Cells("Descrizione").Value
@@ -531,6 +531,7 @@ Partial Public Class frmAddLotto
             frmMain.logger.Error("Errore nella gestione per la creazione del lotto successivo", ex)
             ' Errors are shown here and not rethrown.
             MsgBox("Errore nella gestione per la creazione del lotto successivo." & ex.Message, 16, "Errore")
+            ReturnValue = -1
 
         Finally
             Try
