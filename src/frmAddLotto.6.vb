@@ -45,11 +45,11 @@ Partial Public Class frmAddLotto
             Dim nomeLotto As String
             While myReader.Read
                 nomeLotto = myReader("Lotto")
-                ' An exact match only sets 1. A later suffixed row overwrites it.
+                ' An exact match sets at least 1. A suffixed row raises it to one past its suffix.
                 If nomeLotto.Length = Lotto.Length Then
-                    myCounter = 1
-                ElseIf IsNumeric(nomeLotto.Substring(Lotto.Length + 1)) Then
-                    myCounter = CInt(nomeLotto.Substring(Lotto.Length + 1)) + 1
+                    myCounter = Math.Max(myCounter, 1)
+                ElseIf nomeLotto.Chars(Lotto.Length) = "."c AndAlso IsNumeric(nomeLotto.Substring(Lotto.Length + 1)) Then
+                    myCounter = Math.Max(myCounter, CInt(nomeLotto.Substring(Lotto.Length + 1)) + 1)
                 End If
             End While
 
