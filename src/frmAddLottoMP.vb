@@ -13,12 +13,14 @@ Public Class frmAddLottoMP
     End Sub
 
     Private Sub btnConferma_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnConferma.Click
-        ' -1 means a new lot. After an insert attempt the fields are cleared for the next entry
-        ' whether or not the insert succeeded. An update closes the form only on success.
+        ' -1 means a new lot. After a successful insert the fields are cleared for the next entry.
+        ' An update closes the form only on success.
         If intIDLotto = -1 Then
             InserisciLotto()
-            PulisciCampi()
-            txtGestionale.Focus()
+            If Not btnConferma.Visible Then
+                PulisciCampi()
+                txtGestionale.Focus()
+            End If
         Else
             AggiornaLotto()
         End If
@@ -322,7 +324,7 @@ Public Class frmAddLottoMP
             cmbArticolo.SelectedValue = CInt(codice)
             txtQuantita.Focus()
         Else
-            cmbArticolo.SelectedItem = -1
+            cmbArticolo.SelectedIndex = -1
         End If
     End Sub
 
@@ -502,7 +504,7 @@ Public Class frmAddLottoMP
                 ' Removes the prefix and an optional dot so only the trailing number is compared.
                 ' Suffixes that are not numeric are ignored.
                 appo = appo.Remove(0, strCodiceLotto.Length)
-                If appo.Substring(0, 1) = "." Then appo = appo.Remove(0, 1)
+                If appo.StartsWith(".") Then appo = appo.Remove(0, 1)
                 If IsNumeric(appo) Then
                     If intControllo < CInt(appo) Then
                         intControllo = CInt(appo)
