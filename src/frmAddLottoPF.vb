@@ -363,6 +363,7 @@ Public Class frmAddLottoPF
 
                     Try
                         txtIDLotto.Text = CStr(frmMain.cmdAggiungiLotto.ExecuteScalar)
+                        btnConferma.Visible = False
                         CreaTrasformazioneEMovimento(CInt(txtIDLottoOrigine.Text), CInt(txtIDLotto.Text), CDec(txtQuantita.Text), dtaProduzione.Value, txtLotto.Text, CInt(cmbArticolo.SelectedValue))
                         Me.Close()
                     Catch ex As Exception
@@ -619,7 +620,7 @@ Public Class frmAddLottoPF
 
 
             Else
-                cmbArticolo.SelectedItem = -1
+                cmbArticolo.SelectedIndex = -1
             End If
             ' The origin-article fields are set to the chosen article. cmdScegliLottoOrigine needs
             ' a numeric txtIDArticoloLottoOrigine and lists only lots of that article.
