@@ -149,12 +149,12 @@ Public Class frmArticoli
 
         If DataGridArticoli.CurrentRow Is Nothing Then
             MsgBox("Devi selezionare un Articolo!", MsgBoxStyle.Information)
-            Me.Close()
             Return
         End If
         codiceArticolo = DataGridArticoli.CurrentRow.Cells("Codice").Value
 
         frmMain.MDBConnection.Open()
+        Try
         frmMain.cmdNumeroOrdiniAssociati.Parameters("@CodiceArticolo").Value = codiceArticolo
         numeroOrdini = frmMain.cmdNumeroOrdiniAssociati.ExecuteScalar()
         ' Deletion is refused if any order references the article, then if any document does;
@@ -173,9 +173,11 @@ Public Class frmArticoli
             Return
         End If
 
+        Finally
         ' The connection stays closed while the confirmation box is open and is reopened only for
         ' the delete.
         frmMain.MDBConnection.Close()
+        End Try
 
         If MsgBox("Vuoi davvero eliminare l'articolo?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
             frmMain.MDBConnection.Open()
