@@ -17,11 +17,14 @@ Public Class frmBarCodes
         Dim da As New SqlDataAdapter(frmMain.cmdLeggiBarCodes)
         Dim dtCodiceBarCodes As New DataTable
         frmMain.MDBConnection.Open()
-        da.Fill(dtCodiceBarCodes)
-        ' Columns are generated when the table is bound, so hiding Codice and CodiceArticolo must
-        ' come after this line. Each call binds a new table, which drops any active filter.
-        DataGridBarCodes.DataSource = dtCodiceBarCodes
-        frmMain.MDBConnection.Close()
+        Try
+            da.Fill(dtCodiceBarCodes)
+            ' Columns are generated when the table is bound, so hiding Codice and CodiceArticolo must
+            ' come after this line. Each call binds a new table, which drops any active filter.
+            DataGridBarCodes.DataSource = dtCodiceBarCodes
+        Finally
+            frmMain.MDBConnection.Close()
+        End Try
         ' con le due righe successive nasconde la colonna CodiceArticolo e Codice
         DataGridBarCodes.Columns("Codice").Visible = False
         DataGridBarCodes.Columns("CodiceArticolo").Visible = False
