@@ -182,13 +182,14 @@ Public Class frmClienti
             Catch ex As Exception
                 frmMain.logger.Debug("Cancellazione cliente non eseguita.")
                 ' Rollback can itself throw, for example when the failure broke the connection. It
-                ' is wrapped so that the Finally block still closes the connection. The user gets
-                ' no message either way.
+                ' is wrapped so that the Finally block still closes the connection. The user is
+                ' told either way.
                 Try
                     frmMain.TransactionReadCommitted.Rollback()
                     frmMain.logger.Debug("Rollback cancellazione cliente eseguita.")
                 Catch
                 End Try
+                MsgBox("Cancellazione cliente non eseguita.", MsgBoxStyle.Exclamation)
 
             Finally
                 frmMain.MDBConnection.Close()
@@ -396,7 +397,7 @@ Public Class frmClienti
                         End If
                     Catch ex As Exception
                         Errori += 1
-                        Console.WriteLine("Errore: ", ex)
+                        Console.WriteLine("Errore: {0}", ex)
                         Continue While
                     Finally
                         ' This runs after Continue While in the Catch as well. A failing row
@@ -413,6 +414,7 @@ Public Class frmClienti
                     System.Diagnostics.Debugger.Break()
                 End Try
             End While
+            readfile.Close()
 
 
             Dim msg As String = String.Format("Inseriti: {0} - Aggiornati: {1} - Errori: {2}", Inseriti, Aggiornati, Errori)
@@ -576,7 +578,7 @@ Public Class frmClienti
                         End If
                     Catch ex As Exception
                         Errori += 1
-                        Console.WriteLine("Errore: ", ex)
+                        Console.WriteLine("Errore: {0}", ex)
                         Continue While
                     Finally
                         frmMain.MDBConnection.Close()
@@ -588,6 +590,7 @@ Public Class frmClienti
                     System.Diagnostics.Debugger.Break()
                 End Try
             End While
+            readfile.Close()
 
 
             Dim msg As String = String.Format("Inseriti: {0} - Aggiornati: {1} - Errori: {2}", Inseriti, Aggiornati, Errori)
