@@ -83,7 +83,7 @@ Public Class frmClientiLock
                                               " WHERE ClientiLock.Codice Is null", frmMain.MDBConnection)
 
         ' Keep the alias "Codice". The button handlers read that column name from the grids.
-        cmdLock = New SqlClient.SqlCommand(" SELECT [CodiceGestionale] as Codice ,[RagioneSociale] ,[Citta] ,COALESCE(NomeListino,'-NESSUNO-') as Listino " & _
+        cmdLock = New SqlClient.SqlCommand(" SELECT ClientiLock.[Codice] as Codice ,[RagioneSociale] ,[Citta] ,COALESCE(NomeListino,'-NESSUNO-') as Listino " & _
                                               " FROM ClientiLock  LEFT JOIN [Cliente] on CodiceGestionale=ClientiLock.Codice LEFT JOIN NomeListino on Listino=NomeListino.Codice", frmMain.MDBConnection)
 
         cmdAggiungi = New SqlClient.SqlCommand(" INSERT INTO ClientiLock VALUES (@Codice) ", frmMain.MDBConnection)
