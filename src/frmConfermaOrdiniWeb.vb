@@ -93,7 +93,7 @@ Public Class frmConfermaOrdiniWeb
             rst = frmMain.cmdLeggiCliente.ExecuteReader
 
             If rst.Read() = True Then
-                If rst.Item("RagioneSociale") Is Nothing Then
+                If rst.Item("RagioneSociale") Is Nothing OrElse IsDBNull(rst.Item("RagioneSociale")) Then
                     getRagioneSocialeCliente = ""
                 Else
                     getRagioneSocialeCliente = rst.Item("RagioneSociale")
