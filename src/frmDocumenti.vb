@@ -9,6 +9,7 @@ Imports Janus.Windows.GridEX
 ''' </summary>
 Public Class frmDocumenti
     Dim intIDRiga As Long
+    Private blnAssociazioneFallita As Boolean
     ''' <summary>
     ''' Runs on every activation, so the form goes back to maximized each time it regains focus.
     ''' </summary>
@@ -39,12 +40,15 @@ Public Class frmDocumenti
         Dim adapter As New SqlDataAdapter(frmMain.cmdLeggiHeadersDocumento)
         Dim GridDataView As New DataTable
         frmMain.MDBConnection.Open()
-        adapter.Fill(GridDataView)
-        DataGridHeaderDocumenti.DataSource = GridDataView
-        ' RetrieveStructure rebuilds the columns from the table, so the visibility, position and
-        ' caption settings below must come after it.
-        DataGridHeaderDocumenti.RetrieveStructure()
-        frmMain.MDBConnection.Close()
+        Try
+            adapter.Fill(GridDataView)
+            DataGridHeaderDocumenti.DataSource = GridDataView
+            ' RetrieveStructure rebuilds the columns from the table, so the visibility, position and
+            ' caption settings below must come after it.
+            DataGridHeaderDocumenti.RetrieveStructure()
+        Finally
+            frmMain.MDBConnection.Close()
+        End Try
 
         ' Columns are looked up by name, so renaming a column in the headers query breaks these
         ' lines.
@@ -80,6 +84,7 @@ Public Class frmDocumenti
     ''' group or filter row, the lines grid is cleared.
     ''' </summary>
     Private Sub caricaMovimentiDocumento()
+        Dim ExistingConnection As Boolean
         Try
             Dim adapter As New SqlDataAdapter(frmMain.cmdLeggiMovimentiDocumento)
             Dim GridDataView As New DataTable
@@ -88,7 +93,6 @@ Public Class frmDocumenti
                 Exit Sub
             End If
             Dim CodiceDocumento As Long = DataGridHeaderDocumenti.CurrentRow.Cells("Codice").Value
-            Dim ExistingConnection As Boolean
             ' Despite its name, ExistingConnection is True when the connection was closed on
             ' entry. Only then does this method open and close it, so it can also run while a
             ' caller holds the shared connection open.
@@ -127,6 +131,9 @@ Public Class frmDocumenti
             DataGridMovimentiDocumenti.RootTable.Columns("Prezzo").FormatString = "€ 0.0000"
             DataGridMovimentiDocumenti.RootTable.Columns("Prezzo").TextAlignment = Janus.Windows.GridEX.TextAlignment.Far
         Catch ex As Exception
+            If ExistingConnection Then
+                frmMain.MDBConnection.Close()
+            End If
             MsgBox("Errore nell'apertura dei documenti! " & ex.Message, MsgBoxStyle.Critical)
         End Try
 
@@ -240,6 +247,7 @@ Public Class frmDocumenti
         Dim quantita As Single
         Dim codicemovatipotrovato As Long
         Dim prezzo As Decimal
+        blnAssociazioneFallita = False
         frmMain.MDBConnection.Open()
         frmMain.cmdLeggiMovimentiDocumento.Parameters("@CodiceDocumento").Value = CodDocumento
         ' dtrDocumento keeps MDBConnection busy while it is read, so the order lookups and writes
@@ -291,6 +299,9 @@ Public Class frmDocumenti
                     MsgBox(ex.Message)
                     MsgBox("Modifica i campi: alcuni non sono corretti")
                     frmMain.MDBConnectionAssociaOrdine.Close()
+                    dtrDocumento.Close()
+                    frmMain.MDBConnection.Close()
+                    blnAssociazioneFallita = True
                     Exit Sub
                 End Try
                 frmMain.MDBConnectionAssociaOrdine.Close()
@@ -329,10 +340,14 @@ Public Class frmDocumenti
         End If
 
         Dim ordineInserito As Long
-        ' The prompt repeats until the input parses as a whole number.
+        ' The prompt repeats until the input parses as a whole number; an empty answer ends the
+        ' operation.
+        Dim strOrdineInserito As String
         Do
-        Loop Until Long.TryParse(InputBox("Inserisci il codice dell'ordine da associare!",
-                                          "Ordine a cui associare", "", 0), ordineInserito)
+            strOrdineInserito = InputBox("Inserisci il codice dell'ordine da associare!",
+                                          "Ordine a cui associare", "", 0)
+            If strOrdineInserito = "" Then Exit Sub
+        Loop Until Long.TryParse(strOrdineInserito, ordineInserito)
         CodOrdine = frmListaOrdini.avvia(ordineInserito)
 
 
@@ -340,6 +355,7 @@ Public Class frmDocumenti
         If CodOrdine = 0 Then Exit Sub
 
         AssociaDocumento_Ordine(CodDocumento, CodOrdine)
+        If blnAssociazioneFallita Then Exit Sub
 
 
 
@@ -460,11 +476,13 @@ Public Class frmDocumenti
         Dim strcodicenegozio As String = ""
         Dim numeroBolla As Integer = 0
         Dim bolleGiaUnificate As Boolean = False
+        Dim primaRiga As Boolean = True
         Dim lstHeadersToUnify As New List(Of Integer)
 
         For Each gridExrowRiga In DataGridHeaderDocumenti.GetCheckedRows
             If gridExrowRiga.Cells("chk").Value = True Then
-                If strcodicenegozio = "" Then
+                If primaRiga Then
+                    primaRiga = False
                     ' A DBNull CodiceGestionale is compared as the empty string.
                     strcodicenegozio = IIf(gridExrowRiga.Cells("CodiceGestionale").Value Is Convert.DBNull, "", gridExrowRiga.Cells("CodiceGestionale").Value)
                     numeroBolla = gridExrowRiga.Cells("Codice").Value

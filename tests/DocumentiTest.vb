@@ -296,6 +296,11 @@ Public Class DocumentiTest
         Riga(9602, 9601, 9602, 4, 14D)
         Dim f = ApriDocumenti()
         Seleziona(f.DataGridHeaderDocumenti, 9601)
+        ' Cancel on the order code's prompt ends the operation.
+        Dim annulla = Avvia(Sub() f.btnAssociaOrdine.PerformClick())
+        Dim prompt = Attendi(Of Form)(Function(x) x.GetType() Is GetType(Form) AndAlso x.Controls.OfType(Of TextBox)().Any())
+        UI(Sub() DirectCast(prompt.CancelButton, Button).PerformClick())
+        Finito(annulla)
         Dim associa = Avvia(Sub() f.btnAssociaOrdine.PerformClick())
         RispondiInputBox("9601")
         Dim ordini = Attendi(Of frmListaOrdini)(Function(o) o.grdListaOrdini.RowCount > 0)
