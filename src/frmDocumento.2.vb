@@ -377,6 +377,7 @@ Partial Public Class frmDocumento
 
         'se il documento è nuovo faccio le seguenti query
         frmMain.MDBConnection.Open()
+        Try
         frmMain.cmdInserisciHeaderDocumento.Parameters("@Codice").Value = CodiceDocumento
         frmMain.cmdInserisciHeaderDocumento.Parameters("@CodiceHeaderDocumento").Value = Convert.DBNull
         ' The equipment DDT option is saved as a delivery note, with its customer.
@@ -439,7 +440,6 @@ Partial Public Class frmDocumento
         End If
 
 
-        Try
             frmMain.cmdInserisciHeaderDocumento.ExecuteNonQuery()
             ' DocumentoCreato turns True only when both the insert and this call complete; until
             ' then each confirmation runs the header insert again with the same code.
@@ -467,6 +467,7 @@ Partial Public Class frmDocumento
         ' the lines always have a header to point to.
         If Not DocumentoCreato Then
             aggiungiDocumento()
+            If Not DocumentoCreato Then Exit Sub
         End If
         Dim strPrezzo As Decimal
         Try
