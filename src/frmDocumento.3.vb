@@ -16,6 +16,7 @@ Partial Public Class frmDocumento
             'Se sono qui e il documento non è stato ancora creato, lo creo
             If Not DocumentoCreato Then
                 aggiungiDocumento()
+                If Not DocumentoCreato Then Exit Sub
             End If
 
             Dim lngCodiceProgressivoMovimento As Long
@@ -28,6 +29,10 @@ Partial Public Class frmDocumento
                 txtQuantita.Text = Replace(txtQuantita.Text, ".", ",")
                 txtQuantitaConfermata.Text = Replace(txtQuantitaConfermata.Text, ".", ",")
                 txtPrezzo.Text = Replace(txtPrezzo.Text, ".", ",")
+                If txtPrezzo.Text = "" Then
+                    MsgBox("Devi prima inserire un prezzo!", MsgBoxStyle.Exclamation)
+                    Exit Sub
+                End If
                 curPrezzo = CType(txtPrezzo.Text, Decimal)
             Else
                 MsgBox("Devi prima inserire una quantità!", MsgBoxStyle.Exclamation)
@@ -35,7 +40,7 @@ Partial Public Class frmDocumento
             End If
             lngCodiceProgressivoMovimento = frmMain.assegnaProgressivo("CodiceMovimentoDocumento")
 
-            If frmMain.MDBConnection.State <> ConnectionState.Open Then
+            If frmMain.MDBConnectionInsMovDoc.State <> ConnectionState.Open Then
                 ' The flag records that this handler opened the connection, so Finally closes it
                 ' only in that case.
                 closeConnection = True
@@ -107,6 +112,7 @@ Partial Public Class frmDocumento
             If DocumentoCreato = False Then
                 ' A new document is created and printed only here, when no row has created it yet.
                 aggiungiDocumento()
+                If Not DocumentoCreato Then Exit Sub
                 StampaDaInterfaccia()
             End If
 
@@ -117,8 +123,6 @@ Partial Public Class frmDocumento
 
         Else
 
-
-            frmMain.MDBConnection.Open()
 
             'CodicheHeaderOrdine
             If txtRiferimentoOrdine.Text = "" Then
@@ -182,6 +186,8 @@ Partial Public Class frmDocumento
                 frmMain.cmdModificaHeaderDocumento.Parameters("@IDFiliale").Value = Convert.DBNull
             End If
 
+            frmMain.MDBConnection.Open()
+
             Try
                 frmMain.cmdModificaHeaderDocumento.ExecuteNonQuery()
             Catch ex As Exception
@@ -228,6 +234,7 @@ Partial Public Class frmDocumento
         ' Confirming a row edit also creates the document header if it does not exist yet.
         If DocumentoCreato = False Then
             aggiungiDocumento()
+            If Not DocumentoCreato Then Exit Sub
         End If
 
 
@@ -352,12 +359,14 @@ Partial Public Class frmDocumento
             ' apro la connessione con il database 
             frmMain.MDBConnection.Open()
 
-            ' elimino la riga selezionata
-            frmMain.cmdCancellaMovimentoDocumento.Parameters("@Codice").Value = lngCodice
-            frmMain.cmdCancellaMovimentoDocumento.ExecuteNonQuery()
-
-            ' chiudo la connessione con il database
-            frmMain.MDBConnection.Close()
+            Try
+                ' elimino la riga selezionata
+                frmMain.cmdCancellaMovimentoDocumento.Parameters("@Codice").Value = lngCodice
+                frmMain.cmdCancellaMovimentoDocumento.ExecuteNonQuery()
+            Finally
+                ' chiudo la connessione con il database
+                frmMain.MDBConnection.Close()
+            End Try
 
 
         End If
@@ -440,8 +449,9 @@ Partial Public Class frmDocumento
                 Return -1
             End If
         Catch exp As Exception
-            ' After an error the function ends without a Return, so it yields 0, not -1.
+            ' After an error the function returns -1, the same as when no lot is found.
             MsgBox("Impossibile caricare i dati del lotto di riferimento" & vbCrLf & exp.Message, MsgBoxStyle.Critical, "Errore dati nel lotto")
+            Return -1
         Finally
             Try
                 ' Errors on close are ignored, so the caller sees only the lookup result.
