@@ -128,7 +128,7 @@ Partial Public Class frmDocumento
     End Sub
     ''' <summary>
     ''' Builds the fiscal receipt text for document intDocumento and writes it as a file for the
-    ''' cash register. Errors are only logged, with no message to the user.
+    ''' cash register. Errors are logged and the user is told to print the receipt by hand.
     ''' </summary>
     Public Sub GeneraEStampaScontrino(ByVal intDocumento As Integer)
         ' True only when this method opened the connection, so a connection the caller left open
@@ -215,6 +215,7 @@ Partial Public Class frmDocumento
             End If
 
         Catch ex As Exception
+            MsgBox("Attenzione! non è stato possibile creare lo scontrino fiscale. Eseguire la stampa a mano!")
             frmMain.logger.Error("Errore nella Stampa dello scontrino", ex)
         Finally
             If ChiudereConnessione Then
@@ -471,6 +472,7 @@ Partial Public Class frmDocumento
         End If
         '' recupero il numero di DDT attrezzature se caricate 
         frmMain.MDBConnection.Open()
+        Try
         If txtCodiceDocumento.Text = "" Then
             '' se non c'è documento allora faccio riperdere il DDT
             txtDDTAttrezzature.Text = ""
@@ -489,7 +491,9 @@ Partial Public Class frmDocumento
                 ImpostaDDTAttrezzature(CodiceDocumento)
             End If
         End If
-        frmMain.MDBConnection.Close()
+        Finally
+            frmMain.MDBConnection.Close()
+        End Try
 
     End Sub
 
