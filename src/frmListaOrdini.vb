@@ -51,10 +51,13 @@ Public Class frmListaOrdini
         Dim mDataTable As New DataTable
 
         frmMain.MDBConnection.Open()
-        mDataAdapter.Fill(mDataTable)
-        grdListaOrdini.DataSource = mDataTable
-        grdListaOrdini.RetrieveStructure()
-        frmMain.MDBConnection.Close()
+        Try
+            mDataAdapter.Fill(mDataTable)
+            grdListaOrdini.DataSource = mDataTable
+            grdListaOrdini.RetrieveStructure()
+        Finally
+            frmMain.MDBConnection.Close()
+        End Try
         caricaMovimentiOrdine()
         ' Every column is hidden first, so a column added to the query stays hidden unless listed
         ' below.
@@ -104,12 +107,14 @@ Public Class frmListaOrdini
 
         frmMain.MDBConnection.Open()
 
-        frmMain.cmdLeggiMovimentiOrdine.Parameters.Item("@CodiceOrdine").Value = mCodiceOrdine
+        Try
+            frmMain.cmdLeggiMovimentiOrdine.Parameters.Item("@CodiceOrdine").Value = mCodiceOrdine
 
-        mDataAdapter.Fill(mDataTable)
-        DataGridMovimentiOrdine.DataSource = mDataTable
-
-        frmMain.MDBConnection.Close()
+            mDataAdapter.Fill(mDataTable)
+            DataGridMovimentiOrdine.DataSource = mDataTable
+        Finally
+            frmMain.MDBConnection.Close()
+        End Try
 
         ' These columns must be in the query result or this line throws.
         DataGridMovimentiOrdine.Columns("Codice").Visible = False
