@@ -332,7 +332,7 @@ Partial Class frmLotti
         Me.saveDialogXSL.DefaultExt = "*.xls"
         Me.saveDialogXSL.FileName = "Lotti"
         Me.saveDialogXSL.Filter = "File XLS|*.xls"
-        Me.saveDialogXSL.InitialDirectory = "%UserProfile%\Desktop\ "
+        Me.saveDialogXSL.InitialDirectory = System.Environment.GetFolderPath(System.Environment.SpecialFolder.DesktopDirectory)
         Me.saveDialogXSL.Title = "Salva la griglia in Excel"
         '
         'frmLotti
