@@ -146,6 +146,7 @@ Partial Public Class frmLotti
     End Sub
 
     Private Sub btnModifica_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnModifica.Click
+        If Me.DataGridArticoli.CurrentRow Is Nothing Then Exit Sub
         If Me.DataGridArticoli.CurrentRow.Cells("TipoLavorazione").Value Is DBNull.Value Then
             'non dovrebbe mai essere nullo
             Dim form As New frmModificaLotto
