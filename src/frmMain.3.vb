@@ -545,11 +545,10 @@ Partial Public Class frmMain
         cmdModificaArticolo.Parameters.Add(New SqlParameter("@UsaListinoAutomatico", SqlDbType.Int))
         cmdModificaArticolo.Parameters.Add(New SqlParameter("@Codice", SqlDbType.Int))
 
-        ' The parameter size 13 cuts a longer barcode before the lookup, while inserts accept up
-        ' to 50 characters. With several rows for one barcode, ExecuteScalar returns the first
-        ' one.
+        ' The parameter size matches the 50 characters that inserts accept. With several rows for
+        ' one barcode, ExecuteScalar returns the first one.
         cmdTrovaCodiceArticoloDaBarCode = New SqlCommand("SELECT CodiceArticolo FROM Barcode WHERE Barcode = @Barcode", MDBConnection)
-        cmdTrovaCodiceArticoloDaBarCode.Parameters.Add(New SqlParameter("@Barcode", SqlDbType.VarChar, 13))
+        cmdTrovaCodiceArticoloDaBarCode.Parameters.Add(New SqlParameter("@Barcode", SqlDbType.VarChar, 50))
 
         cmdTrovaCodiceArticoloDaCodiceGestionale = New SqlCommand("SELECT Codice FROM Articolo WHERE CodiceGestionale = @CodiceGestionale", MDBConnection)
         cmdTrovaCodiceArticoloDaCodiceGestionale.Parameters.Add(New SqlParameter("@CodiceGestionale", SqlDbType.VarChar, 50))
@@ -818,11 +817,11 @@ Partial Public Class frmMain
         cmdSistemaListinoBase.Parameters("@Codice").Value = My.Settings.CodiceListinoAutomatico
 
         ' Clears band 2 and sets AttivaFascia2 to 0 when the article does not use the automatic
-        ' list. The WHERE does not restrict Listino.Codice, so every list row of that article is
-        ' cleared, not just list 0.
+        ' list. The WHERE restricts Listino.Codice to 0, so only the base list row of that article
+        ' is cleared.
         cmdSistemaListinoBaseAzzeramentoSeNoAutomatico = New SqlCommand("UPDATE LISTINO SET Listino.Prezzo2 = 0, Listino.Magg2=0, Listino.Perc2=0, Listino.AttivaFascia2=0, Listino.DataMod=GetDate() " & _
                                                " FROM Listino INNER JOIN Articolo on Listino.CodiceArticolo = Articolo.Codice " & _
-                                               " WHERE Articolo.UsaListinoAutomatico=0 AND Listino.CodiceArticolo=@CodiceArticolo", MDBConnection)
+                                               " WHERE Articolo.UsaListinoAutomatico=0 AND Listino.Codice = 0 AND Listino.CodiceArticolo=@CodiceArticolo", MDBConnection)
         cmdSistemaListinoBaseAzzeramentoSeNoAutomatico.Parameters.Add(New SqlParameter("@CodiceArticolo", SqlDbType.Int))
 
         ' Turns the automatic-list flag off on the article itself. After that, the clearing
@@ -877,10 +876,10 @@ Partial Public Class frmMain
         cmdLeggiQuantitaPickingCliente.Parameters.Add(New SqlParameter("@IDTerminale", SqlDbType.NVarChar, 2))
         cmdLeggiQuantitaPickingCliente.Parameters.Add(New SqlParameter("@IDCliente", SqlDbType.NVarChar, 50))
 
-        cmdLeggiMovimentiDocumentoPerPicking = New SqlCommand("SELECT   MovimentoDocumento.Quantita, MAX(Barcode.Barcode) AS BarCode" & _
+        cmdLeggiMovimentiDocumentoPerPicking = New SqlCommand("SELECT   MovimentoDocumento.Quantita, MAX(Barcode.Barcode) AS BarCode, MovimentoDocumento.Lotto" & _
                                                               " FROM  Barcode RIGHT OUTER JOIN" & _
-                                                              "  MovimentoDocumento ON Barcode.Codice = MovimentoDocumento.CodiceArticolo, MovimentoDocumento.Lotto" & _
-                                                              " GROUP BY MovimentoDocumento.Codice, MovimentoDocumento.CodiceHeaderDocumento, MovimentoDocumento.CodiceArticolo, MovimentoDocumento.Quantita(), MovimentoDocumento.Lotto" & _
+                                                              "  MovimentoDocumento ON Barcode.CodiceArticolo = MovimentoDocumento.CodiceArticolo" & _
+                                                              " GROUP BY MovimentoDocumento.Codice, MovimentoDocumento.CodiceHeaderDocumento, MovimentoDocumento.CodiceArticolo, MovimentoDocumento.Quantita, MovimentoDocumento.Lotto" & _
                                                               " HAVING  (MovimentoDocumento.CodiceHeaderDocumento = @CodiceDocumento)", MDBConnection)
         cmdLeggiMovimentiDocumentoPerPicking.Parameters.Add(New SqlParameter("@CodiceDocumento", SqlDbType.Int))
 
@@ -957,12 +956,12 @@ Partial Public Class frmMain
                                             "ORDER BY DataScad, DataProd, ID", MDBConnection)
         cmdRecuperaLottoPiuVecchio.Parameters.Add(New SqlParameter("@IDArticolo", SqlDbType.Int))
 
-        ' The trailing SELECT returns IDENT_CURRENT('Lotto') after the insert, so ExecuteScalar
-        ' yields the lot identity as a number. IDENT_CURRENT gives the last identity of the table,
-        ' whichever session produced it.
+        ' The trailing SELECT returns SCOPE_IDENTITY() after the insert, so ExecuteScalar
+        ' yields the lot identity as a number. SCOPE_IDENTITY gives the identity produced by this
+        ' insert.
         cmdAggiungiLotto = New SqlCommand("INSERT INTO [Lotto] ([Lotto],[CodArt],[IDRicetta],[DataIns],[DataProd],[DataScad],[Qta],[FlagEsaurito],[ResaAttesa],[TipoLavorazione],[Stato], [Evento1], [Evento2], [Evento3], [Evento4]) " & _
                                           " VALUES (@Lotto,@CodArt,@IDRicetta,@DataIns,@DataProd,@DataScad,@Qta,@FlagEsaurito,@ResaAttesa,@TipoLavorazione,@Stato,@Evento1,@Evento2,@Evento3,@Evento4)" & _
-                                          "SELECT IDENT_CURRENT('Lotto')", MDBConnection)
+                                          "SELECT SCOPE_IDENTITY()", MDBConnection)
 
         cmdAggiungiLotto.Parameters.Add(New SqlParameter("@Lotto", SqlDbType.NVarChar, 50))
         cmdAggiungiLotto.Parameters.Add(New SqlParameter("@CodArt", SqlDbType.Int))
@@ -986,7 +985,7 @@ Partial Public Class frmMain
         ' defaults apply to them. The trailing SELECT returns the identity the same way.
         cmdAggiungiLottoMP = New SqlCommand("INSERT INTO [Lotto] ([Lotto],[CodArt],[IDRicetta],[DataIns],[DataProd],[DataScad],[Qta],[FlagEsaurito],[ResaAttesa],[IDFornitore],[CodiceFornitore],[RifCodArtFornitore],[RifLottoFornitore],[DataConsegna],[RifDDT],[RifDataDDT],[TipoLavorazione],[Note])" & _
                                           " VALUES (@Lotto,@CodArt,@IDRicetta,@DataIns,@DataProd,@DataScad,@Qta,@FlagEsaurito,@ResaAttesa,@IDFornitore, @CodiceFornitore, @RifCodArtFornitore, @RifLottoFornitore, @DataConsegna, @RifDDT, @RifDataDDT, @TipoLavorazione, @Note)" & _
-                                          "SELECT IDENT_CURRENT('Lotto')", MDBConnection)
+                                          "SELECT SCOPE_IDENTITY()", MDBConnection)
 
         cmdAggiungiLottoMP.Parameters.Add(New SqlParameter("@Lotto", SqlDbType.NVarChar, 50))
         cmdAggiungiLottoMP.Parameters.Add(New SqlParameter("@CodArt", SqlDbType.Int))
@@ -1075,7 +1074,7 @@ Partial Public Class frmMain
         ' Records that quantity Qta of lot IDLottoIN went into lot IDLottoOut. ExecuteScalar
         ' returns the identity of the new link row.
         cmdAggiungiTrasformazione = New SqlCommand("INSERT INTO [Lotto_Lotto] ([IDLottoIN],[IDLottoOut],[Qta],[Data],[UserIns],[DataIns]) VALUES (@IDLottoIN,@IDLottoOut,@Qta,@Data,@UserIns,@DataIns)" & vbNewLine &
-                                          "SELECT IDENT_CURRENT('Lotto_Lotto')", MDBConnection)
+                                          "SELECT SCOPE_IDENTITY()", MDBConnection)
         cmdAggiungiTrasformazione.Parameters.Add(New SqlParameter("@IDLottoIN", SqlDbType.Int))
         cmdAggiungiTrasformazione.Parameters.Add(New SqlParameter("@IDLottoOut", SqlDbType.Int))
         cmdAggiungiTrasformazione.Parameters.Add(New SqlParameter("@Qta", SqlDbType.Decimal))

@@ -90,6 +90,8 @@ Public Class ListiniTest
         Clicca(f.btnConfermaModifica)
         Assert.Equal(4D, CDec(Valore("SELECT Prezzo1 FROM Listino WHERE Codice=@p0 AND CodiceArticolo=@p1", automatico, art)))
         Assert.Equal(4D, CDec(Valore("SELECT Prezzo2 FROM Listino WHERE Codice=0 AND CodiceArticolo=@p0", art)))
+        ' a row of another list keeps its own band 2
+        Valore("INSERT INTO Listino (Codice, CodiceArticolo, Prezzo1, Prezzo2, AttivaFascia2, Qta) VALUES (9071, @p0, 9, 8, -1, 12)", art)
         Cerca(f, "LT" & art)
         Dim c = Avvia(Sub() f.btnCancella.PerformClick())
         Assert.Equal("Vuoi davvero eliminare il prezzo di listino?", Rispondi(DialogResult.Yes))
@@ -98,6 +100,7 @@ Public Class ListiniTest
         ' the article leaves the automatic list and its base band 2 is cleared
         Assert.Equal(0, CInt(Valore("SELECT UsaListinoAutomatico FROM Articolo WHERE Codice=@p0", art)))
         Assert.Equal("5,0000|0,0000|0,0000|0,0000|0,0000|0,0000|0|", Riga(0, art))
+        Assert.Equal("8.0000|-1", Valore("SELECT CONCAT(Prezzo2,'|',AttivaFascia2) FROM Listino WHERE Codice=9071 AND CodiceArticolo=@p0", art))
         ChiudiListino(f)
     End Sub
 
