@@ -45,6 +45,10 @@ Partial Public Class frmMain
                 logger.Debug("Rollback eseguito.")
             Catch
             End Try
+            Try
+                MDBConnectionprogressivo.Close()
+            Catch
+            End Try
         End Try
 
         ' On any failure the message box is shown, the transaction is rolled back and 0 is
