@@ -127,9 +127,9 @@ Partial Public Class frmMain
                             ' When the change exceeds what the source has left, the source lot
                             ' grows by the shortfall. With source quantity 50, 1 remaining and a
                             ' change of 3, the call passes 52 as new and 50 as old.
-                            If decNuovaQTAUsata > dtr("QtaRimastaPadre") Then
+                            If decNuovaQTAUsata > decQtaRimastaPadre Then
                                 'se la nuova qta rimasta nel padre è minore della quantita usata allora devo andare a modificare anche quel lotto.
-                                ControlloModificaQuantita((decNuovaQTAUsata - dtr("QtaRimastaPadre") + dequantitaPadreManca), dequantitaPadreManca, dtr("LottoOrigine"), blnAggiornaAttuale, dtaModifica)
+                                ControlloModificaQuantita((decNuovaQTAUsata - decQtaRimastaPadre + dequantitaPadreManca), dequantitaPadreManca, dtr("LottoOrigine"), blnAggiornaAttuale, dtaModifica)
                             End If
                         End If
                     End While
@@ -186,7 +186,7 @@ Partial Public Class frmMain
                 ' File.Move fails if the target exists, so the current report is first renamed
                 ' with a timestamp suffix.
                 If File.Exists(rptDestPath) Then
-                    System.IO.File.Move(rptDestPath, rptDestPath & "." & Now.ToString("yyyy-MM-dd_hhmmss"))
+                    System.IO.File.Move(rptDestPath, rptDestPath & "." & Now.ToString("yyyy-MM-dd_HHmmss"))
                     File.Delete(rptDestPath)
                 End If
                 System.IO.File.Move(RptSourcePath, rptDestPath)
