@@ -212,10 +212,6 @@ Public Class frmModificaArticolo
 
         frmMain.cmdModificaArticolo.Parameters("@Export").Value = cmbStatoExport.SelectedValue
 
-        frmMain.cmdModificaArticolo.Parameters("@QtaMinima").Value = CDec(txtQtaMinima.Text)
-
-        frmMain.cmdModificaArticolo.Parameters("@Volume").Value = CDec(txtVolume.Text)
-
         If chkUsaListinoAggiuntivo.Checked Then
             frmMain.cmdModificaArticolo.Parameters("@UsaListinoAutomatico").Value = 1
         Else
@@ -225,6 +221,10 @@ Public Class frmModificaArticolo
         ' The update and the three price list commands run in order with no transaction. If a
         ' later one fails, the earlier ones stay applied.
         Try
+            frmMain.cmdModificaArticolo.Parameters("@QtaMinima").Value = CDec(txtQtaMinima.Text)
+
+            frmMain.cmdModificaArticolo.Parameters("@Volume").Value = CDec(txtVolume.Text)
+
             frmMain.cmdModificaArticolo.ExecuteNonQuery()
 
             'aggiorno il listino base
