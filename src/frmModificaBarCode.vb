@@ -2,6 +2,8 @@ Imports System.Data.SqlClient
 
 Public Class frmModificaBarCode
 
+    Private barcodeOriginale As String = Nothing
+
     Private Sub frmModificaBarCode_Activated(sender As Object, e As System.EventArgs) Handles Me.Activated
         ' Refocuses the barcode box on every activation so scanned input lands there.
         Me.txtBarCode.Focus()
@@ -27,6 +29,7 @@ Public Class frmModificaBarCode
         ' Requires a current row in the barcode grid.
         idCodice = frmBarCodes.DataGridBarCodes.CurrentRow.Cells("Codice").Value
         frmMain.MDBConnection.Open()
+        Try
 
         ' get the values corresponding to the selected articolo
         frmMain.cmdLeggiBarCode.Parameters("@Codice").Value = idCodice
@@ -37,6 +40,7 @@ Public Class frmModificaBarCode
 
             Me.txtCodice.Text = rs("Codice")
             txtBarCode.Text = rs("Barcode")
+            barcodeOriginale = txtBarCode.Text
 
             ' Takes the article from the grid row rather than the reader. It only selects an item
             ' because DataSource and ValueMember are set above.
@@ -45,8 +49,10 @@ Public Class frmModificaBarCode
 
         End If
 
-        rs.Close()
-        frmMain.MDBConnection.Close()
+        Finally
+            If rs IsNot Nothing Then rs.Close()
+            frmMain.MDBConnection.Close()
+        End Try
         Me.txtGestionale.Text = ""
 
 
@@ -60,9 +66,14 @@ Public Class frmModificaBarCode
         frmMain.MDBConnection.Open()
 
         frmMain.cmdEsisteBarCode.Parameters("@Barcode").Value = txtBarCode.Text
-        numeroBarcode = frmMain.cmdEsisteBarCode.ExecuteScalar()
+        Try
+            numeroBarcode = frmMain.cmdEsisteBarCode.ExecuteScalar()
+        Catch
+            frmMain.MDBConnection.Close()
+            Throw
+        End Try
 
-        If (numeroBarcode > 0) Then
+        If (numeroBarcode > 0 AndAlso txtBarCode.Text <> barcodeOriginale) Then
             MsgBox("Il codice a barre è già assegnato !")
             ' The connection is shared, so every exit path closes it; otherwise the next Open
             ' would throw.
@@ -119,8 +130,11 @@ Public Class frmModificaBarCode
             frmMain.cmdTrovaCodiceArticoloDaCodiceGestionale.Parameters("@CodiceGestionale").Value = Me.txtGestionale.Text
             ' A code with no match returns Nothing, which becomes 0 here. So 0 means "not found"
             ' and clears the combo.
-            codiceArticolo = frmMain.cmdTrovaCodiceArticoloDaCodiceGestionale.ExecuteScalar()
-            frmMain.MDBConnection.Close()
+            Try
+                codiceArticolo = frmMain.cmdTrovaCodiceArticoloDaCodiceGestionale.ExecuteScalar()
+            Finally
+                frmMain.MDBConnection.Close()
+            End Try
 
             If (codiceArticolo <> 0) Then
                 ' The combo's Codice values are Integer; Mono's ComboBox matches a Long to none.

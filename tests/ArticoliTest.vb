@@ -184,6 +184,14 @@ Public Class ArticoliTest
             Finito(r)
             Assert.Equal("7802000000009|7802", Valore("SELECT CONCAT(Barcode,'|',CodiceArticolo) FROM Barcode WHERE Codice=7801"))
             Assert.Contains("7802000000009|Secondo articolo", RigheBarCode(f))
+            ' Only the article changes: the record's own barcode is no duplicate.
+            UI(Sub() f.DataGridBarCodes.CurrentCell = f.DataGridBarCodes.Rows.Cast(Of DataGridViewRow)().First(Function(x) CStr(x.Cells("Barcode").Value) = "7802000000009").Cells("Barcode"))
+            r = Avvia(Sub() f.btnModifica.PerformClick())
+            d = Attendi(Of frmModificaBarCode)()
+            Invio(d.txtGestionale, "MB-1")
+            Clic(d.btnConferma)
+            Finito(r)
+            Assert.Equal("7802000000009|7801", Valore("SELECT CONCAT(Barcode,'|',CodiceArticolo) FROM Barcode WHERE Codice=7801"))
         Finally
             Chiudi(f)
         End Try
