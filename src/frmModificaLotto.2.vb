@@ -28,6 +28,7 @@ Partial Public Class frmModificaLotto
         ' SqlConnection.Open throws InvalidOperationException if the connection is already open,
         ' so this method must only run while frmMain.MDBConnection is closed.
         frmMain.MDBConnection.Open()
+        Try
         Dim cmbDatAdapter As New SqlDataAdapter(frmMain.cmdCaricaComboArticoli)
         Dim cmbData As New DataTable
 
@@ -44,6 +45,8 @@ Partial Public Class frmModificaLotto
 
         ' The connection is closed here to return it to the state it had on entry. The next caller
         ' of this method, or of any code that opens it, depends on that.
-        frmMain.MDBConnection.Close()
+        Finally
+            frmMain.MDBConnection.Close()
+        End Try
     End Sub
 End Class
