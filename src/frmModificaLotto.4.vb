@@ -29,7 +29,7 @@ Partial Public Class frmModificaLotto
 
   Private Sub txtMesiScadenza_TextChanged(sender As Object, e As EventArgs) Handles txtMesiScadenza.TextChanged
     If txtMesiScadenza.Text = "" Then
-      dtaScadenza.Value = dtaProduzione.Value.AddMonths(txtMesiScadenza.Text)
+      dtaScadenza.Value = dtaProduzione.Value.AddMonths(0)
     Else
       If Not blnInAvvio Then
         If MsgBox("Si vuole aggiornare la data di scadenza?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Aggiorna Scadenza") = MsgBoxResult.Yes Then
@@ -102,7 +102,9 @@ Partial Public Class frmModificaLotto
     Dim ID As Integer?
     Dim strCodiceArticolo As String = ""
     ' On a group header, the article comes from the group's first child record.
-    If grdTrasformazioni.CurrentRow.RowType = Janus.Windows.GridEX.RowType.GroupHeader Then
+    If grdTrasformazioni.CurrentRow Is Nothing Then
+      ID = Nothing
+    ElseIf grdTrasformazioni.CurrentRow.RowType = Janus.Windows.GridEX.RowType.GroupHeader Then
       If Not grdTrasformazioni.CurrentRow.GetChildRecords().First().Cells("IdArticolo").Value Is DBNull.Value Then
         ID = grdTrasformazioni.CurrentRow.GetChildRecords().First().Cells("IdArticolo").Value
         strCodiceArticolo = grdTrasformazioni.CurrentRow.GetChildRecords().First().Cells("Descrizione").Value
@@ -397,9 +399,12 @@ Partial Public Class frmModificaLotto
     ' ImpostaCodificaArticolo reads through the shared connection, so the connection must stay
     ' open around both steps.
     frmMain.MDBConnection.Open()
-    ImpostaCodificaArticolo(strCodiceGestionale)
-    txtLotto.Text = getCodiceLotto(txtCodifica.Text, dtaProduzione.Value)
-    frmMain.MDBConnection.Close()
+    Try
+      ImpostaCodificaArticolo(strCodiceGestionale)
+      txtLotto.Text = getCodiceLotto(txtCodifica.Text, dtaProduzione.Value)
+    Finally
+      frmMain.MDBConnection.Close()
+    End Try
   End Sub
 
   Private Sub ImpostaCodificaArticolo(ByVal strCodiceGestionale As String)
@@ -416,6 +421,7 @@ Partial Public Class frmModificaLotto
         txtCodifica.Text = Dr.Item("Codifica")
       End If
     End If
+    Dr.Close()
   End Sub
 
   Private Sub cmdEliminaAssociazione_Click(sender As Object, e As EventArgs) Handles cmdEliminaAssociazione.Click
