@@ -221,6 +221,7 @@ Partial Public Class frmModificaLotto
         Catch ex As Exception
             frmMain.logger.Error("Errore nella gestione per la creazione del lotto successivo", ex)
             MsgBox("Errore nella gestione per la creazione del lotto successivo." & ex.Message, MsgBoxStyle.Critical, "Errore")
+            mioRitorno = -1
         Finally
 
             Try
