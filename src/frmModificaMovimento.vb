@@ -137,11 +137,14 @@ Public Class frmModificaMovimento
         Dim retVal As Long = 0
 
         frmMain.MDBConnection.Open()
-        frmMain.cmdTrovaCodiceArticoloDaCodiceGestionale.Parameters("@CodiceGestionale").Value = txtGestionale.Text
-        ' A result of 0 means no article was found. When no row is returned, CLng of Nothing gives
-        ' 0.
-        retVal = CLng(frmMain.cmdTrovaCodiceArticoloDaCodiceGestionale.ExecuteScalar())
-        frmMain.MDBConnection.Close()
+        Try
+            frmMain.cmdTrovaCodiceArticoloDaCodiceGestionale.Parameters("@CodiceGestionale").Value = txtGestionale.Text
+            ' A result of 0 means no article was found. When no row is returned, CLng of Nothing gives
+            ' 0.
+            retVal = CLng(frmMain.cmdTrovaCodiceArticoloDaCodiceGestionale.ExecuteScalar())
+        Finally
+            frmMain.MDBConnection.Close()
+        End Try
 
         If retVal <> 0 Then
             ' The combo's values are the Integer codes; Mono matches SelectedValue with Equals, so a
