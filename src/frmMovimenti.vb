@@ -163,8 +163,8 @@ Public Class frmMovimenti
                 Using fileEsportazione As IO.Stream = SaveFileDialog1.OpenFile
                     EsporterMovimenti.Export(fileEsportazione)
                 End Using
+                MsgBox("Esportazione completata")
             End If
-            MsgBox("Esportazione completata")
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
