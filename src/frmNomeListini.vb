@@ -14,10 +14,12 @@ Public Class frmNomeListini
         ' throws on an already open SqlConnection.
         frmMain.MDBConnection.Open()
 
-        mAdapt.Fill(mTable)
-        DataGridListini.DataSource = mTable
-
-        frmMain.MDBConnection.Close()
+        Try
+            mAdapt.Fill(mTable)
+            DataGridListini.DataSource = mTable
+        Finally
+            frmMain.MDBConnection.Close()
+        End Try
 
         ' The query must return a Codice column; it is hidden but read by every button.
         DataGridListini.Columns("Codice").Visible = False
@@ -113,21 +115,35 @@ Public Class frmNomeListini
                 'Il codice è valido. Può continuare.
 
                 frmMain.MDBConnection.Open()
+                Dim mTrans As SqlClient.SqlTransaction = Nothing
+                Try
+                    mTrans = frmMain.MDBConnection.BeginTransaction()
+                    frmMain.cmdAggiungiNomeListino.Transaction = mTrans
+                    frmMain.cmdCopiaListino.Transaction = mTrans
 
-                'Ora inserisco il nome del nuovo listino
-                frmMain.cmdAggiungiNomeListino.Parameters("@Codice").Value = mRichiedi.CodiceListino
-                frmMain.cmdAggiungiNomeListino.Parameters("@NomeListino").Value = mRichiedi.NomeListino
-                ' The new name is inserted before its rows are copied, and both use the same new
-                ' code.
-                frmMain.cmdAggiungiNomeListino.ExecuteNonQuery()
+                    'Ora inserisco il nome del nuovo listino
+                    frmMain.cmdAggiungiNomeListino.Parameters("@Codice").Value = mRichiedi.CodiceListino
+                    frmMain.cmdAggiungiNomeListino.Parameters("@NomeListino").Value = mRichiedi.NomeListino
+                    ' The new name is inserted before its rows are copied, and both use the same new
+                    ' code.
+                    frmMain.cmdAggiungiNomeListino.ExecuteNonQuery()
 
 
-                'Ora copio il listino vecchio con codice presente in mCodice
-                frmMain.cmdCopiaListino.Parameters("@NuovoCodice").Value = mRichiedi.CodiceListino
-                frmMain.cmdCopiaListino.Parameters("@VecchioCodice").Value = mCodice
-                frmMain.cmdCopiaListino.ExecuteNonQuery()
+                    'Ora copio il listino vecchio con codice presente in mCodice
+                    frmMain.cmdCopiaListino.Parameters("@NuovoCodice").Value = mRichiedi.CodiceListino
+                    frmMain.cmdCopiaListino.Parameters("@VecchioCodice").Value = mCodice
+                    frmMain.cmdCopiaListino.ExecuteNonQuery()
 
-                frmMain.MDBConnection.Close()
+                    mTrans.Commit()
+                Catch
+                    If mTrans IsNot Nothing Then mTrans.Rollback()
+                    Cursor = Cursors.Default
+                    Throw
+                Finally
+                    frmMain.cmdAggiungiNomeListino.Transaction = Nothing
+                    frmMain.cmdCopiaListino.Transaction = Nothing
+                    frmMain.MDBConnection.Close()
+                End Try
 
             End If
 
