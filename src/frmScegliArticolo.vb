@@ -221,7 +221,7 @@ Public Class frmScegliArticolo
         TipoVisualizzazioneScelta = scegliVisualizzazione
         optTipo1.Checked = blnTipo1
         optTipo2.Checked = blnTipo2
-        optTipo3.Checked = blnTipo4
+        optTipo3.Checked = blnTipo3
         ScegliSelect = TipoSelect.Altri
         Me.ShowDialog()
     End Sub

@@ -333,7 +333,7 @@ Public Class ArticoliTest
         casi.Add(Tuple.Create(Of Action(Of frmScegliArticolo), Integer())(Sub(p) p.avvia(frmScegliArticolo.TipoVisualizzazioneGrigliaArticolo.Altro), {8101, 8103, 8102}))
         casi.Add(Tuple.Create(Of Action(Of frmScegliArticolo), Integer())(Sub(p) p.avvia(3, frmScegliArticolo.TipoVisualizzazioneGrigliaArticolo.Essenziali), {8103}))
         casi.Add(Tuple.Create(Of Action(Of frmScegliArticolo), Integer())(Sub(p) p.avvia(2, 1, frmScegliArticolo.TipoVisualizzazioneGrigliaArticolo.Altro), {8101, 8102}))
-        casi.Add(Tuple.Create(Of Action(Of frmScegliArticolo), Integer())(Sub(p) p.avvia(False, True, False, True, False, frmScegliArticolo.TipoVisualizzazioneGrigliaArticolo.MateriePrime), {8103, 8102}))
+        casi.Add(Tuple.Create(Of Action(Of frmScegliArticolo), Integer())(Sub(p) p.avvia(False, True, False, True, False, frmScegliArticolo.TipoVisualizzazioneGrigliaArticolo.MateriePrime), {8102}))
         For Each caso In casi
             Dim p = UI(Function() New frmScegliArticolo())
             Dim r = Avvia(Sub() caso.Item1.Invoke(p))
