@@ -221,9 +221,8 @@ Public Class frmSituazioneLotto
             'export tabella Documenti
             percorsoCartella = dlgCartella.SelectedPath
             percorsoFile = Path.Combine(percorsoCartella, "Documenti_per_lotto_" & txtLottoOrigine.Text & ".xls")
-            ' CreateNew throws if the file already exists. The exception leaves this handler, and
-            ' any file already written stays on disk.
-            fs = New FileStream(percorsoFile, FileMode.CreateNew)
+            ' Create replaces a file that already exists with the same name.
+            fs = New FileStream(percorsoFile, FileMode.Create)
             grdEsport.GridEX = grdDocumentiAssociati
             ' AllRows exports every row of the grid, not only the selected ones.
             grdEsport.ExportMode = Janus.Windows.GridEX.ExportMode.AllRows
@@ -232,7 +231,7 @@ Public Class frmSituazioneLotto
             'export tabella Lotti
             percorsoCartella = dlgCartella.SelectedPath
             percorsoFile = Path.Combine(percorsoCartella, "Lotti_per_lotto_" & txtLottoOrigine.Text & ".xls")
-            fs = New FileStream(percorsoFile, FileMode.CreateNew)
+            fs = New FileStream(percorsoFile, FileMode.Create)
             grdEsport.GridEX = grdLottiAssociati
             grdEsport.ExportMode = Janus.Windows.GridEX.ExportMode.AllRows
             grdEsport.Export(fs)
@@ -241,7 +240,7 @@ Public Class frmSituazioneLotto
             'export tabella Padri
             percorsoCartella = dlgCartella.SelectedPath
             percorsoFile = Path.Combine(percorsoCartella, "Padri_per_lotto_" & txtLottoOrigine.Text & ".xls")
-            fs = New FileStream(percorsoFile, FileMode.CreateNew)
+            fs = New FileStream(percorsoFile, FileMode.Create)
             grdEsport.GridEX = grdLottiPadre
             grdEsport.ExportMode = Janus.Windows.GridEX.ExportMode.AllRows
             grdEsport.Export(fs)
