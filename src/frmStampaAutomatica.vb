@@ -1,6 +1,7 @@
 Public Class frmStampaAutomatica
     Dim n As Integer = 0
     Dim numeroScontrini As Integer
+    Dim chiuso As Boolean = False
     Public Sub avvia(ByVal frm As Object)
         If Not frmMain.blnTestErrato Then
             ' Seconds become milliseconds, e.g. 5 gives 5000; a setting below 1 makes Interval
@@ -12,6 +13,7 @@ Public Class frmStampaAutomatica
         ' Counters restart at zero on every run.
         n = 0
         numeroScontrini = 0
+        chiuso = False
 
         lblSec.Text = "ogni " & My.Settings.Secondi & " secondi."
         ' Blocks until the dialog is closed.
@@ -19,7 +21,14 @@ Public Class frmStampaAutomatica
     End Sub
 
     Private Sub frmStampaAutomatica_Deactivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Deactivate
-        TimerStampa.Start()
+        If Not chiuso Then
+            TimerStampa.Start()
+        End If
+    End Sub
+
+    Private Sub frmStampaAutomatica_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
+        chiuso = True
+        TimerStampa.Stop()
     End Sub
 
     Private Sub frmStampaAutomatica_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -37,7 +46,7 @@ Public Class frmStampaAutomatica
         lblControlli.Text = "Controlli fatti: " & n
         Try
             ' Stopping here keeps Application.DoEvents from running another Tick while receipts
-            ' print; Finally restarts the timer even when printing throws.
+            ' print; Finally restarts the timer even when printing throws, unless the form is closing.
             If Not frmMain.blnTestErrato Then
                 TimerStampa.Stop()
             End If
@@ -47,7 +56,7 @@ Public Class frmStampaAutomatica
         Catch ex As Exception
             Throw New Exception("Errore nella stampa dei documenti. Si consiglia di spegnere il programma e riavviarlo!", ex)
         Finally
-            If Not frmMain.blnTestErrato Then
+            If Not frmMain.blnTestErrato AndAlso Not chiuso Then
                 TimerStampa.Start()
             End If
             lblEffettuate.Text = "Stampe Effetuate: " & numeroScontrini
