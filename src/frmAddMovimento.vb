@@ -148,7 +148,7 @@ Public Class frmAddMovimento
             cmbArticolo.SelectedValue = CInt(CodiceMLK)
             txtQuantita.Focus()
         Else
-            cmbArticolo.SelectedItem = -1
+            cmbArticolo.SelectedIndex = -1
 
         End If
 

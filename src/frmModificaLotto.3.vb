@@ -146,7 +146,7 @@ Partial Public Class frmModificaLotto
             cmbArticolo.SelectedValue = CInt(lng)
             txtQuantita.Focus()
         Else
-            cmbArticolo.SelectedItem = -1
+            cmbArticolo.SelectedIndex = -1
         End If
 
     End Sub
