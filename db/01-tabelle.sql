@@ -2,7 +2,7 @@
 -- MariaDB dialect, loaded into an empty database (sql_mode=MSSQL, lower_case_table_names=1)
 -- before 02-viste.sql, 03-procedure.sql and 04-dati.sql.
 -- Names keep the casing the program writes. Column types follow the typed DataSet (InitClass in
--- src/dbZalsarex*.Designer.vb) and the SqlParameter types in src/frmMain.3.vb:
+-- src/dbZalsarex*.Designer.vb) and the SqlParameter types in src/frmMain.Comandi.vb:
 -- Money -> DECIMAL(19,4), Decimal -> DECIMAL(18,4), Real -> FLOAT, Bit -> TINYINT(1),
 -- NVarChar(n) -> VARCHAR(n) in utf8mb4, DateTime -> DATETIME.
 
@@ -143,7 +143,7 @@ CREATE TABLE HeaderOrdine (
     VolumeSurg          DECIMAL(18,4) NULL
 );
 
--- Order lines. Column order fixed by INSERT INTO MovimentoOrdine VALUES (...) (frmMain.3.vb).
+-- Order lines. Column order fixed by INSERT INTO MovimentoOrdine VALUES (...) (frmMain.Comandi.vb).
 -- Deleting the header deletes its lines (frmOrdini btnCancella deletes the header only).
 CREATE TABLE MovimentoOrdine (
     Codice             INT NOT NULL PRIMARY KEY,
@@ -178,7 +178,7 @@ CREATE TABLE HeaderDocumento (
 );
 
 -- Document lines; Lotto is the lot code (Lotto.Lotto) of the article. Column order fixed by
--- INSERT INTO MovimentoDocumento VALUES (...) (frmMain.3.vb). Deleting the header deletes its
+-- INSERT INTO MovimentoDocumento VALUES (...) (frmMain.Comandi.vb). Deleting the header deletes its
 -- lines (frmDocumenti btnCancella, frmDocumento riportaDocumentoNelPicking).
 CREATE TABLE MovimentoDocumento (
     Codice                INT NOT NULL PRIMARY KEY,

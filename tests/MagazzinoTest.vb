@@ -221,7 +221,7 @@ Public Class MagazzinoTest
 #Region "Helpers"
     ''' <summary>
     ''' Presses "Magazzino". On a PC it shows only when Ctrl+Shift are held at the start
-    ''' (frmMain.2.vb): the test shows it for the press, then hides it again.
+    ''' (frmMain.Avvio.vb): the test shows it for the press, then hides it again.
     ''' </summary>
     Private Function ApriMagazzino() As frmMovimenti
         UI(Sub() Main.ButtonBar1.Groups(1).Items(3).Visible = True)
