@@ -167,11 +167,11 @@ Partial Public Class frmAddLotto
     End Sub
 
     Private Sub grdLotto_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles grdLotto.DoubleClick
-        Dim IDLotto As String
+        Dim strCodiceLotto As String
         Dim datScad As DateTime
 
         If grdLotto.CurrentRow IsNot Nothing AndAlso grdLotto.CurrentRow.RowType = Janus.Windows.GridEX.RowType.Record Then
-            IDLotto = grdLotto.GetValue("Lotto")
+            strCodiceLotto = grdLotto.GetValue("Lotto")
             If grdLotto.GetValue("DataScad") Is DBNull.Value Then
                 ' A lot with no expiry date proposes the current date and time as the new expiry.
                 datScad = Now()
@@ -181,16 +181,16 @@ Partial Public Class frmAddLotto
 
             ' The source-lot link is made before the rename prompt, so it stays even if the user
             ' answers No.
-            AssociaLottoDiOrigine(grdLotto.GetValue("id"), IDLotto, False)
+            AssociaLottoDiOrigine(grdLotto.GetValue("id"), strCodiceLotto, False)
 
             ' Only codes longer than three characters that start with CO., SU. or CF. are offered
             ' a rename. The new code keeps everything after the first three characters behind
             ' txtPrefissoLotto. For example, "SU.1234" with prefix "PR." becomes "PR.1234".
-            If IDLotto.Length > 3 Then
-                Select Case IDLotto.Substring(0, 3)
+            If strCodiceLotto.Length > 3 Then
+                Select Case strCodiceLotto.Substring(0, 3)
                     Case "CO.", "SU.", "CF."
-                        If MsgBox("Si vuole imporre il nuovo codice lotto " & txtPrefissoLotto.Text & IDLotto.Substring(3) & " ?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Cambio codice lotto") = MsgBoxResult.Yes Then
-                            txtLotto.Text = txtPrefissoLotto.Text & IDLotto.Substring(3)
+                        If MsgBox("Si vuole imporre il nuovo codice lotto " & txtPrefissoLotto.Text & strCodiceLotto.Substring(3) & " ?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Cambio codice lotto") = MsgBoxResult.Yes Then
+                            txtLotto.Text = txtPrefissoLotto.Text & strCodiceLotto.Substring(3)
                             dtaScadenza.Value = datScad
                             CambiaCodiceLotto()
                             CambiaDataScadLotto()
