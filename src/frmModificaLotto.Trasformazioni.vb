@@ -100,21 +100,21 @@ Partial Public Class frmModificaLotto
 
   Private Sub grdTrasformazioni_SelectionChanged(sender As Object, e As EventArgs) Handles grdTrasformazioni.SelectionChanged
     Dim ID As Integer?
-    Dim strCodiceArticolo As String = ""
+    Dim strProdotto As String = ""
     ' On a group header, the article comes from the group's first child record.
     If grdTrasformazioni.CurrentRow Is Nothing Then
       ID = Nothing
     ElseIf grdTrasformazioni.CurrentRow.RowType = Janus.Windows.GridEX.RowType.GroupHeader Then
       If Not grdTrasformazioni.CurrentRow.GetChildRecords().First().Cells("IdArticolo").Value Is DBNull.Value Then
         ID = grdTrasformazioni.CurrentRow.GetChildRecords().First().Cells("IdArticolo").Value
-        strCodiceArticolo = grdTrasformazioni.CurrentRow.GetChildRecords().First().Cells("Descrizione").Value
+        strProdotto = grdTrasformazioni.CurrentRow.GetChildRecords().First().Cells("Descrizione").Value
       Else
         ID = Nothing
       End If
     ElseIf grdTrasformazioni.CurrentRow.RowType = Janus.Windows.GridEX.RowType.Record Then
       If Not grdTrasformazioni.GetValue("IDArticolo") Is DBNull.Value Then
         ID = grdTrasformazioni.GetValue("IDArticolo")
-        strCodiceArticolo = grdTrasformazioni.GetValue("Descrizione")
+        strProdotto = grdTrasformazioni.GetValue("Descrizione")
       Else
         ID = Nothing
       End If
@@ -124,7 +124,7 @@ Partial Public Class frmModificaLotto
     ' Without an article, the lot grid is emptied rather than left showing another ingredient's
     ' lots.
     If ID.HasValue Then
-      pnlLottiIn.Text = "Produzione: " & strCodiceArticolo
+      pnlLottiIn.Text = "Produzione: " & strProdotto
       CaricaLottiIngresso(ID)
       grdLotto.AutoSizeColumns()
     Else
@@ -249,7 +249,7 @@ Partial Public Class frmModificaLotto
 
   Private Sub AssociaLottoDiOrigine(ByVal intLottoIn As Integer)
     Dim QuantitaDaAssociare As Decimal
-    Dim QuantitaScelta As Decimal
+    Dim decGiacenzaLotto As Decimal
     Dim QuantitaPadre As Decimal
     Dim frmQta As New frmNuovaQta
     If grdTrasformazioni.CurrentRow Is Nothing Then
@@ -262,8 +262,8 @@ Partial Public Class frmModificaLotto
         ' Example: QtaRichiesta 10 and Qta 4 leave 6; with stock 3 the dialog proposes 3.
         QuantitaPadre = CDec(grdTrasformazioni.GetValue("QtaRichiesta")) - CDec(grdTrasformazioni.GetValue("Qta"))
 
-        QuantitaScelta = frmMain.GiacenzaLottoAttuale(intLottoIn)
-        QuantitaDaAssociare = frmQta.avvia(Math.Min(QuantitaPadre, QuantitaScelta))
+        decGiacenzaLotto = frmMain.GiacenzaLottoAttuale(intLottoIn)
+        QuantitaDaAssociare = frmQta.avvia(Math.Min(QuantitaPadre, decGiacenzaLotto))
       End If
     End If
 
@@ -272,11 +272,11 @@ Partial Public Class frmModificaLotto
       Try
         AssociaLottoDiOrigine(intLottoIn, QuantitaDaAssociare)
         ' An amount above stock goes to ControlloModificaQuantita to adjust the parent lots. When
-        ' no row is selected, QuantitaScelta stays 0, so any positive amount goes there. A failure
+        ' no row is selected, decGiacenzaLotto stays 0, so any positive amount goes there. A failure
         ' here is reported separately and does not undo the association just saved.
-        If QuantitaScelta < QuantitaDaAssociare Then
+        If decGiacenzaLotto < QuantitaDaAssociare Then
           Try
-            frmMain.ControlloModificaQuantita(QuantitaDaAssociare, QuantitaScelta, intLottoIn, True, Nothing)
+            frmMain.ControlloModificaQuantita(QuantitaDaAssociare, decGiacenzaLotto, intLottoIn, True, Nothing)
           Catch exX As Exception
             MsgBox("ATTENZIONE! Il sistema non è riuscito ad aggiornare le quantità dei lotti padri!" & vbNewLine & exX.Message, vbCritical, "Errore")
           End Try
