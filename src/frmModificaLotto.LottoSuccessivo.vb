@@ -88,16 +88,16 @@ Partial Public Class frmModificaLotto
 
         ' A negative value stops here with a message. Any value of zero or more goes on to the
         ' recipe lookup.
-        Dim strTipologiaRicetta As Integer = ChiediTipoRicetta(IdArticolo)
+        Dim intTipoRicetta As Integer = ChiediTipoRicetta(IdArticolo)
 
-        If strTipologiaRicetta >= 0 Then
+        If intTipoRicetta >= 0 Then
 
-            Dim mioIDRicetta As Integer = TrovaSingolaRicetta(IdArticolo, strTipologiaRicetta)
+            Dim mioIDRicetta As Integer = TrovaSingolaRicetta(IdArticolo, intTipoRicetta)
             Dim myRicetta As String
 
             If mioIDRicetta = -1 Then
                 Dim dlgScegliRicetta As New frmScegliRicetta
-                dlgScegliRicetta.avvia(strTipologiaRicetta, IdArticolo)
+                dlgScegliRicetta.avvia(intTipoRicetta, IdArticolo)
                 myRicetta = dlgScegliRicetta.CodiceRicetta
             Else
                 myRicetta = mioIDRicetta
@@ -107,7 +107,7 @@ Partial Public Class frmModificaLotto
 
             ' The new lot gets the chosen recipe and type, together with the current lot's ID, its
             ' remaining quantity and the selected product.
-            frmMain.creaNuovoLotto(myRicetta, strTipologiaRicetta, CInt(txtIDLotto.Text), CDec(txtQuantitaresidua.Text), CInt(cmbArticolo.SelectedValue))
+            frmMain.creaNuovoLotto(myRicetta, intTipoRicetta, CInt(txtIDLotto.Text), CDec(txtQuantitaresidua.Text), CInt(cmbArticolo.SelectedValue))
         Else
             MsgBox("Nessuna ricetta trovata per l'articolo prodotto.", MsgBoxStyle.Critical, "Errore")
         End If
