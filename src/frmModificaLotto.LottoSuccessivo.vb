@@ -174,10 +174,10 @@ Partial Public Class frmModificaLotto
         Dim chkRiproduzione As Boolean
         Dim chkRiproduzioneIn As Boolean
         Dim chkStandard As Boolean
-        Dim TipologiaLotto As Integer
+        Dim intTipoRicetta As Integer
         Dim mioRitorno As Integer
 
-        Dim intQTa As Integer = 0
+        Dim CountRow As Integer = 0
 
         Dim mioReaderTipologiaRicetta As SqlClient.SqlDataReader = Nothing
 
@@ -190,11 +190,11 @@ Partial Public Class frmModificaLotto
             mioReaderTipologiaRicetta = frmMain.cmdLeggiTipoRicettaPerArticolo.ExecuteReader
 
             While mioReaderTipologiaRicetta.Read
-                intQTa += 1
-                TipologiaLotto = mioReaderTipologiaRicetta(0)
-                ' Each row adds to intQTa. Only types 2, 3 and 4 set a flag for the chooser
+                CountRow += 1
+                intTipoRicetta = mioReaderTipologiaRicetta(0)
+                ' Each row adds to CountRow. Only types 2, 3 and 4 set a flag for the chooser
                 ' dialog.
-                Select Case TipologiaLotto
+                Select Case intTipoRicetta
                     Case 2 'Riproduzione
                         chkRiproduzione = True
                     Case 3 'Riproduzione in
@@ -208,11 +208,11 @@ Partial Public Class frmModificaLotto
 
             ' -1 means no recipe type was found. A single row returns its own type. With several
             ' rows the user picks one from the dialog.
-            Select Case intQTa
+            Select Case CountRow
                 Case 0
                     mioRitorno = -1
                 Case 1
-                    mioRitorno = TipologiaLotto
+                    mioRitorno = intTipoRicetta
                 Case Else
                     Dim dlgScegliTipoRicetta As New frmScegliTipoRicetta(chkRiproduzione, chkRiproduzioneIn, chkStandard)
                     mioRitorno = dlgScegliTipoRicetta.Avvia
