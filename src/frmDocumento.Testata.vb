@@ -469,13 +469,13 @@ Partial Public Class frmDocumento
             aggiungiDocumento()
             If Not DocumentoCreato Then Exit Sub
         End If
-        Dim strPrezzo As Decimal
+        Dim decImporto As Decimal
         Try
             If txtQuantita.Text <> "" Then
                 ' Prezzo is saved as the line total, not the unit price: 2.50 × 4 gives 10.00.
                 ' CDec parses with the current culture, and an empty price throws, which lands in
                 ' the Catch below.
-                strPrezzo = CDec(txtPrezzo.Text) * CDec(txtQuantita.Text)
+                decImporto = CDec(txtPrezzo.Text) * CDec(txtQuantita.Text)
             Else
                 MsgBox("Devi prima inserire una quantità!", MsgBoxStyle.Exclamation)
                 Exit Sub
@@ -500,7 +500,7 @@ Partial Public Class frmDocumento
                 frmMain.cmdModificaMovimentoDocumento.Parameters("@QuantitaConfermata").Value = txtQuantitaConfermata.Text
             End If
 
-            frmMain.cmdModificaMovimentoDocumento.Parameters("@Prezzo").Value = strPrezzo
+            frmMain.cmdModificaMovimentoDocumento.Parameters("@Prezzo").Value = decImporto
             ' Every edit resets the transferred and confirmed flags to NULL.
             frmMain.cmdModificaMovimentoDocumento.Parameters("@Trasferito").Value = Convert.DBNull
             frmMain.cmdModificaMovimentoDocumento.Parameters("@Confermato").Value = Convert.DBNull
