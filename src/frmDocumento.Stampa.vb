@@ -596,10 +596,10 @@ Partial Public Class frmDocumento
 
     ''' <summary>
     ''' Counts packages row by row as the ceiling of quantity / PezziXCollo, and stores the total on
-    ''' the associated order. For example, 25 pieces with 12 per package give 2.08, so 3 packages.
+    ''' the document. For example, 25 pieces with 12 per package give 2.08, so 3 packages.
     ''' Because rounding is per row, two rows of 5 pieces each count 2 packages, not 1.
     ''' </summary>
-    Private Function CalcolaImballiTotali(CodiceOrdine As Integer) As Decimal
+    Private Function CalcolaImballiTotali(CodiceDocumento As Integer) As Decimal
         Dim Ritorno As Decimal = 0
         Dim Quantita As Decimal
         Dim chiudereConnessione As Boolean
@@ -627,7 +627,7 @@ Partial Public Class frmDocumento
 
         Next
 
-        frmMain.cmdSettaColliTotaliOrdineAssociato.Parameters("@Codice").Value = CodiceOrdine
+        frmMain.cmdSettaColliTotaliOrdineAssociato.Parameters("@Codice").Value = CodiceDocumento
         frmMain.cmdSettaColliTotaliOrdineAssociato.Parameters("@NumeroColli").Value = Ritorno
         frmMain.cmdSettaColliTotaliOrdineAssociato.ExecuteNonQuery()
 
