@@ -627,9 +627,9 @@ Partial Public Class frmDocumento
 
         Next
 
-        frmMain.cmdSettaColliTotaliOrdineAssociato.Parameters("@Codice").Value = CodiceDocumento
-        frmMain.cmdSettaColliTotaliOrdineAssociato.Parameters("@NumeroColli").Value = Ritorno
-        frmMain.cmdSettaColliTotaliOrdineAssociato.ExecuteNonQuery()
+        frmMain.cmdSettaColliTotaliDocumento.Parameters("@Codice").Value = CodiceDocumento
+        frmMain.cmdSettaColliTotaliDocumento.Parameters("@NumeroColli").Value = Ritorno
+        frmMain.cmdSettaColliTotaliDocumento.ExecuteNonQuery()
 
         Try
             If chiudereConnessione Then

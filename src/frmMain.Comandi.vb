@@ -379,9 +379,9 @@ Partial Public Class frmMain
         cmdSettaHeaderOrdineAssociato.Parameters.Add(New SqlParameter("@CodiceHeaderOrdine", SqlDbType.Int))
         cmdSettaHeaderOrdineAssociato.Parameters.Add(New SqlParameter("@Codice", SqlDbType.Int))
 
-        cmdSettaColliTotaliOrdineAssociato = New SqlCommand("UPDATE HeaderDocumento SET Colli = @NumeroColli WHERE Codice = @Codice ", MDBConnection)
-        cmdSettaColliTotaliOrdineAssociato.Parameters.Add(New SqlParameter("@NumeroColli", SqlDbType.Int))
-        cmdSettaColliTotaliOrdineAssociato.Parameters.Add(New SqlParameter("@Codice", SqlDbType.Int))
+        cmdSettaColliTotaliDocumento = New SqlCommand("UPDATE HeaderDocumento SET Colli = @NumeroColli WHERE Codice = @Codice ", MDBConnection)
+        cmdSettaColliTotaliDocumento.Parameters.Add(New SqlParameter("@NumeroColli", SqlDbType.Int))
+        cmdSettaColliTotaliDocumento.Parameters.Add(New SqlParameter("@Codice", SqlDbType.Int))
 
         cmdLeggiDDTAttrezzatureDocumento = New SqlCommand("SELECT DDTAttrezzature FROM HeaderDocumento WHERE Codice = @Codice ", MDBConnection)
         cmdLeggiDDTAttrezzatureDocumento.Parameters.Add(New SqlParameter("@Codice", SqlDbType.Int))

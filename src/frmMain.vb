@@ -321,7 +321,7 @@ Partial Public Class frmMain
     Public cmdSettaHeaderOrdineAssociato As SqlCommand
     Public cmdModificaClienteHeaderDocumento As SqlCommand
     Public cmdModificaClientePicking As SqlCommand
-    Public cmdSettaColliTotaliOrdineAssociato As SqlCommand
+    Public cmdSettaColliTotaliDocumento As SqlCommand
     Public cmdGetTipoDocumento As SqlCommand
     Public cmdLeggiDDTAttrezzatureDocumento As SqlCommand
     Public cmdImpostaDDTAttrezzatureDocumento As SqlCommand
