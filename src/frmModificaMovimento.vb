@@ -13,11 +13,11 @@ Public Class frmModificaMovimento
         Try
             ' CODICI CMBSTATO ALL'INTERNO DEL FILE VB 
             cmbStato.Items.Clear()
-            Dim listaMediciImport As New ArrayList
-            listaMediciImport.Add(New cmbValue("Carico", "C"))
-            listaMediciImport.Add(New cmbValue("Scarico", "S"))
+            Dim listaStati As New ArrayList
+            listaStati.Add(New cmbValue("Carico", "C"))
+            listaStati.Add(New cmbValue("Scarico", "S"))
             ' The "C" and "S" values are the ones written to @Stato.
-            cmbStato.DataSource = listaMediciImport
+            cmbStato.DataSource = listaStati
             cmbStato.DisplayMember = "Display"
             cmbStato.ValueMember = "Value"
             'SCARICO COMBOARTICOLO 
