@@ -260,7 +260,7 @@ Public Class frmOrdini
     Private Sub cmdImportaHTTP_Click(sender As Object, e As EventArgs) Handles cmdImportaHTTP.Click
         Dim theWebClient As New WebClient()
         Dim r As Stream
-        Dim inCuscito As StreamReader
+        Dim lettoreOrdini As StreamReader
         Dim strNumeroOrdine As String
         Dim strClienteNonCodificato As String
         Dim datiOrdini As Ordini
@@ -276,12 +276,12 @@ Public Class frmOrdini
 
         Try
             r = theWebClient.OpenRead(My.Settings.WSPath)
-            inCuscito = New StreamReader(r)
+            lettoreOrdini = New StreamReader(r)
 
             strClienteNonCodificato = ""
             listOfordini = New List(Of OrdineWebAPP)
-            ordineJson = inCuscito.ReadToEnd()
-            inCuscito.Close()
+            ordineJson = lettoreOrdini.ReadToEnd()
+            lettoreOrdini.Close()
             datiOrdini = JsonConvert.DeserializeObject(ordineJson, GetType(Ordini))
             ' The user is asked to confirm only when the server returned at least one order.
             If datiOrdini.h.Count > 0 Then
@@ -368,9 +368,9 @@ Public Class frmOrdini
                                 ' other reply or an error only produces a warning; the order stays
                                 ' imported.
                                 r = theWebClient.OpenRead(My.Settings.WSPath & "&o=" & thisOrdineWeb.OrdineN)
-                                inCuscito = New StreamReader(r)
-                                ordineJson = inCuscito.ReadToEnd()
-                                inCuscito.Close()
+                                lettoreOrdini = New StreamReader(r)
+                                ordineJson = lettoreOrdini.ReadToEnd()
+                                lettoreOrdini.Close()
                                 If ordineJson.Trim.ToUpper <> "ORDINE " & thisOrdineWeb.OrdineN & " ESEGUITO." Then
                                     MsgBox("Attenzione! Nella conferma dell'avvenuta elaborazione dell'ordine: " & thisOrdineWeb.OrdineN & " il server ha risposto:" & ordineJson, MsgBoxStyle.Exclamation)
                                 End If
