@@ -133,19 +133,19 @@ Public Class frmAddMovimento
     End Sub
 
     Private Sub ImpostaCodiceCorretto()
-        Dim CodiceMLK As Int64 = 0
+        Dim CodiceArticolo As Int64 = 0
         frmMain.MDBConnection.Open()
         frmMain.cmdTrovaCodiceArticoloDaCodiceGestionale.Parameters("@CodiceGestionale").Value = txtGestionale.Text
         ' When no row is found, ExecuteScalar returns Nothing, which converts to 0. So 0 means the
         ' code was not found.
-        CodiceMLK = frmMain.cmdTrovaCodiceArticoloDaCodiceGestionale.ExecuteScalar
+        CodiceArticolo = frmMain.cmdTrovaCodiceArticoloDaCodiceGestionale.ExecuteScalar
         frmMain.MDBConnection.Close()
 
-        If CodiceMLK <> 0 Then
+        If CodiceArticolo <> 0 Then
             'trovato
             ' The combo's values are the Integer codes; Mono matches SelectedValue with Equals, so a
             ' Long would select nothing.
-            cmbArticolo.SelectedValue = CInt(CodiceMLK)
+            cmbArticolo.SelectedValue = CInt(CodiceArticolo)
             txtQuantita.Focus()
         Else
             cmbArticolo.SelectedIndex = -1
