@@ -79,8 +79,8 @@ Public Class frmAddBarCode
     End Sub
 
     Private Sub txtGestionale_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtGestionale.KeyUp
-        Dim CodicePlant As Int64
-        CodicePlant = 0
+        Dim CodiceArticolo As Int64
+        CodiceArticolo = 0
 
         If e.KeyCode = Keys.Enter Then
             frmMain.MDBConnection.Open()
@@ -89,12 +89,12 @@ Public Class frmAddBarCode
 
             ' When no article matches, ExecuteScalar returns Nothing, which CLng turns into 0, so
             ' the selection is cleared.
-            CodicePlant = CLng(frmMain.cmdTrovaCodiceArticoloDaCodiceGestionale.ExecuteScalar)
+            CodiceArticolo = CLng(frmMain.cmdTrovaCodiceArticoloDaCodiceGestionale.ExecuteScalar)
             frmMain.MDBConnection.Close()
 
-            If CodicePlant <> 0 Then
+            If CodiceArticolo <> 0 Then
                 ' The combo's Codice values are Integer; Mono's ComboBox matches a Long to none.
-                cmbArticoli.SelectedValue = CInt(CodicePlant)
+                cmbArticoli.SelectedValue = CInt(CodiceArticolo)
             Else
                 cmbArticoli.SelectedIndex = -1
             End If
