@@ -67,32 +67,32 @@ Public Class frmPrezzoPersonalizzato
         frmMain.cmdTrovaCodiceArticoloDaCodiceGestionale.Parameters.Item("@CodiceGestionale").Value = txtCodiceGenerale.Text
 
         ' When no row is found the result is Nothing, which converts to 0, so 0 means not found.
-        Dim TrovatoStringaCorta As Long = frmMain.cmdTrovaCodiceArticoloDaCodiceGestionale.ExecuteScalar()
+        Dim CodiceTrovato As Long = frmMain.cmdTrovaCodiceArticoloDaCodiceGestionale.ExecuteScalar()
 
-        If TrovatoStringaCorta <> 0 Then
+        If CodiceTrovato <> 0 Then
             ' Closed here because caricaDatiArticolo and caricaPrezzoPersonalizzato each open and
             ' close it themselves.
             frmMain.MDBConnection.Close()
 
-            CodiceArticolo = TrovatoStringaCorta
+            CodiceArticolo = CodiceTrovato
 
-            caricaDatiArticolo(TrovatoStringaCorta.ToString)
-            caricaPrezzoPersonalizzato(TrovatoStringaCorta.ToString, CodiceCliente)
+            caricaDatiArticolo(CodiceTrovato.ToString)
+            caricaPrezzoPersonalizzato(CodiceTrovato.ToString, CodiceCliente)
             txtPrezzo.Focus()
         Else
             ' Reached only when the management code found nothing, so text that matches both is
             ' resolved by management code.
             frmMain.cmdTrovaCodiceArticoloDaBarCode.Parameters.Item("@Barcode").Value = txtCodiceGenerale.Text
 
-            TrovatoStringaCorta = frmMain.cmdTrovaCodiceArticoloDaBarCode.ExecuteScalar()
+            CodiceTrovato = frmMain.cmdTrovaCodiceArticoloDaBarCode.ExecuteScalar()
 
-            If TrovatoStringaCorta <> 0 Then
+            If CodiceTrovato <> 0 Then
                 frmMain.MDBConnection.Close()
 
-                CodiceArticolo = TrovatoStringaCorta
+                CodiceArticolo = CodiceTrovato
 
-                caricaDatiArticolo(TrovatoStringaCorta.ToString)
-                caricaPrezzoPersonalizzato(TrovatoStringaCorta.ToString, CodiceCliente)
+                caricaDatiArticolo(CodiceTrovato.ToString)
+                caricaPrezzoPersonalizzato(CodiceTrovato.ToString, CodiceCliente)
                 txtPrezzo.Focus()
 
 
