@@ -747,11 +747,11 @@ Public Class frmOrdine
         ' CHIAMO IL FORM
         Dim console As Boolean
         console = True
-        Dim ChoosedCostumer As String = frmClienti.avvia(console, True)
+        Dim CodiceClienteScelto As String = frmClienti.avvia(console, True)
         ' An empty result clears the selection. Add and confirm then refuse with "selezionare un
         ' cliente".
-        If ChoosedCostumer <> "" Then
-            cmbCodiceCliente.SelectedValue = CInt(ChoosedCostumer)
+        If CodiceClienteScelto <> "" Then
+            cmbCodiceCliente.SelectedValue = CInt(CodiceClienteScelto)
         Else
             cmbCodiceCliente.SelectedIndex = -1
         End If
