@@ -745,9 +745,9 @@ Public Class frmOrdine
             End If
         Next
         ' CHIAMO IL FORM
-        Dim console As Boolean
-        console = True
-        Dim CodiceClienteScelto As String = frmClienti.avvia(console, True)
+        Dim blnModalitaScelta As Boolean
+        blnModalitaScelta = True
+        Dim CodiceClienteScelto As String = frmClienti.avvia(blnModalitaScelta, True)
         ' An empty result clears the selection. Add and confirm then refuse with "selezionare un
         ' cliente".
         If CodiceClienteScelto <> "" Then
