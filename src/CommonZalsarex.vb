@@ -88,14 +88,14 @@ Module CommonZalsarex
             frmMain.cmdLeggiLotto.Parameters("@Lotto").Value = CStr(row("LottoInterno"))
           End If
           row2 = frmMain.cmdLeggiLotto.ExecuteReader()
-          Dim b As Boolean = row2.Read
-          If Not b And CStr(row("RifOrdineCliente")) = "" Then
+          Dim blnLottoTrovato As Boolean = row2.Read
+          If Not blnLottoTrovato And CStr(row("RifOrdineCliente")) = "" Then
             strTesto &= CStr(Space(60)) & "NN"
           Else
             If CStr(row("RifOrdineCliente")) = "" Then
               strTesto &= ("Lot: " & If(row2("Lotto") Is DBNull.Value, "", CStr(row2("Lotto"))) & " Scad:" & If(row2("DataScad") Is DBNull.Value, "", " " & CDate(row2("DataScad")).ToString("MM/yyyy"))).PadRight(30, " "c).Substring(0, 30) & Space(30)
               strTesto &= "SN"
-            ElseIf Not b Then
+            ElseIf Not blnLottoTrovato Then
               strTesto &= ("Rif Ord: " & CStr(row("RifOrdineCliente"))).PadRight(30, " "c) & Space(30)
               strTesto &= "SN"
             Else
