@@ -12,13 +12,13 @@ Partial Public Class frmLotti
         AddHandler btnCancella.Click, AddressOf btnCancella_Click
     End Sub
 
-    Private Sub frmArticoli_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub frmLotti_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         ' This runs on every activation, so a window the user restored returns to maximized
         ' whenever the form gets focus again.
         Me.WindowState = FormWindowState.Maximized
     End Sub
 
-    Private Sub frmArticoli_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmLotti_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.VwTrasfLottoArtTableAdapter.Fill(Me.DbZalsarex1.vwTrasfLottoArt)
         Me.LottoTableAdapter.Fill(Me.DbZalsarex1.Lotto)
 
