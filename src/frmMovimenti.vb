@@ -6,11 +6,11 @@ Public Class frmMovimenti
         Me.Close()
     End Sub
 
-    Private Sub frmArticoli_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub frmMovimenti_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         Me.WindowState = FormWindowState.Maximized
     End Sub
 
-    Private Sub frmArticoli_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmMovimenti_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
 
         Me.dtaDallaData.Checked = True
