@@ -4,11 +4,11 @@ Public Class frmTrasformazioniLotti
     ''' This runs on every activation, not just the first, so a restored window is maximised again
     ''' whenever the form regains focus.
     ''' </summary>
-    Private Sub frmArticoli_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub frmTrasformazioniLotti_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         Me.WindowState = FormWindowState.Maximized
     End Sub
 
-    Private Sub frmArticoli_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmTrasformazioniLotti_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.VwTrasfLottoArtTableAdapter.Fill(Me.DbZalsarex1.vwTrasfLottoArt)
         AggiornaGriglia()
     End Sub
