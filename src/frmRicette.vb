@@ -7,13 +7,13 @@ Public Class frmRicette
     ''' </summary>
     Dim intIDRiga As Long
 
-    Private Sub frmDocumenti_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
+    Private Sub frmRicette_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated
         ' Activated fires every time the form regains focus, so the window is maximized again on
         ' each return to it.
         Me.WindowState = FormWindowState.Maximized
     End Sub
 
-    Private Sub frmDocumenti_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmRicette_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         intIDRiga = -1
         aggiornaDatagrid()
     End Sub
