@@ -646,7 +646,7 @@ Public Class frmAddLottoPF
     ''' <summary>
     ''' Kept maximized on load, as the designer also sets.
     ''' </summary>
-    Private Sub frmAddLottoMP_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub frmAddLottoPF_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.WindowState = FormWindowState.Maximized
     End Sub
 
