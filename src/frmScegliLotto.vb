@@ -43,7 +43,7 @@ Public Class frmScegliLotto
         Compatta = 1
     End Enum
 
-	Private Sub frmSceltaArticolo_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+	Private Sub frmScegliLotto_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
 
 		Dim dbLotto As New dbZalsarexTableAdapters.LottoTableAdapter
 		Dim nDisponibilita As Integer
