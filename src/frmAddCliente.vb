@@ -66,7 +66,7 @@ Public Class frmAddCliente
 
     End Sub
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles btnConferma.Click
+    Private Sub btnConferma_Click(sender As Object, e As EventArgs) Handles btnConferma.Click
         Try
             ' Only the management code is required; every other text field is saved as typed,
             ' empty strings included.
