@@ -447,7 +447,7 @@ Public Class frmAddLottoMP
     ''' The hidden supplier code gets the management code, while the combo is keyed by
     ''' CodiceCliente.
     ''' </summary>
-    Private Sub UiButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdScegliFornitore.Click
+    Private Sub cmdScegliFornitore_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdScegliFornitore.Click
         Dim frm As New frmScegliCliente
         frm.avvia(True, frmScegliCliente.TipoVisualizzazioneGrigliaCliente.Fornitori)
         If frm.CodiceCliente Is Nothing Then
