@@ -457,7 +457,7 @@ Partial Public Class frmDocumento
     ''' Equipment delivery notes need a customer. Without any customer the form falls back to a
     ''' receipt and hides the note number.
     ''' </summary>
-    Private Sub RadioButton1_Click(sender As Object, e As EventArgs) Handles rdbDDTAttrezzature1.Click
+    Private Sub rdbDDTAttrezzature1_Click(sender As Object, e As EventArgs) Handles rdbDDTAttrezzature1.Click
         If cmbCodiceCliente.Items.Count = 0 Then
             MsgBox("Deve asserci almeno un cliente!")
             cmbCodiceCliente.Enabled = False
