@@ -404,7 +404,7 @@ Partial Public Class frmAddLotto
 
     End Sub
 
-    Private Sub cmdCercaArticolo_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCercaArticolo.Click
+    Private Sub cmdCercaArticolo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCercaArticolo.Click
         Dim frmSceltaArticolo As New frmScegliArticolo
 
         frmSceltaArticolo.avvia(frmScegliArticolo.TipoVisualizzazioneGrigliaArticolo.Altro)

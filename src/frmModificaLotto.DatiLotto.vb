@@ -111,7 +111,7 @@ Partial Public Class frmModificaLotto
             End Try
         End Try
     End Sub
-    Private Sub cmdCercaArticolo_Click_1(sender As System.Object, e As System.EventArgs) Handles cmdCercaArticolo.Click
+    Private Sub cmdCercaArticolo_Click(sender As System.Object, e As System.EventArgs) Handles cmdCercaArticolo.Click
         Dim frmScegli As New frmScegliArticolo
         frmScegli.avvia(frmScegliArticolo.TipoVisualizzazioneGrigliaArticolo.Altro)
 
