@@ -2,7 +2,7 @@ Imports System.Threading
 Imports Zalsarex
 
 ''' <summary>
-''' The recipe jobs (issue 18) from the button btnRicette: frmRicette lists the recipes, frmRicetta
+''' The recipe jobs from the button btnRicette: frmRicette lists the recipes, frmRicetta
 ''' edits one. Articles are entered through Anagrafiche > Articoli as a user enters them.
 ''' </summary>
 Public Class RicetteTest

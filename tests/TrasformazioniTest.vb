@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports Zalsarex
 
 ''' <summary>
-''' The jobs of lot transformations, lots in processing, lot history and the lot picker (issue 17).
+''' The jobs of lot transformations, lots in processing, lot history and the lot picker.
 ''' Suppliers, articles, recipes, lots and documents are entered through their screens as a user
 ''' enters them.
 ''' </summary>
