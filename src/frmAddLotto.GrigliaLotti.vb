@@ -226,7 +226,7 @@ Partial Public Class frmAddLotto
             frmMain.logger.Error("Errore nella cancellazione del lotto di provenienza", ex)
             ' Errors are shown here and not rethrown, so the caller reloads the grid even after a
             ' failure.
-            MsgBox("Errore nella cancellazione del lotto di provenienza." & ex.Message, 16, "Errore")
+            MsgBox("Errore nella cancellazione del lotto di provenienza." & ex.Message, MsgBoxStyle.Critical, "Errore")
         Finally
             Try
                 frmMain.MDBConnection.Close()
@@ -530,7 +530,7 @@ Partial Public Class frmAddLotto
         Catch ex As Exception
             frmMain.logger.Error("Errore nella gestione per la creazione del lotto successivo", ex)
             ' Errors are shown here and not rethrown.
-            MsgBox("Errore nella gestione per la creazione del lotto successivo." & ex.Message, 16, "Errore")
+            MsgBox("Errore nella gestione per la creazione del lotto successivo." & ex.Message, MsgBoxStyle.Critical, "Errore")
             ReturnValue = -1
 
         Finally
