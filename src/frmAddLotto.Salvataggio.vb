@@ -189,9 +189,9 @@ Partial Public Class frmAddLotto
         strLottoPF = txtLotto.Text
         LDR = Nothing
 
-        ' State 1 is ConnectionState.Open. When the caller already opened the shared connection,
-        ' this method reuses it and leaves it open; it closes it only if it opened it here.
-        If frmMain.MDBConnection.State = 1 Then
+        ' When the caller already opened the shared connection, this method reuses it and leaves
+        ' it open; it closes it only if it opened it here.
+        If frmMain.MDBConnection.State = ConnectionState.Open Then
             chiusuraFunzioneConDBOpen = True
         Else
             chiusuraFunzioneConDBOpen = False
