@@ -95,7 +95,7 @@ Partial Public Class frmAddLotto
 
         grdLotto.RootTable.Columns("IDFornitore").DropDown = grdLotto.DropDowns("Fornitori")
         grdLotto.RootTable.Columns("IDFornitore").FilterEditType = FilterEditType.Combo
-        grdLotto.RootTable.RowHeight = 36
+        grdLotto.RootTable.RowHeight = frmMain.ALTEZZA_RIGA_MINIMA
         ' Only the first row in DataScad order is marked for highlighting.
         If grdLotto.RowCount > 0 Then
             grdLotto.MoveFirst()

@@ -123,7 +123,7 @@ Partial Public Class frmLotti
                 Me.DataGridArticoli.RootTable.Columns("IDFornitore").CompareTarget = Janus.Windows.GridEX.ColumnCompareTarget.ListText
 
                 ' MouseMove scrolls by a fixed 38 pixels per row and does not read this height.
-                Me.DataGridArticoli.RootTable.RowHeight = 36
+                Me.DataGridArticoli.RootTable.RowHeight = frmMain.ALTEZZA_RIGA_MINIMA
                 Me.DataGridArticoli.ScrollBarWidth = 36
                 Me.DataGridArticoli.MoveFirst()
 

@@ -66,7 +66,7 @@ Public Class frmLottiInLavorazione
         DataGridArticoli.MoveFirst()
 
         DataGridArticoli.AutoSizeColumns()
-        DataGridArticoli.RootTable.RowHeight = 36
+        DataGridArticoli.RootTable.RowHeight = frmMain.ALTEZZA_RIGA_MINIMA
         DataGridArticoli.ScrollBarWidth = 36
     End Sub
 

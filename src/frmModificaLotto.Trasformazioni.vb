@@ -234,7 +234,7 @@ Partial Public Class frmModificaLotto
     Me.grdLotto.RootTable.Columns("IDFornitore").DropDown = Me.grdLotto.DropDowns("Fornitori")
     grdLotto.RootTable.Columns("IDFornitore").FilterEditType = Janus.Windows.GridEX.FilterEditType.Advanced
 
-    grdLotto.RootTable.RowHeight = 36
+    grdLotto.RootTable.RowHeight = frmMain.ALTEZZA_RIGA_MINIMA
     ' After sorting by DataScad, the first row gets the highlight. BeginEdit and EndEdit are what
     ' store the value in the unbound cell.
     If grdLotto.RowCount > 0 Then
