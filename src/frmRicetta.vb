@@ -650,7 +650,7 @@ Public Class frmRicetta
         ' Aggiungere le eventuali istruzioni di inizializzazione dopo la chiamata a InitializeComponent().
         Call caricaCombi()
         ' New recipes default to ATT; caricaRicetta overwrites it for existing ones.
-        cmbStatoRicetta.SelectedValue = "ATT"
+        cmbStatoRicetta.SelectedValue = frmMain.RICETTA_STATO_ATTIVO
         ' Binding a DataSource selects its first row, so both article combos are cleared after
         ' caricaCombi to start with no article chosen.
         cmbArticolo.SelectedItem = Nothing
@@ -713,7 +713,7 @@ Public Class frmRicetta
             cmd.Parameters("@DurataMesi").Value = CType(txtDurataMesi.Text, Integer)
             cmd.Parameters("@EtichettaTipo").Value = txtEtichettaTipo.Text
             ' The copy is always active, whatever the state of the original.
-            cmd.Parameters("@Stato").Value = "ATT"
+            cmd.Parameters("@Stato").Value = frmMain.RICETTA_STATO_ATTIVO
             cmd.Parameters("@Evento1").Value = txtEvento1.Text
             cmd.Parameters("@Evento2").Value = txtEvento2.Text
             cmd.Parameters("@Evento3").Value = txtEvento3.Text
@@ -735,7 +735,7 @@ Public Class frmRicetta
             ' Answering No leaves both recipes active. The steps run without a transaction; if a
             ' later one throws, the rows already written stay.
             If MsgBox("Si vuole DEPRECARE la ricetta precedente?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Duplica ricetta") = MsgBoxResult.Yes Then
-                frmMain.cmdImpostaStatoRicetta.Parameters("@Stato").Value = "DEP"
+                frmMain.cmdImpostaStatoRicetta.Parameters("@Stato").Value = frmMain.RICETTA_STATO_DEPRECATO
                 frmMain.cmdImpostaStatoRicetta.Parameters("@DataMod").Value = dtAdesso
                 frmMain.cmdImpostaStatoRicetta.Parameters("@UserMod").Value = System.Environment.UserName()
                 frmMain.cmdImpostaStatoRicetta.Parameters("@IDRicetta").Value = OldIDRicetta
