@@ -252,7 +252,7 @@ Partial Public Class frmAddLotto
     ''' pnlLotti 70% of the shared width.
     ''' </summary>
     Private Sub pnlLotti_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles grdTrasformazioni.GotFocus
-        If frmMain.CFG_strTipoInstallazione = "TABLET" Then
+        If frmMain.CFG_strTipoInstallazione = frmMain.TIPOINSTALLAZIONE_TABLET Then
             Call ImpostaPannelli(70, 30)
             grdLotto.AutoSizeColumns()
         End If
@@ -263,7 +263,7 @@ Partial Public Class frmAddLotto
     ''' of the shared width.
     ''' </summary>
     Private Sub pnlLottiIn_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles grdLotto.GotFocus
-        If frmMain.CFG_strTipoInstallazione = "TABLET" Then
+        If frmMain.CFG_strTipoInstallazione = frmMain.TIPOINSTALLAZIONE_TABLET Then
             Call ImpostaPannelli(30, 70)
             grdLotto.AutoSizeColumns()
         End If

@@ -5,7 +5,7 @@ Partial Public Class frmModificaLotto
 
         ' On tablet installs, focusing the transformations grid gives its panel 70 percent. The
         ' lot grid's supplier caption has less padding here than when grdLotto has focus.
-        If frmMain.CFG_strTipoInstallazione = "TABLET" Then
+        If frmMain.CFG_strTipoInstallazione = frmMain.TIPOINSTALLAZIONE_TABLET Then
             ImpostaPannelli(70, 30)
             grdLotto.RootTable.Columns("IDFornitore").Caption = "Fornitore        "
             grdLotto.AutoSizeColumns()
@@ -16,7 +16,7 @@ Partial Public Class frmModificaLotto
 
     Private Sub pnlLottiIn_GotFocus(sender As System.Object, e As System.EventArgs) Handles grdLotto.GotFocus
 
-        If frmMain.CFG_strTipoInstallazione = "TABLET" Then
+        If frmMain.CFG_strTipoInstallazione = frmMain.TIPOINSTALLAZIONE_TABLET Then
             ImpostaPannelli(30, 70)
             grdLotto.RootTable.Columns("IDFornitore").Caption = "Fornitore                   "
             grdLotto.AutoSizeColumns()
