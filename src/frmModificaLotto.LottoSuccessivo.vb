@@ -195,11 +195,11 @@ Partial Public Class frmModificaLotto
                 ' Each row adds to intQTa. Only types 2, 3 and 4 set a flag for the chooser
                 ' dialog.
                 Select Case TipologiaLotto
-                    Case 2 'Riproduzione
+                    Case frmScegliRicetta.TipologiaRicetta.Cosmesi 'Riproduzione
                         chkRiproduzione = True
-                    Case 3 'Riproduzione in
+                    Case frmScegliRicetta.TipologiaRicetta.Surgelati 'Riproduzione in
                         chkRiproduzioneIn = True
-                    Case 4 'Standard
+                    Case frmScegliRicetta.TipologiaRicetta.ConsegnatoFinito 'Standard
                         chkStandard = True
                 End Select
             End While

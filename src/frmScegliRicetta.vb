@@ -121,11 +121,11 @@ Public Class frmScegliRicetta
     Public Shared Function GetPrefissoRicetta(ByVal intTipologia As Int32) As String
         Dim strPrefisso As Object = ""
         Select Case intTipologia
-            Case 2
+            Case TipologiaRicetta.Cosmesi
                 strPrefisso = "CO."
-            Case 3
+            Case TipologiaRicetta.Surgelati
                 strPrefisso = "SU."
-            Case 4
+            Case TipologiaRicetta.ConsegnatoFinito
                 strPrefisso = "CF."
             Case Else
                 strPrefisso = ""
