@@ -644,7 +644,7 @@ Public Class frmListino
                     End If
                 End If
                 'se il cliente non ha la fascia2 attivata o se il prezzo non è presente leggo la prima fascia, indipendentemente dal fatto che sia impostato o meno un listino
-                If reader2.Item("Qta2") Is System.DBNull.Value Or reader2.Item("QtaListino") Is System.DBNull.Value Or (reader2.Item("UsaListinoAutomatico") = 0 And lngListino = 0) Then
+                If reader2.Item("Qta2") Is System.DBNull.Value Or reader2.Item("QtaListino") Is System.DBNull.Value Or (reader2.Item("UsaListinoAutomatico") = 0 And lngListino = frmMain.CODICE_LISTINO_BASE) Then
                     FasciaDaLeggere = "1"
                 Else
 
