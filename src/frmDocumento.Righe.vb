@@ -439,11 +439,9 @@ Partial Public Class frmDocumento
             frmMain.cmdLeggiLotto.Parameters("@IDArticolo").Value = lngCodiceArticolo
 
             Dim dtrLetto As SqlClient.SqlDataReader = frmMain.cmdLeggiLotto.ExecuteReader
-            Dim lngId As Long
             If dtrLetto.Read Then
                 ' Only the first matching row is used.
-                lngId = CLng(dtrLetto("ID"))
-                Return lngId
+                Return CLng(dtrLetto("ID"))
             Else
                 ' -1 is the "not found" value that callers test for.
                 Return -1

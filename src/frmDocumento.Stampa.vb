@@ -503,9 +503,7 @@ Partial Public Class frmDocumento
     Private Function CaricaNumeroDDT(intAnno As Integer) As String
 
         frmMain.cmdLeggiUltimoDDTAttrezzatureperAnno.Parameters("@Anno").Value = intAnno
-        Dim strDDT As String = frmMain.cmdLeggiUltimoDDTAttrezzatureperAnno.ExecuteScalar
-
-        Return strDDT
+        Return frmMain.cmdLeggiUltimoDDTAttrezzatureperAnno.ExecuteScalar
 
     End Function
 
