@@ -90,7 +90,7 @@ Module CommonZalsarex
           row2 = frmMain.cmdLeggiLotto.ExecuteReader()
           Dim b As Boolean = row2.Read
           If Not b And CStr(row("RifOrdineCliente")) = "" Then
-            strTesto &= CStr(Space(60)) & "NN"
+            strTesto &= Space(60) & "NN"
           Else
             If CStr(row("RifOrdineCliente")) = "" Then
               strTesto &= ("Lot: " & If(row2("Lotto") Is DBNull.Value, "", CStr(row2("Lotto"))) & " Scad:" & If(row2("DataScad") Is DBNull.Value, "", " " & CDate(row2("DataScad")).ToString("MM/yyyy"))).PadRight(30, " "c).Substring(0, 30) & Space(30)
@@ -120,7 +120,7 @@ Module CommonZalsarex
           Try
             Shell(My.Settings.EsecuzioneImportGestionale.Replace("?", strNomeFile & ".txt"), AppWinStyle.NormalFocus, False)
           Catch ex As Exception
-            MessageBox.Show(ex.Message.ToString())
+            MessageBox.Show(ex.Message)
           End Try
         End If
         If lst.Count > 1 Then Threading.Thread.Sleep(2000)
