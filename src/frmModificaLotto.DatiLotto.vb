@@ -55,7 +55,7 @@ Partial Public Class frmModificaLotto
             frmMain.cmdModificaLotto.Parameters("@Lotto").Value = txtLotto.Text
             frmMain.cmdModificaLotto.Parameters("@CodArt").Value = CInt(cmbArticolo.SelectedValue)
             ' An empty recipe id is saved as NULL, which marks a batch without a recipe.
-            If CStr(txtIDRicetta.Text) = "" Then
+            If txtIDRicetta.Text = "" Then
                 frmMain.cmdModificaLotto.Parameters("@IDRicetta").Value = DBNull.Value
             Else
                 frmMain.cmdModificaLotto.Parameters("@IDRicetta").Value = CInt(txtIDRicetta.Text)
@@ -275,7 +275,7 @@ Partial Public Class frmModificaLotto
             frmSceltaLotto.avvia(intIDArticolo, False, frmScegliLotto.TipoVisualizzazioneGrigliaSceltaLotto.Altro, True)
 
             ' An empty code means the picker was closed without choosing a batch.
-            If CStr(frmSceltaLotto.CodiceLotto) <> "" Then
+            If frmSceltaLotto.CodiceLotto <> "" Then
                 Try
                     AssociaLottoDiOrigine(frmSceltaLotto.IDLotto)
                 Catch ex As Exception
@@ -289,7 +289,7 @@ Partial Public Class frmModificaLotto
 
     Private Sub CaricaGriglia()
         ' Without a loaded batch id there is nothing to show, so the grid stays unbound.
-        If CStr(txtIDLotto.Text) <> "" Then
+        If txtIDLotto.Text <> "" Then
             Dim da As New dbZalsarexTableAdapters.GetTotaliLottiConRicettaTableAdapter
             Dim da2 As New dbZalsarexTableAdapters.DesvarTableAdapter
             Dim daFornitore As New dbZalsarexTableAdapters.ClienteTableAdapter
@@ -340,7 +340,7 @@ Partial Public Class frmModificaLotto
     End Sub
 
     Private Sub CaricaDescrizioneRicetta()
-        If CStr(txtIDRicetta.Text) <> "" Then
+        If txtIDRicetta.Text <> "" Then
             Dim daRicetta As New dbZalsarexTableAdapters.RicettaTableAdapter
             ' Reads every recipe and filters in memory. An id with no matching recipe leaves the
             ' description fields unchanged.
