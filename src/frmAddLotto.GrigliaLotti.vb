@@ -95,7 +95,7 @@ Partial Public Class frmAddLotto
 
         grdLotto.RootTable.Columns("IDFornitore").DropDown = grdLotto.DropDowns("Fornitori")
         grdLotto.RootTable.Columns("IDFornitore").FilterEditType = FilterEditType.Combo
-        grdLotto.RootTable.RowHeight = 36
+        grdLotto.RootTable.RowHeight = frmMain.ALTEZZA_RIGA_MINIMA
         ' Only the first row in DataScad order is marked for highlighting.
         If grdLotto.RowCount > 0 Then
             grdLotto.MoveFirst()
@@ -226,7 +226,7 @@ Partial Public Class frmAddLotto
             frmMain.logger.Error("Errore nella cancellazione del lotto di provenienza", ex)
             ' Errors are shown here and not rethrown, so the caller reloads the grid even after a
             ' failure.
-            MsgBox("Errore nella cancellazione del lotto di provenienza." & ex.Message, 16, "Errore")
+            MsgBox("Errore nella cancellazione del lotto di provenienza." & ex.Message, MsgBoxStyle.Critical, "Errore")
         Finally
             Try
                 frmMain.MDBConnection.Close()
@@ -252,7 +252,7 @@ Partial Public Class frmAddLotto
     ''' pnlLotti 70% of the shared width.
     ''' </summary>
     Private Sub pnlLotti_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles grdTrasformazioni.GotFocus
-        If frmMain.CFG_strTipoInstallazione = "TABLET" Then
+        If frmMain.CFG_strTipoInstallazione = frmMain.TIPOINSTALLAZIONE_TABLET Then
             Call ImpostaPannelli(70, 30)
             grdLotto.AutoSizeColumns()
         End If
@@ -263,7 +263,7 @@ Partial Public Class frmAddLotto
     ''' of the shared width.
     ''' </summary>
     Private Sub pnlLottiIn_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles grdLotto.GotFocus
-        If frmMain.CFG_strTipoInstallazione = "TABLET" Then
+        If frmMain.CFG_strTipoInstallazione = frmMain.TIPOINSTALLAZIONE_TABLET Then
             Call ImpostaPannelli(30, 70)
             grdLotto.AutoSizeColumns()
         End If
@@ -530,7 +530,7 @@ Partial Public Class frmAddLotto
         Catch ex As Exception
             frmMain.logger.Error("Errore nella gestione per la creazione del lotto successivo", ex)
             ' Errors are shown here and not rethrown.
-            MsgBox("Errore nella gestione per la creazione del lotto successivo." & ex.Message, 16, "Errore")
+            MsgBox("Errore nella gestione per la creazione del lotto successivo." & ex.Message, MsgBoxStyle.Critical, "Errore")
             ReturnValue = -1
 
         Finally
