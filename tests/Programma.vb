@@ -27,6 +27,12 @@ Public Module Programma
         uiThread.IsBackground = True
         uiThread.Start()
         If Not pronto.WaitOne(60000) Then Throw New TimeoutException("frmMain non si è aperto")
+        ' Before xunit unloads the test domain the program's loop ends and closes its windows, so
+        ' no window is still painting while the domain's threads are aborted.
+        AddHandler AppDomain.CurrentDomain.DomainUnload, Sub()
+                                                             Main.BeginInvoke(New Action(AddressOf Application.ExitThread))
+                                                             uiThread.Join(10000)
+                                                         End Sub
     End Sub
 
     ''' <summary>
