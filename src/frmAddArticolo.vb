@@ -127,18 +127,16 @@ Public Class frmAddArticolo
 
         ' Eseguo comando
 
-        Dim trans As System.Data.IDbTransaction = Nothing
-
         Try
 
             ' CDec throws on empty or non-numeric text. pulisciCampi puts 0 here so the default
             ' converts.
             frmMain.cmdInserisciArticoli.Parameters("@Volume").Value = CDec(txtVolume.Text)
 
-            trans = frmMain.MDBConnection.BeginTransaction()
-            frmMain.cmdInserisciArticoli.Transaction = trans
-            frmMain.cmdCreaListinoBase.Transaction = trans
-            frmMain.cmdSistemaListinoBase.Transaction = trans
+            frmMain.TransactionReadCommitted = frmMain.MDBConnection.BeginTransaction(IsolationLevel.ReadCommitted)
+            frmMain.cmdInserisciArticoli.Transaction = frmMain.TransactionReadCommitted
+            frmMain.cmdCreaListinoBase.Transaction = frmMain.TransactionReadCommitted
+            frmMain.cmdSistemaListinoBase.Transaction = frmMain.TransactionReadCommitted
 
             ' The article row is inserted first, then both price-list commands run with the same
             ' code. A failure in any command rolls back the rows already written.
@@ -150,11 +148,15 @@ Public Class frmAddArticolo
             frmMain.cmdSistemaListinoBase.Parameters("@CodiceArticolo").Value = txtCodice.Text
             frmMain.cmdSistemaListinoBase.ExecuteNonQuery()
 
-            trans.Commit()
+            frmMain.TransactionReadCommitted.Commit()
 
         Catch ex As Exception
 
-            If trans IsNot Nothing Then trans.Rollback()
+            ' A failure before BeginTransaction leaves no transaction of this save to roll back.
+            Try
+                frmMain.TransactionReadCommitted.Rollback()
+            Catch
+            End Try
 
             ' On failure the form stays open with the user's entries, so they can be corrected and
             ' confirmed again. The connection is closed here because the Close after the Try is
@@ -162,12 +164,6 @@ Public Class frmAddArticolo
             MsgBox("Modifica i campi: alcuni non sono corretti: " + ex.Message)
             frmMain.MDBConnection.Close()
             Exit Sub
-
-        Finally
-
-            frmMain.cmdInserisciArticoli.Transaction = Nothing
-            frmMain.cmdCreaListinoBase.Transaction = Nothing
-            frmMain.cmdSistemaListinoBase.Transaction = Nothing
 
         End Try
 

@@ -115,11 +115,10 @@ Public Class frmNomeListini
                 'Il codice è valido. Può continuare.
 
                 frmMain.MDBConnection.Open()
-                Dim mTrans As SqlClient.SqlTransaction = Nothing
                 Try
-                    mTrans = frmMain.MDBConnection.BeginTransaction()
-                    frmMain.cmdAggiungiNomeListino.Transaction = mTrans
-                    frmMain.cmdCopiaListino.Transaction = mTrans
+                    frmMain.TransactionReadCommitted = frmMain.MDBConnection.BeginTransaction(IsolationLevel.ReadCommitted)
+                    frmMain.cmdAggiungiNomeListino.Transaction = frmMain.TransactionReadCommitted
+                    frmMain.cmdCopiaListino.Transaction = frmMain.TransactionReadCommitted
 
                     'Ora inserisco il nome del nuovo listino
                     frmMain.cmdAggiungiNomeListino.Parameters("@Codice").Value = mRichiedi.CodiceListino
@@ -134,14 +133,12 @@ Public Class frmNomeListini
                     frmMain.cmdCopiaListino.Parameters("@VecchioCodice").Value = mCodice
                     frmMain.cmdCopiaListino.ExecuteNonQuery()
 
-                    mTrans.Commit()
+                    frmMain.TransactionReadCommitted.Commit()
                 Catch
-                    If mTrans IsNot Nothing Then mTrans.Rollback()
                     Cursor = Cursors.Default
+                    frmMain.TransactionReadCommitted.Rollback()
                     Throw
                 Finally
-                    frmMain.cmdAggiungiNomeListino.Transaction = Nothing
-                    frmMain.cmdCopiaListino.Transaction = Nothing
                     frmMain.MDBConnection.Close()
                 End Try
 
