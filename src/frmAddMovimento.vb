@@ -186,7 +186,7 @@ Public Class frmAddMovimento
         If frmSL.CodiceLotto Is Nothing Then
             txtLotto.Text = ""
             txtIDLotto.Text = ""
-            txtNoteLotto.Value = Nothing
+            txtNoteLotto.IsNullDate = True
         Else
             txtLotto.Text = frmSL.CodiceLotto
             txtNoteLotto.Value = frmSL.DataScadenza
