@@ -401,7 +401,7 @@ Partial Public Class frmModificaLotto
     frmMain.MDBConnection.Open()
     Try
       ImpostaCodificaArticolo(strCodiceGestionale)
-      txtLotto.Text = getCodiceLotto(txtCodifica.Text, dtaProduzione.Value)
+      txtLotto.Text = frmMain.getCodiceLotto(txtCodifica.Text, dtaProduzione.Value, txtPrefissoLotto.Text)
     Finally
       frmMain.MDBConnection.Close()
     End Try

@@ -153,6 +153,13 @@ Public Class LottiTest
         Assert.Null(Clic(m.btnConferma))
         Assert.Equal(25D, CDec(Valore("SELECT Qta FROM Lotto WHERE ID = @p0", id)))
         Assert.Equal(16404, CInt(Valore("SELECT CodArt FROM Lotto WHERE ID = @p0", id)))
+        ' Without its recipe, the article typed gives the lot its code: for code "1", the date.
+        UI(Sub()
+               m.chkLottoSenzaRicetta.Checked = True
+               m.txtGestionale.Text = "L-SL4"
+               Tasto(m.txtGestionale, Keys.Enter)
+           End Sub)
+        Assert.Equal(UI(Function() m.txtPrefissoLotto.Text & m.dtaProduzione.Value.ToString("dd.MM.yy")), UI(Function() m.txtLotto.Text))
         UI(Sub() m.Close())
         ChiudiLista()
     End Sub
