@@ -787,7 +787,7 @@ Public Class frmListino
         Else
             txtIDListinoRif.Text = ""
             txtListinoRif.Text = ""
-            chkAttivaFascia2.Checked = True
+            chkListinoStandard.Checked = True
         End If
 
     End Sub

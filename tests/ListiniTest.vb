@@ -50,6 +50,12 @@ Public Class ListiniTest
                scelta.btnOK.PerformClick()
            End Sub)
         Finito(s)
+        ' the reference picker closed without a choice leaves the article's own rules, band 2 off
+        Dim n = Avvia(Sub() f.cmbCercaListinoRif.PerformClick())
+        Dim nessuno = Attendi(Of frmScegliListino)()
+        UI(Sub() nessuno.btnAnnulla.PerformClick())
+        Finito(n)
+        Assert.True(UI(Function() f.chkListinoStandard.Checked And Not f.chkAttivaFascia2.Checked))
         UI(Sub()
                f.chkListinoStandard.Checked = True
                f.txtPrezzo1.Text = "3"
@@ -63,6 +69,7 @@ Public Class ListiniTest
         Assert.Equal("9,0000|-10,0000|0,5000|8,0000|0,0000|0,0000|-1|12,0000", Riga(codice, pane))
         Assert.Equal("0", CStr(Valore("SELECT ListinoRif FROM Listino WHERE Codice=@p0 AND CodiceArticolo=@p1", codice, focaccia)))
         Assert.Equal(3D, CDec(Valore("SELECT Prezzo1 FROM Listino WHERE Codice=@p0 AND CodiceArticolo=@p1", codice, grissini)))
+        Assert.Equal(0, CInt(Valore("SELECT AttivaFascia2 FROM Listino WHERE Codice=@p0 AND CodiceArticolo=@p1", codice, grissini)))
         UI(Sub() schermo.Close())
     End Sub
 
