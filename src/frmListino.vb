@@ -298,8 +298,9 @@ Public Class frmListino
                 chkListinoStandard.Checked = True
             Else
                 ' Checking this option clears txtListinoRif and txtIDListinoRif through its
-                ' CheckedChanged handler, so the name is written after it.
+                ' CheckedChanged handler, so the id and the name are written after it.
                 chkListinoRif.Checked = True
+                txtIDListinoRif.Text = reader.Item("ListinoRif")
                 'leggo anche il nome del listino di riferimento
                 frmMain.cmdLeggiNomeListino.Parameters("@Codice").Value = CInt(reader.Item("ListinoRif"))
                 ' This runs while reader is still open on the same connection, which needs

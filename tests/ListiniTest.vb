@@ -42,6 +42,9 @@ Public Class ListiniTest
         Cerca(f, "80" & focaccia)
         ScegliListino(Sub() f.cmbCercaListinoRif.PerformClick(), 0)
         Clicca(f.btnAggiungi)
+        ' loaded again and confirmed as it is, the row keeps its reference
+        Cerca(f, "80" & focaccia)
+        Clicca(f.btnConfermaModifica)
         ' with frmScegliArticolo
         Dim s = Avvia(Sub() f.cmdCercaArticolo.PerformClick())
         Dim scelta = Attendi(Of frmScegliArticolo)()
