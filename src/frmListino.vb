@@ -140,6 +140,7 @@ Public Class frmListino
         ' skip it.
         If nomeListinoCreato = False Then
             aggiungiNomeListino()
+            If nomeListinoCreato = False Then Exit Sub
         End If
 
         If txtPrezzo1.Text = "" And txtIDListinoRif.Text = "" Then

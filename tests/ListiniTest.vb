@@ -77,6 +77,32 @@ Public Class ListiniTest
     End Sub
 
     <Fact>
+    Public Sub NuovoListinoColCodiceGiaUsatoNonScriveRighe()
+        ' another workstation already wrote a list under the code the counter hands out next
+        Dim preso = CInt(Valore("SELECT CodiceCliente FROM Progressivo WHERE Codice=1")) + 1
+        Valore("INSERT INTO NomeListino VALUES (@p0, 'Altra postazione')", preso)
+        Dim pane = NuovoArticolo(10, 6)
+        Dim schermo = ApriListini()
+        Dim r = Avvia(Sub() schermo.btnNuovo.PerformClick())
+        Dim f = Attendi(Of frmListino)()
+        UI(Sub() f.txtNomeListino.Text = "Nuovo " & preso)
+        Cerca(f, "LT" & pane)
+        UI(Sub()
+               f.chkListinoStandard.Checked = True
+               f.txtPrezzo1.Text = "9"
+           End Sub)
+        Dim a = Avvia(Sub() f.btnAggiungi.PerformClick())
+        Assert.Equal("Modifica i campi: alcuni non sono corretti", ChiudiMessaggio())
+        Finito(a)
+        Assert.Null(MessaggioAperto())
+        UI(Sub() f.btnAnnulla.PerformClick())
+        Finito(r)
+        Assert.Equal("Altra postazione", Valore("SELECT NomeListino FROM NomeListino WHERE Codice=@p0", preso))
+        Assert.Equal(0, CInt(Valore("SELECT COUNT(*) FROM Listino WHERE Codice=@p0", preso)))
+        UI(Sub() schermo.Close())
+    End Sub
+
+    <Fact>
     Public Sub ModificaECancellaRigheDelListinoAutomatico()
         ' The automatic list is the one of My.Settings.CodiceListinoAutomatico (927 by default).
         Dim automatico = CInt(UI(Function() Global.Zalsarex.My.Settings.CodiceListinoAutomatico))
