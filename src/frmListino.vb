@@ -140,6 +140,7 @@ Public Class frmListino
         ' skip it.
         If nomeListinoCreato = False Then
             aggiungiNomeListino()
+            If nomeListinoCreato = False Then Exit Sub
         End If
 
         If txtPrezzo1.Text = "" And txtIDListinoRif.Text = "" Then
@@ -298,8 +299,9 @@ Public Class frmListino
                 chkListinoStandard.Checked = True
             Else
                 ' Checking this option clears txtListinoRif and txtIDListinoRif through its
-                ' CheckedChanged handler, so the name is written after it.
+                ' CheckedChanged handler, so the id and the name are written after it.
                 chkListinoRif.Checked = True
+                txtIDListinoRif.Text = reader.Item("ListinoRif")
                 'leggo anche il nome del listino di riferimento
                 frmMain.cmdLeggiNomeListino.Parameters("@Codice").Value = CInt(reader.Item("ListinoRif"))
                 ' This runs while reader is still open on the same connection, which needs
@@ -787,7 +789,7 @@ Public Class frmListino
         Else
             txtIDListinoRif.Text = ""
             txtListinoRif.Text = ""
-            chkAttivaFascia2.Checked = True
+            chkListinoStandard.Checked = True
         End If
 
     End Sub

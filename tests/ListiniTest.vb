@@ -42,6 +42,9 @@ Public Class ListiniTest
         Cerca(f, "80" & focaccia)
         ScegliListino(Sub() f.cmbCercaListinoRif.PerformClick(), 0)
         Clicca(f.btnAggiungi)
+        ' loaded again and confirmed as it is, the row keeps its reference
+        Cerca(f, "80" & focaccia)
+        Clicca(f.btnConfermaModifica)
         ' with frmScegliArticolo
         Dim s = Avvia(Sub() f.cmdCercaArticolo.PerformClick())
         Dim scelta = Attendi(Of frmScegliArticolo)()
@@ -50,6 +53,12 @@ Public Class ListiniTest
                scelta.btnOK.PerformClick()
            End Sub)
         Finito(s)
+        ' the reference picker closed without a choice leaves the article's own rules, band 2 off
+        Dim n = Avvia(Sub() f.cmbCercaListinoRif.PerformClick())
+        Dim nessuno = Attendi(Of frmScegliListino)()
+        UI(Sub() nessuno.btnAnnulla.PerformClick())
+        Finito(n)
+        Assert.True(UI(Function() f.chkListinoStandard.Checked And Not f.chkAttivaFascia2.Checked))
         UI(Sub()
                f.chkListinoStandard.Checked = True
                f.txtPrezzo1.Text = "3"
@@ -63,6 +72,33 @@ Public Class ListiniTest
         Assert.Equal("9,0000|-10,0000|0,5000|8,0000|0,0000|0,0000|-1|12,0000", Riga(codice, pane))
         Assert.Equal("0", CStr(Valore("SELECT ListinoRif FROM Listino WHERE Codice=@p0 AND CodiceArticolo=@p1", codice, focaccia)))
         Assert.Equal(3D, CDec(Valore("SELECT Prezzo1 FROM Listino WHERE Codice=@p0 AND CodiceArticolo=@p1", codice, grissini)))
+        Assert.Equal(0, CInt(Valore("SELECT AttivaFascia2 FROM Listino WHERE Codice=@p0 AND CodiceArticolo=@p1", codice, grissini)))
+        UI(Sub() schermo.Close())
+    End Sub
+
+    <Fact>
+    Public Sub NuovoListinoColCodiceGiaUsatoNonScriveRighe()
+        ' another workstation already wrote a list under the code the counter hands out next
+        Dim preso = CInt(Valore("SELECT CodiceCliente FROM Progressivo WHERE Codice=1")) + 1
+        Valore("INSERT INTO NomeListino VALUES (@p0, 'Altra postazione')", preso)
+        Dim pane = NuovoArticolo(10, 6)
+        Dim schermo = ApriListini()
+        Dim r = Avvia(Sub() schermo.btnNuovo.PerformClick())
+        Dim f = Attendi(Of frmListino)()
+        UI(Sub() f.txtNomeListino.Text = "Nuovo " & preso)
+        Cerca(f, "LT" & pane)
+        UI(Sub()
+               f.chkListinoStandard.Checked = True
+               f.txtPrezzo1.Text = "9"
+           End Sub)
+        Dim a = Avvia(Sub() f.btnAggiungi.PerformClick())
+        Assert.Equal("Modifica i campi: alcuni non sono corretti", ChiudiMessaggio())
+        Finito(a)
+        Assert.Null(MessaggioAperto())
+        UI(Sub() f.btnAnnulla.PerformClick())
+        Finito(r)
+        Assert.Equal("Altra postazione", Valore("SELECT NomeListino FROM NomeListino WHERE Codice=@p0", preso))
+        Assert.Equal(0, CInt(Valore("SELECT COUNT(*) FROM Listino WHERE Codice=@p0", preso)))
         UI(Sub() schermo.Close())
     End Sub
 
