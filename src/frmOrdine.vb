@@ -287,8 +287,8 @@ Public Class frmOrdine
                 txtQuantitaConsegnata.Text = Replace(txtQuantitaConsegnata.Text, ".", ",")
                 frmMain.cmdInserisciMovimentoOrdine.Parameters("@QuantitaConsegnata").Value = txtQuantitaConsegnata.Text
             End If
-            frmMain.cmdInserisciMovimentoOrdine.Parameters("@Prezzo").Value = CDec(txtPrezzo.Text)
             Try
+                frmMain.cmdInserisciMovimentoOrdine.Parameters("@Prezzo").Value = CDec(txtPrezzo.Text)
                 frmMain.cmdInserisciMovimentoOrdine.ExecuteNonQuery()
             Catch ex As Exception
                 MsgBox(ex.Message)
