@@ -225,39 +225,51 @@ Public Class frmOrdine
             End If
             
             frmMain.MDBConnectionAssociaOrdine.Open()
-            ' Start a local transaction at the SQL Server's default isolation level (ReadCommitted)
-            frmMain.TransactionReadCommitted = frmMain.MDBConnectionAssociaOrdine.BeginTransaction(IsolationLevel.ReadCommitted)
-            ' Enlist the command in the current transaction
-            frmMain.cmdModificaMovimentoOrdinePerCodiceArticolo.Transaction = frmMain.TransactionReadCommitted
-            If quantita = "" Then
-                frmMain.cmdModificaMovimentoOrdinePerCodiceArticolo.Parameters("@Quantita").Value = txtQuantita.Text
-            Else
-                ' The typed quantity is added to the stored one. For example, 10 already ordered
-                ' plus 2,5 typed stores 12,5. The sum is computed as Single.
-                frmMain.cmdModificaMovimentoOrdinePerCodiceArticolo.Parameters("@Quantita").Value = CSng(quantita) + CSng(txtQuantita.Text)
-            End If
-            'END QUANTITY
-            If txtQuantitaConsegnata.Text = "" Then
-                If quantitaConsegnata = "" Then
-                    frmMain.cmdModificaMovimentoOrdinePerCodiceArticolo.Parameters("@QuantitaConsegnata").Value = 0
+            Try
+                ' Start a local transaction at the SQL Server's default isolation level (ReadCommitted)
+                frmMain.TransactionReadCommitted = frmMain.MDBConnectionAssociaOrdine.BeginTransaction(IsolationLevel.ReadCommitted)
+                ' Enlist the command in the current transaction
+                frmMain.cmdModificaMovimentoOrdinePerCodiceArticolo.Transaction = frmMain.TransactionReadCommitted
+                If quantita = "" Then
+                    frmMain.cmdModificaMovimentoOrdinePerCodiceArticolo.Parameters("@Quantita").Value = txtQuantita.Text
                 Else
-                    frmMain.cmdModificaMovimentoOrdinePerCodiceArticolo.Parameters("@QuantitaConsegnata").Value = quantitaConsegnata
+                    ' The typed quantity is added to the stored one. For example, 10 already ordered
+                    ' plus 2,5 typed stores 12,5. The sum is computed as Single.
+                    frmMain.cmdModificaMovimentoOrdinePerCodiceArticolo.Parameters("@Quantita").Value = CSng(quantita) + CSng(txtQuantita.Text)
+                End If
+                'END QUANTITY
+                If txtQuantitaConsegnata.Text = "" Then
+                    If quantitaConsegnata = "" Then
+                        frmMain.cmdModificaMovimentoOrdinePerCodiceArticolo.Parameters("@QuantitaConsegnata").Value = 0
+                    Else
+                        frmMain.cmdModificaMovimentoOrdinePerCodiceArticolo.Parameters("@QuantitaConsegnata").Value = quantitaConsegnata
+                    End If
+
+                Else
+                    txtQuantitaConsegnata.Text = Replace(txtQuantitaConsegnata.Text, ".", ",")
+                    frmMain.cmdModificaMovimentoOrdinePerCodiceArticolo.Parameters("@QuantitaConsegnata").Value = txtQuantitaConsegnata.Text
                 End If
 
-            Else
-                txtQuantitaConsegnata.Text = Replace(txtQuantitaConsegnata.Text, ".", ",")
-                frmMain.cmdModificaMovimentoOrdinePerCodiceArticolo.Parameters("@QuantitaConsegnata").Value = txtQuantitaConsegnata.Text
-            End If
-
-            'END QUANTITY CONSEGNATA
-            ' DEVO SOMMARE LA QTA E USO IL PREZZO VECCHIO
-            frmMain.cmdModificaMovimentoOrdinePerCodiceArticolo.Parameters("@Prezzo").Value = prezzo
-            frmMain.cmdModificaMovimentoOrdinePerCodiceArticolo.Parameters("@CodiceHeaderOrdine").Value = CodiceOrdine
-            frmMain.cmdModificaMovimentoOrdinePerCodiceArticolo.Parameters("@CodiceArticolo").Value = txtCodice.Text
-            ' This updates by order and article code. btnConfermaModifica_Click updates by
-            ' movement code instead.
-            frmMain.cmdModificaMovimentoOrdinePerCodiceArticolo.ExecuteNonQuery()
-            frmMain.TransactionReadCommitted.Commit()
+                'END QUANTITY CONSEGNATA
+                ' DEVO SOMMARE LA QTA E USO IL PREZZO VECCHIO
+                frmMain.cmdModificaMovimentoOrdinePerCodiceArticolo.Parameters("@Prezzo").Value = prezzo
+                frmMain.cmdModificaMovimentoOrdinePerCodiceArticolo.Parameters("@CodiceHeaderOrdine").Value = CodiceOrdine
+                frmMain.cmdModificaMovimentoOrdinePerCodiceArticolo.Parameters("@CodiceArticolo").Value = txtCodice.Text
+                ' This updates by order and article code. btnConfermaModifica_Click updates by
+                ' movement code instead.
+                frmMain.cmdModificaMovimentoOrdinePerCodiceArticolo.ExecuteNonQuery()
+                frmMain.TransactionReadCommitted.Commit()
+            Catch ex As Exception
+                ' Rollback can itself throw, for example when the failure broke the connection.
+                Try
+                    frmMain.TransactionReadCommitted.Rollback()
+                Catch
+                End Try
+                MsgBox(ex.Message)
+                MsgBox("Modifica i campi: alcuni non sono corretti")
+                frmMain.MDBConnectionAssociaOrdine.Close()
+                Exit Sub
+            End Try
             frmMain.MDBConnectionAssociaOrdine.Close()
 
             ' AGGIORNO DATAGRID ovvero leggo
