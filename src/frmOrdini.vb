@@ -402,6 +402,8 @@ Public Class frmOrdini
                    "Impossibile contattare il web server." & vbCrLf &
                    strLog & vbCrLf &
                    If(ex.InnerException IsNot Nothing, ex.InnerException.Message, ex.Message), MsgBoxStyle.Critical)
+            frmMain.MDBConnection.Close()
+            frmMain.MDBConnectionAssociaOrdine.Close()
         End Try
     End Sub
     ''' <summary>
