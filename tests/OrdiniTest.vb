@@ -207,6 +207,52 @@ Public Class OrdiniTest
         UI(Sub() elenco.Close())
     End Sub
 
+    ' A line with no price, or a quantity that is not a number added to a line already in the
+    ' order, is refused with a message; the next line is then added as usual.
+    <Fact>
+    Public Sub RigaSenzaPrezzoOQuantitaNonNumerica()
+        Cliente(9221, "Bar Campi")
+        Articolo(9221, "RC-A", 2D, 1, 0D, 0)
+        Premi("btnOrdini")
+        Dim elenco = Attendi(Of frmOrdini)()
+        Dim nuovo = Avvia(Sub() elenco.btnNuovo.PerformClick())
+        Dim o = Attendi(Of frmOrdine)()
+        Dim codice = UI(Function() CInt(o.txtCodiceOrdine.Text))
+        UI(Sub()
+               o.cmbCodiceCliente.SelectedValue = 9221
+               o.txtCodiceGenerale.Text = "RC-A"
+               Tasto(o.txtCodiceGenerale, ChrW(13))
+               o.txtQuantita.Text = "2"
+               o.txtPrezzo.Text = ""
+           End Sub)
+        Dim senzaPrezzo = Avvia(Sub() o.btnAggiungi.PerformClick())
+        ChiudiMessaggio()
+        Assert.Contains("Modifica i campi", ChiudiMessaggio())
+        Finito(senzaPrezzo)
+        UI(Sub()
+               o.txtPrezzo.Text = "2"
+               o.btnAggiungi.PerformClick()
+               o.txtCodiceGenerale.Text = "RC-A"
+               Tasto(o.txtCodiceGenerale, ChrW(13))
+               o.txtQuantita.Text = "1 pz"
+           End Sub)
+        Dim somma = Avvia(Sub() o.btnAggiungi.PerformClick())
+        Assert.Contains("gia in ordine", Rispondi(DialogResult.Yes))
+        ChiudiMessaggio()
+        Assert.Contains("Modifica i campi", ChiudiMessaggio())
+        Finito(somma)
+        somma = Avvia(Sub()
+                          o.txtQuantita.Text = "1"
+                          o.btnAggiungi.PerformClick()
+                      End Sub)
+        Assert.Contains("gia in ordine", Rispondi(DialogResult.Yes))
+        Finito(somma)
+        Assert.Equal(3.0, CDbl(Valore("SELECT Quantita FROM MovimentoOrdine WHERE CodiceHeaderOrdine = @p0 AND CodiceArticolo = 9221", codice)))
+        UI(Sub() o.btnAnnulla.PerformClick())
+        Finito(nuovo)
+        UI(Sub() elenco.Close())
+    End Sub
+
     ' 3. Modify an order: its header, a line changed, a line removed.
     <Fact>
     Public Sub ModificaOrdine()
