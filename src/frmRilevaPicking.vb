@@ -373,17 +373,19 @@ Public Class frmRilevaPicking
 			End If
 			Try
 				frmMain.cmdInserisciMovimentoDocumento.ExecuteNonQuery()
-				frmMain.MDBConnectionInsMovDoc.Close()
 			Catch ex As Exception
+				MsgBox("Riga non inserita nel documento: " & rdr("BarCode") & " " & rdr("Descrizione") + vbNewLine + ex.Message, MsgBoxStyle.Critical, "Errore")
 				logger.Error("Errore nella sistemazione delle Qta del Lotto", ex)
+			Finally
+				frmMain.MDBConnectionInsMovDoc.Close()
 			End Try
 		Loop
 		' The reader must be closed before the delete below can run on the same connection.
 		rdr.Close()
 		frmMain.cmdCancellaPickingCliente.Parameters("@IDCliente").Value = CodPickCli
 		frmMain.cmdCancellaPickingCliente.Parameters("@IDTerminale").Value = Term
-		' Every picking row of this customer and terminal is deleted only after the loop has
-		' copied them all into the document.
+		' Every picking row of this customer and terminal is deleted only after the loop, also one
+		' whose insert failed: righePicking still holds it for the document's "Ricarica righe Picking".
 		frmMain.cmdCancellaPickingCliente.ExecuteNonQuery()
 		frmMain.MDBConnection.Close()
 		caricaDataPicking()

@@ -185,6 +185,41 @@ Public Class PickingTest
             Chiudi(p)
         End Try
     End Sub
+
+    <Fact>
+    Public Sub RigaRifiutataDalDatabaseSegnalataPoiRiportataNelPicking()
+        Dim cliente = RigaCliente("PK-M", "Movimento Cliente")
+        RigaArticolo("PK-M1", "8009000000080", 2D)
+        Sessione("M1", "181-BL", "8009000000080", 1, "")
+        Sessione("M1", "181-BL", "8009000000080", 2, "")
+        ' A movement of an older document already has the code the counter gives the second row.
+        Dim vecchio = UI(Function() CInt(Main.assegnaProgressivo("CodiceDocumento")))
+        Valore("INSERT INTO HeaderDocumento (Codice, CodiceCliente, TipoDocumento, Data, Note, NoteStampa, InfoPicking, Colli, DataTrasporto) VALUES (@p0, @p1, 'BL', NOW(), '', '', '', 0, NOW())", vecchio, cliente)
+        Valore("INSERT INTO MovimentoDocumento (Codice, CodiceHeaderDocumento, Quantita, Prezzo) SELECT CodiceMovimentoDocumento + 2, @p0, 1, 0 FROM Progressivo WHERE Codice = 1", vecchio)
+        Dim p = ApriPicking()
+        Try
+            ScegliSessione(p, "M1", "181-BL")
+            UI(Sub() p.cmbClienti.SelectedValue = cliente)
+            Dim r = Avvia(Sub() p.btnCreaDocumento.PerformClick())
+            ' The user is told which row is missing; the document opens with the other one.
+            Assert.StartsWith("Riga non inserita nel documento: 8009000000080 Articolo PK-M1", ChiudiMessaggio())
+            Dim d = Attendi(Of frmDocumento)()
+            Assert.Equal("1", Valore("SELECT GROUP_CONCAT(m.Quantita) FROM HeaderDocumento h JOIN MovimentoDocumento m ON m.CodiceHeaderDocumento=h.Codice WHERE h.InfoPicking=@p0", "Dev: M1 - Rif: 181-BL"))
+            ' "Ricarica righe Picking" puts both rows back, and the next document has them both.
+            UI(Sub() d.btnRicaricaPicking.PerformClick())
+            Finito(r)
+            Assert.Equal(2L, RighePicking("M1", "181-BL"))
+            ScegliSessione(p, "M1", "181-BL")
+            UI(Sub() p.cmbClienti.SelectedValue = cliente)
+            r = Avvia(Sub() p.btnCreaDocumento.PerformClick())
+            d = Attendi(Of frmDocumento)()
+            Assert.Equal("1;2", Valore("SELECT GROUP_CONCAT(m.Quantita ORDER BY m.Codice SEPARATOR ';') FROM HeaderDocumento h JOIN MovimentoDocumento m ON m.CodiceHeaderDocumento=h.Codice WHERE h.InfoPicking=@p0", "Dev: M1 - Rif: 181-BL"))
+            UI(Sub() d.btnAnnulla.PerformClick())
+            Finito(r)
+        Finally
+            Chiudi(p)
+        End Try
+    End Sub
 #End Region
 
 #Region "Rules"
