@@ -648,11 +648,16 @@ Public Class frmRilevaPicking
 
 		Dim codiceCliente As String = cliente.CodiceCliente
 		If codiceCliente IsNot Nothing Then
-			frmMain.MDBConnection.Open()
-			frmMain.cmdModificaClientePicking.Parameters("@NuovoCliente").Value = codiceCliente
-			frmMain.cmdModificaClientePicking.Parameters("@VecchioCliente").Value = IDCliente
-			frmMain.cmdModificaClientePicking.ExecuteNonQuery()
-			frmMain.MDBConnection.Close()
+			Try
+				frmMain.MDBConnection.Open()
+				frmMain.cmdModificaClientePicking.Parameters("@NuovoCliente").Value = codiceCliente
+				frmMain.cmdModificaClientePicking.Parameters("@VecchioCliente").Value = IDCliente
+				frmMain.cmdModificaClientePicking.ExecuteNonQuery()
+			Catch ex As Exception
+				MsgBox(ex.Message)
+			Finally
+				frmMain.MDBConnection.Close()
+			End Try
 			caricaDataPicking()
 
 		End If

@@ -145,6 +145,25 @@ Public Class PickingTest
             Finito(r)
             Assert.Equal(0L, RighePicking("C1", "151"))
             Assert.Equal(1L, RighePicking("C1", CStr(cliente)))
+            ' With no session left none is selected: the change fails with a message, and the
+            ' screen still reloads and changes the next session.
+            Valore("DELETE FROM Picking")
+            UI(Sub() p.Button1.PerformClick())
+            r = Avvia(Sub() p.btnCambiaCliente.PerformClick())
+            s = Attendi(Of frmScegliCliente)()
+            Seleziona(s.grdCliente, "Codice", cliente)
+            UI(Sub() s.btnOK.PerformClick())
+            ChiudiMessaggio()
+            Finito(r)
+            Sessione("C1", "152", "8009000000059", 1, "")
+            UI(Sub() p.Button1.PerformClick())
+            ScegliSessione(p, "C1", "152")
+            r = Avvia(Sub() p.btnCambiaCliente.PerformClick())
+            s = Attendi(Of frmScegliCliente)()
+            Seleziona(s.grdCliente, "Codice", cliente)
+            UI(Sub() s.btnOK.PerformClick())
+            Finito(r)
+            Assert.Equal(1L, RighePicking("C1", CStr(cliente)))
         Finally
             Chiudi(p)
         End Try
