@@ -374,7 +374,7 @@ Public Class frmRilevaPicking
 			Try
 				frmMain.cmdInserisciMovimentoDocumento.ExecuteNonQuery()
 			Catch ex As Exception
-				MsgBox("Riga non inserita nel documento: " & rdr("BarCode") & " " & rdr("Descrizione") + vbNewLine + ex.Message, MsgBoxStyle.Critical, "Errore")
+				MsgBox("Riga non inserita nel documento: " & rdr("BarCode") & " " & rdr("Descrizione") & vbNewLine & ex.Message, MsgBoxStyle.Critical, "Errore")
 				logger.Error("Errore nella sistemazione delle Qta del Lotto", ex)
 			Finally
 				frmMain.MDBConnectionInsMovDoc.Close()
