@@ -145,6 +145,25 @@ Public Class PickingTest
             Finito(r)
             Assert.Equal(0L, RighePicking("C1", "151"))
             Assert.Equal(1L, RighePicking("C1", CStr(cliente)))
+            ' With no session left none is selected: the change fails with a message, and the
+            ' screen still reloads and changes the next session.
+            Valore("DELETE FROM Picking")
+            UI(Sub() p.Button1.PerformClick())
+            r = Avvia(Sub() p.btnCambiaCliente.PerformClick())
+            s = Attendi(Of frmScegliCliente)()
+            Seleziona(s.grdCliente, "Codice", cliente)
+            UI(Sub() s.btnOK.PerformClick())
+            ChiudiMessaggio()
+            Finito(r)
+            Sessione("C1", "152", "8009000000059", 1, "")
+            UI(Sub() p.Button1.PerformClick())
+            ScegliSessione(p, "C1", "152")
+            r = Avvia(Sub() p.btnCambiaCliente.PerformClick())
+            s = Attendi(Of frmScegliCliente)()
+            Seleziona(s.grdCliente, "Codice", cliente)
+            UI(Sub() s.btnOK.PerformClick())
+            Finito(r)
+            Assert.Equal(1L, RighePicking("C1", CStr(cliente)))
         Finally
             Chiudi(p)
         End Try
@@ -181,6 +200,41 @@ Public Class PickingTest
             UI(Sub() a.Button2.PerformClick())
             Finito(r)
             Assert.False(UI(Function() a.TimerStampa.Enabled))
+        Finally
+            Chiudi(p)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub RigaRifiutataDalDatabaseSegnalataPoiRiportataNelPicking()
+        Dim cliente = RigaCliente("PK-M", "Movimento Cliente")
+        RigaArticolo("PK-M1", "8009000000080", 2D)
+        Sessione("M1", "181-BL", "8009000000080", 1, "")
+        Sessione("M1", "181-BL", "8009000000080", 2, "")
+        ' A movement of an older document already has the code the counter gives the second row.
+        Dim vecchio = UI(Function() CInt(Main.assegnaProgressivo("CodiceDocumento")))
+        Valore("INSERT INTO HeaderDocumento (Codice, CodiceCliente, TipoDocumento, Data, Note, NoteStampa, InfoPicking, Colli, DataTrasporto) VALUES (@p0, @p1, 'BL', NOW(), '', '', '', 0, NOW())", vecchio, cliente)
+        Valore("INSERT INTO MovimentoDocumento (Codice, CodiceHeaderDocumento, Quantita, Prezzo) SELECT CodiceMovimentoDocumento + 2, @p0, 1, 0 FROM Progressivo WHERE Codice = 1", vecchio)
+        Dim p = ApriPicking()
+        Try
+            ScegliSessione(p, "M1", "181-BL")
+            UI(Sub() p.cmbClienti.SelectedValue = cliente)
+            Dim r = Avvia(Sub() p.btnCreaDocumento.PerformClick())
+            ' The user is told which row is missing; the document opens with the other one.
+            Assert.StartsWith("Riga non inserita nel documento: 8009000000080 Articolo PK-M1", ChiudiMessaggio())
+            Dim d = Attendi(Of frmDocumento)()
+            Assert.Equal("1", Valore("SELECT GROUP_CONCAT(m.Quantita) FROM HeaderDocumento h JOIN MovimentoDocumento m ON m.CodiceHeaderDocumento=h.Codice WHERE h.InfoPicking=@p0", "Dev: M1 - Rif: 181-BL"))
+            ' "Ricarica righe Picking" puts both rows back, and the next document has them both.
+            UI(Sub() d.btnRicaricaPicking.PerformClick())
+            Finito(r)
+            Assert.Equal(2L, RighePicking("M1", "181-BL"))
+            ScegliSessione(p, "M1", "181-BL")
+            UI(Sub() p.cmbClienti.SelectedValue = cliente)
+            r = Avvia(Sub() p.btnCreaDocumento.PerformClick())
+            d = Attendi(Of frmDocumento)()
+            Assert.Equal("1;2", Valore("SELECT GROUP_CONCAT(m.Quantita ORDER BY m.Codice SEPARATOR ';') FROM HeaderDocumento h JOIN MovimentoDocumento m ON m.CodiceHeaderDocumento=h.Codice WHERE h.InfoPicking=@p0", "Dev: M1 - Rif: 181-BL"))
+            UI(Sub() d.btnAnnulla.PerformClick())
+            Finito(r)
         Finally
             Chiudi(p)
         End Try
