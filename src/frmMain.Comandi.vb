@@ -1006,8 +1006,9 @@ Partial Public Class frmMain
         cmdAggiungiLottoMP.Parameters.Add(New SqlParameter("@TipoLavorazione", SqlDbType.NVarChar, 50))
         cmdAggiungiLottoMP.Parameters.Add(New SqlParameter("@Note", SqlDbType.NVarChar, 150))
 
-        ' Returns the most recent identity of Lotto. If that row was deleted, no row comes back.
-        cmdLeggiUltimoIDLotto = New SqlCommand("SELECT ID FROM Lotto WHERE ID = (SELECT IDENT_CURRENT('Lotto'))", MDBConnection)
+        ' Returns the last identity generated on this connection, i.e. the Lotto just inserted on it;
+        ' inserts from other sessions do not change it.
+        cmdLeggiUltimoIDLotto = New SqlCommand("SELECT ID FROM Lotto WHERE ID = @@IDENTITY", MDBConnection)
 
         cmdModificaLotto = New SqlCommand("Update [Lotto] SET [Lotto] = @Lotto, [CodArt] = @CodArt, [IDRicetta] = @IDRicetta, [DataProd] = @DataProd, [DataScad] = @DataScad, [Qta] = @Qta, [FlagEsaurito] = @FlagEsaurito  " & _
             ", [ResaAttesa] = @ResaAttesa, [TipoLavorazione] = @TipoLavorazione, [LavConclusa]=@LavConclusa, [Evento1]=@Evento1, [Evento2]=@Evento2, [Evento3]=@Evento3, [Evento4]=@Evento4 WHERE ID=@IDLotto", MDBConnection)
@@ -1168,8 +1169,9 @@ Partial Public Class frmMain
         cmdCreaRicetta.Parameters.Add(New SqlParameter("@DataIns", SqlDbType.DateTime))
         cmdCreaRicetta.Parameters.Add(New SqlParameter("@UserIns", SqlDbType.NVarChar, 50))
 
-        ' Returns the most recent identity of Ricetta. If that row was deleted, no row comes back.
-        cmdLeggiUtlimoIDRicetta = New SqlCommand("SELECT ID FROM Ricetta WHERE ID = (SELECT IDENT_CURRENT('Ricetta'))", MDBConnection)
+        ' Returns the last identity generated on this connection, i.e. the Ricetta just inserted on
+        ' it; inserts from other sessions do not change it.
+        cmdLeggiUtlimoIDRicetta = New SqlCommand("SELECT ID FROM Ricetta WHERE ID = @@IDENTITY", MDBConnection)
 
         cmdModificaRicetta = New SqlCommand("UPDATE [Ricetta] SET [Descrizione]=@Descrizione ,[Tipologia]=@Tipologia,[Note]=@Note, [IDArticoloProdotto]=@IDArticoloProdotto,GiriStandard=@GiriStandard,ResaAttesa=@ResaAttesa,DurataMesi=@DurataMesi, EtichettaTipo=@EtichettaTipo, Stato=@Stato, Evento1=@Evento1, Evento2=@Evento2, Evento3=@Evento3, Evento4=@Evento4, [DataMod]=@DataMod,[UserMod]=@UserMod " & _
                                             " WHERE ID=@IDRicetta", MDBConnection)
