@@ -181,17 +181,28 @@ Public Class frmRicette
                 'Apro il Database
                 frmMain.MDBConnection.Open()
 
+                ' The detail lines and the recipe are deleted in one ReadCommitted transaction, so
+                ' either both deletions are committed or neither is.
+                frmMain.TransactionReadCommitted = frmMain.MDBConnection.BeginTransaction(IsolationLevel.ReadCommitted)
+                frmMain.cmdEliminaRicettaTuttiiDettagli.Transaction = frmMain.TransactionReadCommitted
+                frmMain.cmdEliminaRicetta.Transaction = frmMain.TransactionReadCommitted
+
                 'Aggiorno i parametri
                 frmMain.cmdEliminaRicettaTuttiiDettagli.Parameters("@IDRicetta").Value = lngIDDocumento
                 frmMain.cmdEliminaRicetta.Parameters("@IDRicetta").Value = lngIDDocumento
 
                 'Eseguo
                 frmMain.cmdEliminaRicettaTuttiiDettagli.ExecuteNonQuery()
-                ' Runs after the detail lines are already deleted, and no transaction spans the
-                ' two commands, so a failure here leaves the recipe without lines.
                 frmMain.cmdEliminaRicetta.ExecuteNonQuery()
+                frmMain.TransactionReadCommitted.Commit()
 
             Catch ex As Exception
+                ' Rollback can itself throw, for example when the failure broke the connection. It
+                ' is wrapped so that the Finally block still closes the connection.
+                Try
+                    frmMain.TransactionReadCommitted.Rollback()
+                Catch
+                End Try
                 MsgBox("Errore nella Cancellazione della ricetta" & vbCrLf & ex.Message, vbExclamation, "Errore")
             Finally
                 Try
