@@ -612,7 +612,7 @@ Public Class frmRicetta
                 ' inserting; the fields were cleared first so values of a previously chosen row do
                 ' not survive.
                 txtIDDettaglio.Text = drRead.Item("ID")
-                If drRead.Item("Note") Is Nothing Then
+                If drRead.Item("Note") Is DBNull.Value Then
                     txtNoteDettaglio.Text = ""
                 Else
                     txtNoteDettaglio.Text = drRead.Item("Note")

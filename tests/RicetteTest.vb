@@ -329,4 +329,25 @@ Public Class RicetteTest
         Finito(r)
         Assert.Equal("RI-POM=2", Ingredienti(id))
     End Sub
+
+    <Fact>
+    Public Sub IngredienteConNotaNullaSiModifica()
+        Dim prodotto = NuovoArticolo("RZ-SUGO", "Sugo nota", "2", "21")
+        Dim pomodoro = NuovoArticolo("RZ-POM", "Pomodoro nota", "1", "11")
+        Dim id = NuovaRicetta("RZ ragu", "2", prodotto, "RZ-POM", pomodoro, "2")
+        ' A line with no note at all (NULL), as the database can hold.
+        Valore("UPDATE RicettaDettaglio SET Note = NULL WHERE IDRicetta = @p0", id)
+        Dim r As IAsyncResult = Nothing
+        Dim ric = ApriRicetta(id, r)
+        ScegliRiga(ric.grdDettaglio, "CodiceGestionale", "RZ-POM")
+        Dim m = Avvia(Sub() ric.cmbModificaDettaglio.PerformClick())
+        If Not m.AsyncWaitHandle.WaitOne(5000) Then Assert.Fail(ChiudiMessaggio())
+        Finito(m)
+        Assert.Equal("RZ-POM|", UI(Function() ric.txtGestionaleDettaglio.Text & "|" & ric.txtNoteDettaglio.Text))
+        ' Saved again: the line is changed, not added.
+        AggiungiIngrediente(ric, "RZ-POM", pomodoro, "3")
+        Clic(ric.cmdAnnulla)
+        Finito(r)
+        Assert.Equal("RZ-POM=3", Ingredienti(id))
+    End Sub
 End Class
